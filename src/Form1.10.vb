@@ -1,0 +1,494 @@
+Imports System.IO
+
+Partial Public Class Form1
+  Inherits System.Windows.Forms.Form
+
+  Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
+
+    ' The path in textBoxPfadunnamed_13 must name an existing file, because FileMode.Open does not
+    ' create one.
+    Dim bw8 As New BinaryWriter(File.Open(textBoxPfadunnamed_13.Text, FileMode.Open))
+    color.TextBox12.Text = color.NumericUpDown7.Text
+    ' 8.225806451612904 is 255/31, so a 0 to 255 channel value becomes 0 to 31; for example 255
+    ' gives 31 and 128 gives about 15.56.
+    color.NumericUpDown11.Text = CDbl(color.TextBox12.Text) / 8.225806451612904
+    Dim rgb3 As New Class1
+    color.TextBox12.Text = rgb3.binäreZahl(color.NumericUpDown11.Text)
+    ' Pads the text to five characters by appending zeros on the right, so "101" becomes "10100".
+    ' Text that is already five or more characters long is left unchanged.
+    If color.TextBox12.Text.Length = 0 Then
+      color.TextBox12.Text = color.TextBox12.Text & "00000"
+    ElseIf color.TextBox12.Text.Length = 1 Then
+      color.TextBox12.Text = color.TextBox12.Text & "0000"
+    ElseIf color.TextBox12.Text.Length = 2 Then
+      color.TextBox12.Text = color.TextBox12.Text & "000"
+    ElseIf color.TextBox12.Text.Length = 3 Then
+      color.TextBox12.Text = color.TextBox12.Text & "00"
+    ElseIf color.TextBox12.Text.Length = 4 Then
+      color.TextBox12.Text = color.TextBox12.Text & "0"
+    End If
+
+    ' TextBox13 builds up the first colour as a bit string in a fixed order: NumericUpDown7's
+    ' field, then NumericUpDown6's, then NumericUpDown5's, then a final "1". With three
+    ' five-character fields that makes 16 characters. TextBox13 must be empty before this click,
+    ' which the clearing after the write ensures.
+    color.TextBox13.Text = color.TextBox13.Text & color.TextBox12.Text
+    color.TextBox14.Text = color.NumericUpDown6.Text
+    color.NumericUpDown12.Text = CDbl(color.TextBox14.Text) / 8.225806451612904
+    color.TextBox14.Text = rgb3.binäreZahl(color.NumericUpDown12.Text)
+
+    If color.TextBox14.Text.Length = 0 Then
+      color.TextBox14.Text = color.TextBox14.Text & "00000"
+    ElseIf color.TextBox14.Text.Length = 1 Then
+      color.TextBox14.Text = color.TextBox14.Text & "0000"
+    ElseIf color.TextBox14.Text.Length = 2 Then
+      color.TextBox14.Text = color.TextBox14.Text & "000"
+    ElseIf color.TextBox14.Text.Length = 3 Then
+      color.TextBox14.Text = color.TextBox14.Text & "00"
+    ElseIf color.TextBox14.Text.Length = 4 Then
+      color.TextBox14.Text = color.TextBox14.Text & "0"
+    End If
+    color.TextBox13.Text = color.TextBox13.Text & color.TextBox14.Text
+
+    color.TextBox15.Text = color.NumericUpDown5.Text
+    color.NumericUpDown13.Text = CDbl(color.TextBox15.Text) / 8.225806451612904
+    color.TextBox15.Text = rgb3.binäreZahl(color.NumericUpDown13.Text)
+    If color.TextBox15.Text.Length = 0 Then
+      color.TextBox15.Text = color.TextBox15.Text & "00000"
+    ElseIf color.TextBox15.Text.Length = 1 Then
+      color.TextBox15.Text = color.TextBox15.Text & "0000"
+    ElseIf color.TextBox15.Text.Length = 2 Then
+      color.TextBox15.Text = color.TextBox15.Text & "000"
+    ElseIf color.TextBox15.Text.Length = 3 Then
+      color.TextBox15.Text = color.TextBox15.Text & "00"
+    ElseIf color.TextBox15.Text.Length = 4 Then
+      color.TextBox15.Text = color.TextBox15.Text & "0"
+    End If
+    color.TextBox13.Text = color.TextBox13.Text & color.TextBox15.Text
+    ' The trailing "1" is the sixteenth character. With three 5-character fields the string is 16
+    ' characters long, so the packed value stays within 0 to 65535.
+    color.TextBox13.Text = color.TextBox13.Text & "1"
+    ' TextBox16 holds the packed first colour that CUShort reads later. Empty or non-numeric text
+    ' there, or a value above 65535, makes CUShort throw.
+    color.TextBox16.Text = rgb3.dezimalZahl(color.TextBox13.Text)
+
+    ' The second colour uses the same conversion on NumericUpDown8, 9 and 10, built up in
+    ' TextBox20.
+    color.TextBox21.Text = color.NumericUpDown8.Text
+    color.NumericUpDown16.Text = CDbl(color.TextBox21.Text) / 8.225806451612904
+    color.TextBox21.Text = rgb3.binäreZahl(color.NumericUpDown16.Text)
+    If color.TextBox21.Text.Length = 0 Then
+      color.TextBox21.Text = color.TextBox21.Text & "00000"
+    ElseIf color.TextBox21.Text.Length = 1 Then
+      color.TextBox21.Text = color.TextBox21.Text & "0000"
+    ElseIf color.TextBox21.Text.Length = 2 Then
+      color.TextBox21.Text = color.TextBox21.Text & "000"
+    ElseIf color.TextBox21.Text.Length = 3 Then
+      color.TextBox21.Text = color.TextBox21.Text & "00"
+    ElseIf color.TextBox21.Text.Length = 4 Then
+      color.TextBox21.Text = color.TextBox21.Text & "0"
+    End If
+    color.TextBox20.Text = color.TextBox20.Text & color.TextBox21.Text
+
+
+    color.TextBox19.Text = color.NumericUpDown9.Text
+    color.NumericUpDown15.Text = CDbl(color.TextBox19.Text) / 8.225806451612904
+    color.TextBox19.Text = rgb3.binäreZahl(color.NumericUpDown15.Text)
+    If color.TextBox19.Text.Length = 0 Then
+      color.TextBox19.Text = color.TextBox19.Text & "00000"
+    ElseIf color.TextBox19.Text.Length = 1 Then
+      color.TextBox19.Text = color.TextBox19.Text & "0000"
+    ElseIf color.TextBox19.Text.Length = 2 Then
+      color.TextBox19.Text = color.TextBox19.Text & "000"
+    ElseIf color.TextBox19.Text.Length = 3 Then
+      color.TextBox19.Text = color.TextBox19.Text & "00"
+    ElseIf color.TextBox19.Text.Length = 4 Then
+      color.TextBox19.Text = color.TextBox19.Text & "0"
+    End If
+    color.TextBox20.Text = color.TextBox20.Text & color.TextBox19.Text
+    color.TextBox18.Text = color.NumericUpDown10.Text
+    color.NumericUpDown14.Text = CDbl(color.TextBox18.Text) / 8.225806451612904
+    color.TextBox18.Text = rgb3.binäreZahl(color.NumericUpDown14.Text)
+    If color.TextBox18.Text.Length = 0 Then
+      color.TextBox18.Text = color.TextBox18.Text & "00000"
+    ElseIf color.TextBox18.Text.Length = 1 Then
+      color.TextBox18.Text = color.TextBox18.Text & "0000"
+    ElseIf color.TextBox18.Text.Length = 2 Then
+      color.TextBox18.Text = color.TextBox18.Text & "000"
+    ElseIf color.TextBox18.Text.Length = 3 Then
+      color.TextBox18.Text = color.TextBox18.Text & "00"
+    ElseIf color.TextBox18.Text.Length = 4 Then
+      color.TextBox18.Text = color.TextBox18.Text & "0"
+    End If
+    color.TextBox20.Text = color.TextBox20.Text & color.TextBox18.Text
+
+    ' This is the same trailing "1" as the first colour, again making 16 characters.
+    color.TextBox20.Text = color.TextBox20.Text & "1"
+
+    color.TextBox17.Text = rgb3.dezimalZahl(color.TextBox20.Text)
+
+    ' The loop runs exactly once, for the selected team.
+    For kite2d As Integer = listBoxTeamList.SelectedIndex To listBoxTeamList.SelectedIndex
+
+      ' Each team slot is 388 bytes wide. For team index 2 the first value goes to 1861322 + 776 =
+      ' 1862098, and the second goes 192 bytes further on, at 1862290.
+      bw8.BaseStream.Position = 1861322 + kite2d * 388
+      ' The second colour (TextBox17) goes to the first offset, and the first colour (TextBox16)
+      ' goes to the second offset. BinaryWriter writes each UInt16 as two little-endian bytes.
+      Dim number10 As UInt16 = CUShort(color.TextBox17.Text)
+      bw8.Write(number10)
+      bw8.BaseStream.Position = 1861514 + kite2d * 388
+      Dim number11 As UInt16 = CUShort(color.TextBox16.Text)
+      bw8.Write(number11)
+    Next
+    bw8.Close()
+
+    ' These fields are cleared so the next click does not append to old bit strings in TextBox13
+    ' and TextBox20.
+    color.TextBox17.Text = ""
+    color.TextBox20.Text = ""
+    color.TextBox18.Text = ""
+    color.TextBox19.Text = ""
+    color.TextBox21.Text = ""
+    color.TextBox12.Text = ""
+    color.TextBox13.Text = ""
+    color.TextBox14.Text = ""
+    color.TextBox15.Text = ""
+    color.TextBox16.Text = ""
+
+    bw8.Close()
+  End Sub
+
+  Private Sub ReadMeToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ReadMeToolStripMenuItem.Click
+
+    ' The file opens with whatever program Windows associates with .txt. Process.Start throws if
+    ' Docs\Readme.txt is not next to the executable.
+    Process.Start(Application.StartupPath & "\Docs\Readme.txt")
+  End Sub
+
+  Private Sub SaveToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveToolStripMenuItem1.Click
+    ' With no players loaded nothing is read or written.
+    If (Me._ListOfPlayers.Count = 0) Then
+      Return
+    End If
+    Dim writer As System.IO.BinaryWriter
+    ' The working copy under Temp must already exist. Each edit is made on this in-memory array
+    ' and written back as a whole.
+    Dim array As Byte() = System.IO.File.ReadAllBytes(System.Windows.Forms.Application.StartupPath & "\Temp\tempd.bin")
+    ' The buffer is 221 bytes, but only the first 220 (&HDC) bytes are copied in and out.
+    Dim buffer As Byte() = New Byte(220) {}
+    ' This covers players 0 through the selected index. Record i starts at &H12A + i * 220, so
+    ' player 3 starts at 298 + 660 = 958.
+    For i As Integer = 0 To listBoxPlayerList.SelectedIndex
+      Dim temp4 As ListOfPlayers = Me._ListOfPlayers.Item(i)
+      ' Each record is copied out, wrapped in a Player, and then copied back to the same offset.
+      ' Bytes outside that 220-byte window are untouched.
+      System.Buffer.BlockCopy(array, &H12A + (i * &HDC), buffer, 0, &HDC)
+      Dim playerer As New PESLib.Player.Player(buffer)
+
+      Dim name2 As New PESLib.Player.PlayerName
+      name2.Name = temp4.name
+      name2.Shirts = temp4.shirtname
+      name2.Spacing = temp4.spacing
+      Dim basic_settings1 As New PESLib.Player.BasicSettings
+
+      basic_settings1.Injury = temp4.injury
+      basic_settings1.Nationality = temp4.nationality ' Natiolität bei Spielservariablen
+      System.Buffer.BlockCopy(buffer, 0, array, &H12A + (i * &HDC), &HDC)
+      System.Threading.Interlocked.Increment(i)
+    Next
+    ' This pass uses a base 6 bytes later (&H130) over the same 220-byte stride.
+    For i As Integer = 0 To listBoxPlayerList.SelectedIndex
+      Dim temp8 As ListOfPlayers = Me._ListOfPlayers.Item(i)
+      System.Buffer.BlockCopy(array, &H130 + (i * &HDC), buffer, 0, &HDC)
+      Dim pl As New PESLib.Player.Player(buffer)
+
+      Dim basic_settings As New PESLib.Player.BasicSettings
+      basic_settings.Nationality = temp8.nationality
+      Dim physique1 As New PESLib.Player.Physique
+      physique1.Height = temp8.height
+      physique1.Weigth = temp8.weight
+      System.Buffer.BlockCopy(buffer, 0, array, &H130 + (i * &HDC), &HDC)
+      System.Threading.Interlocked.Increment(i)
+    Next
+    ' This pass uses base &H132.
+    For i As Integer = 0 To listBoxPlayerList.SelectedIndex
+      Dim temp4 As ListOfPlayers = Me._ListOfPlayers.Item(i)
+      System.Buffer.BlockCopy(array, &H132 + (i * &HDC), buffer, 0, &HDC)
+      Dim playerer As New PESLib.Player.Player(buffer)
+      Dim basic_settings1 As New PESLib.Player.BasicSettings
+      basic_settings1.Nationality = temp4.nationality
+      System.Buffer.BlockCopy(buffer, 0, array, &H132 + (i * &HDC), &HDC)
+      System.Threading.Interlocked.Increment(i)
+    Next
+    ' This pass uses base &H128, 2 bytes before the name pass.
+    For i As Integer = 0 To listBoxPlayerList.SelectedIndex
+      Dim temp8 As ListOfPlayers = Me._ListOfPlayers.Item(i)
+      System.Buffer.BlockCopy(array, &H128 + (i * &HDC), buffer, 0, &HDC)
+      Dim playerer As New PESLib.Player.Player(buffer)
+      Dim abilities As New PESLib.Player.Abilities
+
+      abilities.Attack = temp8.attack
+      abilities.Acceleration = temp8.acceleration
+      abilities.Aggression = temp8.aggression
+      abilities.Agility = temp8.agility
+      abilities.Body = temp8.body
+      abilities.Condition = temp8.condition
+      abilities.Defense = temp8.defence
+      abilities.DribbleAcc = temp8.dribleacc
+      abilities.DribbleSpeed = temp8.driblespeed
+      abilities.FKAcc = temp8.fkacc
+      abilities.GKSkill = temp8.gkskill
+      abilities.Header = temp8.header
+      abilities.Jump = temp8.jump
+      abilities.LongPassAcc = temp8.longpassacc
+      abilities.LongPassSpd = temp8.longpassspeed
+      abilities.Mentality = temp8.mentality
+      abilities.Response = temp8.response
+      abilities.ShootAcc = temp8.shotacc
+      abilities.ShootPower = temp8.shotpower
+      abilities.ShootTech = temp8.shottech
+      abilities.ShortPassAcc = temp8.shortpassacc
+      abilities.ShortPassSpd = temp8.shortpassspd
+      abilities.Stamina = temp8.stamina
+      abilities.Swerve = temp8.swerve
+      abilities.Teamwork = temp8.teamwork
+      abilities.Technique = temp8.technique
+      abilities.TopSpeed = temp8.topspeed
+      abilities.WeakFootAccurancy = temp8.weakfootacc
+      abilities.WeakFootFreq = temp8.weakfootfreq
+      Dim basic_settings2 As New PESLib.Player.BasicSettings
+
+      basic_settings2.StrongerFoot = temp8.strongerfoot
+      Dim position1 As New PESLib.Player.Position
+
+      position1.FavoriteSide = temp8.favoriteside
+      position1.Registered = temp8.registered
+      position1.AM = temp8.AM
+      position1.CB = temp8.CB
+      position1.CF = temp8.CF
+      position1.CM = temp8.CM
+      position1.DM = temp8.DM
+      position1.GK = temp8.GK
+      position1.SB = temp8.SB
+      position1.SM = temp8.SM
+      position1.SS = temp8.SS
+      position1.SW = temp8.SW
+      position1.WB = temp8.WB
+      position1.WF = temp8.WF
+      Dim motion As New PESLib.Player.Motion
+
+      motion.DK = temp8.dkstyle
+      motion.Dribble = temp8.dribblestyle
+      motion.FK = temp8.fkstyle
+      motion.PK = temp8.pkstyle
+      Dim special_abilities As New PESLib.Player.SpecialAbilities
+
+      special_abilities.Centre = temp8.centre
+      special_abilities.Covering = temp8.covering
+      special_abilities.DFControl = temp8.dlinecontrol
+      special_abilities.DFPositioning = temp8.lines
+      special_abilities.Dribbling = temp8.dribling
+      special_abilities.LongShooting = temp8.midleshoot
+      special_abilities.LongThrow = temp8.longthrow
+      special_abilities.Marking = temp8.marking
+      special_abilities.OneTouchPass = temp8.onetouchpass
+      special_abilities.Outside = temp8.outside
+      special_abilities.Passing = temp8.passing
+      special_abilities.Penalties = temp8.penalties
+      special_abilities.PenaltyStopper = temp8.penaltystop
+      special_abilities.Playmaking = temp8.playmaking
+      special_abilities.Position = temp8.positioning
+      special_abilities.PostPlayer = temp8.postplayer
+      special_abilities.Reaction = temp8.reaction
+      special_abilities.Scoring = temp8.scoring
+      special_abilities.Scoring1on1 = temp8.oneononescoring
+      special_abilities.Side = temp8.side
+      special_abilities.SlideTackle = temp8.sliding
+      special_abilities.Stopper1on1 = temp8.oneononestop
+      special_abilities.TacticalDribbling = temp8.tacticdrible
+
+      System.Buffer.BlockCopy(buffer, 0, array, &H128 + (i * &HDC), &HDC)
+      System.Threading.Interlocked.Increment(i)
+    Next
+
+    ' The whole array is written back before the passes that start at index 1, which then work on
+    ' the same in-memory array.
+    System.IO.File.WriteAllBytes(System.Windows.Forms.Application.StartupPath & "\Temp\tempd.bin", array)
+
+    ' These passes start at 1, so player 0 is covered only by the passes above.
+    For i As Integer = 1 To listBoxPlayerList.SelectedIndex
+      Dim temp5 As ListOfPlayers = Me._ListOfPlayers.Item(i)
+      System.Buffer.BlockCopy(array, &H12A + (i * &HDC), buffer, 0, &HDC)
+      Dim playerer As New PESLib.Player.Player(buffer)
+
+      Dim name2 As New PESLib.Player.PlayerName
+      name2.Name = temp5.name
+      name2.Shirts = temp5.shirtname
+      name2.Spacing = temp5.spacing
+      Dim basic_settings1 As New PESLib.Player.BasicSettings
+
+      basic_settings1.Injury = temp5.injury
+      basic_settings1.Nationality = temp5.nationality ' Natiolität bei Spielservariablen
+      System.Buffer.BlockCopy(buffer, 0, array, &H12A + (i * &HDC), &HDC)
+      System.Threading.Interlocked.Increment(i)
+    Next
+    For i As Integer = 1 To listBoxPlayerList.SelectedIndex
+      Dim temp5 As ListOfPlayers = Me._ListOfPlayers.Item(i)
+      System.Buffer.BlockCopy(array, &H130 + (i * &HDC), buffer, 0, &HDC)
+      Dim pl As New PESLib.Player.Player(buffer)
+
+      Dim basic_settings As New PESLib.Player.BasicSettings
+      basic_settings.Nationality = temp5.nationality
+      Dim physique1 As New PESLib.Player.Physique
+      physique1.Height = temp5.height
+      physique1.Weigth = temp5.weight
+      System.Buffer.BlockCopy(buffer, 0, array, &H130 + (i * &HDC), &HDC)
+      System.Threading.Interlocked.Increment(i)
+    Next
+
+
+    For i As Integer = 1 To listBoxPlayerList.SelectedIndex
+      Dim temp10 As ListOfPlayers = Me._ListOfPlayers.Item(i)
+      System.Buffer.BlockCopy(array, &H128 + (i * &HDC), buffer, 0, &HDC)
+      Dim playerer As New PESLib.Player.Player(buffer)
+      Dim abilities As New PESLib.Player.Abilities
+
+      abilities.Attack = temp10.attack
+      abilities.Acceleration = temp10.acceleration
+      abilities.Aggression = temp10.aggression
+      abilities.Agility = temp10.agility
+      abilities.Body = temp10.body
+      abilities.Condition = temp10.condition
+      abilities.Defense = temp10.defence
+      abilities.DribbleAcc = temp10.dribleacc
+      abilities.DribbleSpeed = temp10.driblespeed
+      abilities.FKAcc = temp10.fkacc
+      abilities.GKSkill = temp10.gkskill
+      abilities.Header = temp10.header
+      abilities.Jump = temp10.jump
+      abilities.LongPassAcc = temp10.longpassacc
+      abilities.LongPassSpd = temp10.longpassspeed
+      abilities.Mentality = temp10.mentality
+      abilities.Response = temp10.response
+      abilities.ShootAcc = temp10.shotacc
+      abilities.ShootPower = temp10.shotpower
+      abilities.ShootTech = temp10.shottech
+      abilities.ShortPassAcc = temp10.shortpassacc
+      abilities.ShortPassSpd = temp10.shortpassspd
+      abilities.Stamina = temp10.stamina
+      abilities.Swerve = temp10.swerve
+      abilities.Teamwork = temp10.teamwork
+      abilities.Technique = temp10.technique
+      abilities.TopSpeed = temp10.topspeed
+      abilities.WeakFootAccurancy = temp10.weakfootacc
+      abilities.WeakFootFreq = temp10.weakfootfreq
+      Dim basic_settings2 As New PESLib.Player.BasicSettings
+
+      basic_settings2.StrongerFoot = temp10.strongerfoot
+      Dim position2 As New PESLib.Player.Position
+
+      position2.FavoriteSide = temp10.favoriteside
+      position2.Registered = temp10.registered
+      position2.AM = temp10.AM
+      position2.CB = temp10.CB
+      position2.CF = temp10.CF
+      position2.CM = temp10.CM
+      position2.DM = temp10.DM
+      position2.GK = temp10.GK
+      position2.SB = temp10.SB
+      position2.SM = temp10.SM
+      position2.SS = temp10.SS
+      position2.SW = temp10.SW
+      position2.WB = temp10.WB
+      position2.WF = temp10.WF
+      Dim motion As New PESLib.Player.Motion
+
+      motion.DK = temp10.dkstyle
+      motion.Dribble = temp10.dribblestyle
+      motion.FK = temp10.fkstyle
+      motion.PK = temp10.pkstyle
+      Dim special_abilities As New PESLib.Player.SpecialAbilities
+
+      special_abilities.Centre = temp10.centre
+      special_abilities.Covering = temp10.covering
+      special_abilities.DFControl = temp10.dlinecontrol
+      special_abilities.DFPositioning = temp10.lines
+      special_abilities.Dribbling = temp10.dribling
+      special_abilities.LongShooting = temp10.midleshoot
+      special_abilities.LongThrow = temp10.longthrow
+      special_abilities.Marking = temp10.marking
+      special_abilities.OneTouchPass = temp10.onetouchpass
+      special_abilities.Outside = temp10.outside
+      special_abilities.Passing = temp10.passing
+      special_abilities.Penalties = temp10.penalties
+      special_abilities.PenaltyStopper = temp10.penaltystop
+      special_abilities.Playmaking = temp10.playmaking
+      special_abilities.Position = temp10.positioning
+      special_abilities.PostPlayer = temp10.postplayer
+      special_abilities.Reaction = temp10.reaction
+      special_abilities.Scoring = temp10.scoring
+      special_abilities.Scoring1on1 = temp10.oneononescoring
+      special_abilities.Side = temp10.side
+      special_abilities.SlideTackle = temp10.sliding
+      special_abilities.Stopper1on1 = temp10.oneononestop
+      special_abilities.TacticalDribbling = temp10.tacticdrible
+
+      System.Buffer.BlockCopy(buffer, 0, array, &H128 + (i * &HDC), &HDC)
+      System.Threading.Interlocked.Increment(i)
+    Next
+
+    System.IO.File.WriteAllBytes(System.Windows.Forms.Application.StartupPath & "\Temp\tempd.bin", array)
+
+
+    ' Age speichern
+
+    writer = New System.IO.BinaryWriter(System.IO.File.Open(System.Windows.Forms.Application.StartupPath & "\Temp\tempd.bin", System.IO.FileMode.Open))
+    ' The loop runs once, for the selected player only. It reopens the file just written so that
+    ' only the age position changes.
+    For num2 As Integer = listBoxPlayerList.SelectedIndex To listBoxPlayerList.SelectedIndex
+      ' The age position is &H1D6 (470) + index * 220. For player 2 that is 470 + 440 = 910.
+      writer.BaseStream.Position = (CLng((&H1D6 + (num2 * 220))))
+      ' CByte throws if the age text is empty, not a number, or outside 0 to 255.
+      Dim numberq As Byte = CByte(Me.textBoxAge.Text)
+      ' The age is stored minus 15, so an entered age of 25 is written as 10.
+      writer.Write(numberq - &HF)
+    Next
+    writer.Close()
+
+  End Sub
+
+  Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
+
+    ' The bar cycles from 0 to 100 in steps of 2, taking 50 ticks per cycle. Because it starts at
+    ' 0 and steps evenly, it reaches exactly 100 and resets, and never goes past the maximum.
+    ProgressBar1.Value += 2
+    If (ProgressBar1.Value >= 100) Then
+      ProgressBar1.Value = 0
+    End If
+  End Sub
+
+  Private Sub ZLiBRegToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ZLiBRegToolStripMenuItem.Click
+    ' The batch file is run from the reg folder beside the executable. Process.Start throws if it
+    ' is not there.
+    Process.Start(Application.StartupPath & "\reg\reg.bat")
+  End Sub
+
+  Private Sub checkBoxSelectEnglish_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles checkBoxSelectEnglish.CheckedChanged
+    ' Unchecking the other boxes raises their own CheckedChanged events, and those do nothing
+    ' while the box is unchecked. Both team lists are cleared only when this box becomes checked,
+    ' not when it is unchecked.
+    If checkBoxSelectEnglish.Checked = True Then
+      checkBoxSelectFrance.Checked = False
+      checkBoxSelectGerman.Checked = False
+      checkBoxSelectItaly.Checked = False
+      checkBoxSelectSpain.Checked = False
+      checkBoxSelectPortugal.Checked = False
+      listBoxTeamList.Items.Clear()
+      listBoxTeams2.Items.Clear()
+
+    End If
+  End Sub
+
+
+End Class

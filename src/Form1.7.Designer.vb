@@ -1,0 +1,66 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents OpenToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SaveToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents listBoxStadium As System.Windows.Forms.ListBox
+    Friend WithEvents textBoxPfadEXE As System.Windows.Forms.TextBox
+    Friend WithEvents textBoxStadium As System.Windows.Forms.TextBox
+    Friend WithEvents ButtonStadium As System.Windows.Forms.Button
+    Friend WithEvents ExportTeamsToCSVToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents labelStadium As System.Windows.Forms.Label
+    Friend WithEvents checkBoxStadium As System.Windows.Forms.CheckBox
+    Friend WithEvents labelstadium2 As System.Windows.Forms.Label
+    Friend WithEvents textBoxTeamsRename As System.Windows.Forms.TextBox
+    Friend WithEvents labelTeamID As System.Windows.Forms.Label
+    Friend WithEvents textBoxTeamsShortRename As System.Windows.Forms.TextBox
+    Friend WithEvents listBoxTeamID As System.Windows.Forms.ListBox
+    Friend WithEvents listBoxTeamsShort As System.Windows.Forms.ListBox
+    Friend WithEvents ColorAway As System.Windows.Forms.Button
+    Friend WithEvents ColorHome As System.Windows.Forms.Button
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents ButtonChangeColor As System.Windows.Forms.Button
+    Friend WithEvents comboBoxRadarAway As System.Windows.Forms.ComboBox
+    Friend WithEvents comboBoxRadarHome As System.Windows.Forms.ComboBox
+    Friend WithEvents ButtonLoadRadarunnamed_13 As System.Windows.Forms.Button
+    Friend WithEvents textBoxPfadunnamed_13 As System.Windows.Forms.TextBox
+    Friend WithEvents textBoxColor As System.Windows.Forms.TextBox
+    Friend WithEvents textBoxColor1 As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBoxTeamInfo As System.Windows.Forms.GroupBox
+    Friend WithEvents textBoxTeamID As System.Windows.Forms.TextBox
+    Friend WithEvents labelTeamName As System.Windows.Forms.Label
+    Friend WithEvents labelTeamNameShort As System.Windows.Forms.Label
+    Friend WithEvents ButtonSaveTeamOF As System.Windows.Forms.Button
+    Friend WithEvents ButtonSaveTeamDB As System.Windows.Forms.Button
+    Friend WithEvents textBoxPfadunnamed_11 As System.Windows.Forms.TextBox
+    Friend WithEvents groupBoxTeamSaveOnline As System.Windows.Forms.GroupBox
+    Friend WithEvents ButtonSaveRadarDB As System.Windows.Forms.Button
+    Friend WithEvents ButtonSavePlayerOF As System.Windows.Forms.Button
+    Friend WithEvents ExportStadiumToCSVToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Button5 As System.Windows.Forms.Button
+    Friend WithEvents Button7 As System.Windows.Forms.Button
+    Friend WithEvents GroupBoxPCards As System.Windows.Forms.GroupBox
+    Friend WithEvents checkBoxtrickster As System.Windows.Forms.CheckBox
+    Friend WithEvents checkBoxanchorMan As System.Windows.Forms.CheckBox
+    Friend WithEvents checkBoxclassic As System.Windows.Forms.CheckBox
+    Friend WithEvents checkBoxdeepCover As System.Windows.Forms.CheckBox
+    Friend WithEvents checkBoxoverlapping As System.Windows.Forms.CheckBox
+    Friend WithEvents checkBoxfoxintheBox As System.Windows.Forms.CheckBox
+    Friend WithEvents chackBoxtalisman As System.Windows.Forms.CheckBox
+    Friend WithEvents checkBoxchasingBack As System.Windows.Forms.CheckBox
+    Friend WithEvents checkBoxextraAttacker As System.Windows.Forms.CheckBox
+    Friend WithEvents checkBoxfreeRoaming As System.Windows.Forms.CheckBox
+    Friend WithEvents checkBoxdummyRun As System.Windows.Forms.CheckBox
+    Friend WithEvents checkBoxcoalPoacer As System.Windows.Forms.CheckBox
+    Friend WithEvents checkBoxenforcer As System.Windows.Forms.CheckBox
+    Friend WithEvents checkBoxlongRanger As System.Windows.Forms.CheckBox
+    Friend WithEvents checkBoxincisiveRun As System.Windows.Forms.CheckBox
+    Friend WithEvents checkBoxcutBackPass As System.Windows.Forms.CheckBox
+    Friend WithEvents checkBoxBoxtoBox As System.Windows.Forms.CheckBox
+    Friend WithEvents checkBoxearlyCross As System.Windows.Forms.CheckBox
+    Friend WithEvents checkBoxpinpointPass As System.Windows.Forms.CheckBox
+    Friend WithEvents checkboxmazingRun As System.Windows.Forms.CheckBox
+
+End Class

@@ -1,0 +1,54 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents checkBoxspeedMerchant As System.Windows.Forms.CheckBox
+    Friend WithEvents ReadMeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents labelDB As System.Windows.Forms.Label
+    Friend WithEvents textBoxOnlineDB As System.Windows.Forms.TextBox
+    Friend WithEvents textBoxPfadunnamed_4 As System.Windows.Forms.TextBox
+    Friend WithEvents comboBoxFaces As System.Windows.Forms.ComboBox
+    Friend WithEvents ProgressBar1 As System.Windows.Forms.ProgressBar
+    Friend WithEvents labelloadof As System.Windows.Forms.Label
+    Friend WithEvents ZLiBRegToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GroupBoxSelectTeamLanguage As System.Windows.Forms.GroupBox
+    Friend WithEvents checkBoxSelectSpain As System.Windows.Forms.CheckBox
+    Friend WithEvents checkBoxSelectItaly As System.Windows.Forms.CheckBox
+    Friend WithEvents checkBoxSelectGerman As System.Windows.Forms.CheckBox
+    Friend WithEvents checkBoxSelectFrance As System.Windows.Forms.CheckBox
+    Friend WithEvents checkBoxSelectEnglish As System.Windows.Forms.CheckBox
+    Friend WithEvents checkBoxSelectPortugal As System.Windows.Forms.CheckBox
+    Friend WithEvents ButtonRefreshTeams As System.Windows.Forms.Button
+    Friend WithEvents listBoxPlayerAttack As System.Windows.Forms.ListBox
+    Friend WithEvents listBoxPLayerDefence As System.Windows.Forms.ListBox
+    Friend WithEvents listBoxPLayerBalance As System.Windows.Forms.ListBox
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents listBoxPlayerStamina As System.Windows.Forms.ListBox
+    Friend WithEvents listBoxPlayerSpeed As System.Windows.Forms.ListBox
+    Friend WithEvents listBoxPlayerAccerlation As System.Windows.Forms.ListBox
+    Friend WithEvents listBoxPlayerDribbAcc As System.Windows.Forms.ListBox
+    Friend WithEvents listBoxPlayerAgility As System.Windows.Forms.ListBox
+    Friend WithEvents listBoxPlayerResponse As System.Windows.Forms.ListBox
+    Friend WithEvents listBoxPlayerGoalkeeperSkill As System.Windows.Forms.ListBox
+    Friend WithEvents listBoxPlayerMentality As System.Windows.Forms.ListBox
+    Friend WithEvents listBoxPlayerAggression As System.Windows.Forms.ListBox
+    Friend WithEvents listBoxPlayerTech As System.Windows.Forms.ListBox
+    Friend WithEvents ListBoxPlayerJump As System.Windows.Forms.ListBox
+    Friend WithEvents listBoxPlayerHeading As System.Windows.Forms.ListBox
+    Friend WithEvents listBoxPlayerCurving As System.Windows.Forms.ListBox
+    Friend WithEvents listBoxPlayerFreeKick As System.Windows.Forms.ListBox
+    Friend WithEvents listBoxPlayerShootTech As System.Windows.Forms.ListBox
+    Friend WithEvents listBoxPlayerShootPower As System.Windows.Forms.ListBox
+    Friend WithEvents listBoxPlayerShootAcc As System.Windows.Forms.ListBox
+    Friend WithEvents listBoxPlayerLongPassSpeed As System.Windows.Forms.ListBox
+    Friend WithEvents listBoxPlayerLongPassAcc As System.Windows.Forms.ListBox
+    Friend WithEvents listBoxPlayerShortPassSpeed As System.Windows.Forms.ListBox
+    Friend WithEvents listBoxPlayerShortPassAcc As System.Windows.Forms.ListBox
+    Friend WithEvents listBoxPlayerDribSpeed As System.Windows.Forms.ListBox
+    Friend WithEvents listBoxPlayerTeamWork As System.Windows.Forms.ListBox
+    Friend WithEvents listBoxPlayerID As System.Windows.Forms.ListBox
+    Friend WithEvents listBoxPlayerAge As System.Windows.Forms.ListBox
+    Friend WithEvents OpenOFToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ButtonSaveOFNew As System.Windows.Forms.Button
+    Friend WithEvents labelTeamLanguage As System.Windows.Forms.Label
+    Friend WithEvents textBoxPfadunnamed_11_unzlib As System.Windows.Forms.TextBox
+End Class
