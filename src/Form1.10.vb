@@ -1,4 +1,5 @@
 Imports System.IO
+Imports color = WindowsApplication18.Radar.color
 
 Partial Public Class Form1
   Inherits System.Windows.Forms.Form

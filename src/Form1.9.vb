@@ -550,4 +550,20 @@ Partial Public Class Form1
         MessageBox.Show("Stadiums exportet, you find the File in the output Folder !")
 
     End Sub
+
+    ''' <summary>
+    ''' Writes each item of list as one line of the CSV file at path. The folder part is found at
+    ''' the last "\" or "/", so a backslash path works on Windows and under Mono alike.
+    ''' </summary>
+    Private Sub listBoxTeamList_Save(ByVal list As ListBox, ByVal path As String)
+        Dim cut As Integer = Math.Max(path.LastIndexOf("\"), path.LastIndexOf("/"))
+        If cut > 0 Then
+            Directory.CreateDirectory(path.Substring(0, cut))
+        End If
+        Dim writer As New StreamWriter(path)
+        For Each item As Object In list.Items
+            writer.WriteLine(item.ToString())
+        Next
+        writer.Close()
+    End Sub
 End Class
