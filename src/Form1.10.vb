@@ -162,9 +162,9 @@ Partial Public Class Form1
 
   Private Sub ReadMeToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ReadMeToolStripMenuItem.Click
 
-    ' The file opens with whatever program Windows associates with .txt. Process.Start throws if
-    ' Docs\Readme.txt is not next to the executable.
-    Process.Start(Application.StartupPath & "\Docs\Readme.txt")
+    ' The file opens with whatever program the desktop associates with .txt. Without xdg-open on
+    ' Unix, or without an association on Windows, Process.Start throws.
+    OpenInShell(Application.StartupPath & "\Docs\Readme.txt")
   End Sub
 
   Private Sub SaveToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveToolStripMenuItem1.Click
@@ -477,8 +477,8 @@ Partial Public Class Form1
 
   Private Sub checkBoxSelectEnglish_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles checkBoxSelectEnglish.CheckedChanged
     ' Unchecking the other boxes raises their own CheckedChanged events, and those do nothing
-    ' while the box is unchecked. Both team lists are cleared only when this box becomes checked,
-    ' not when it is unchecked.
+    ' while the box is unchecked. Both team lists are cleared and refilled with the English names
+    ' only when this box becomes checked, not when it is unchecked.
     If checkBoxSelectEnglish.Checked = True Then
       checkBoxSelectFrance.Checked = False
       checkBoxSelectGerman.Checked = False
@@ -487,7 +487,7 @@ Partial Public Class Form1
       checkBoxSelectPortugal.Checked = False
       listBoxTeamList.Items.Clear()
       listBoxTeams2.Items.Clear()
-
+      ButtonRefreshEng_Click(sender, e)
     End If
   End Sub
 

@@ -64,6 +64,8 @@ Partial Public Class Form1
             listBoxTeamList.Items.Clear()
             listBoxTeamsShort.Items.Clear()
             listBoxLeagues.Items.Clear()
+            listBoxPlayerAge.Items.Clear()
+            listBoxPlayerID.Items.Clear()
 
 
             comboBoxPlayerAuswahl.Text = "Default Player Order"
@@ -72,6 +74,11 @@ Partial Public Class Form1
             '-------------------------------------- Add Player to List
 
             playerArray = System.IO.File.ReadAllBytes(dlgOpenFile.FileName)
+            ' Under Mono a shown list box lays itself out again on every Add, so the long lists
+            ' are filled between BeginUpdate and EndUpdate.
+            listBoxPlayerList.BeginUpdate()
+            listBoxPlayerAge.BeginUpdate()
+            listBoxPlayerID.BeginUpdate()
             ' Because p1 is also incremented inside the body, the loop visits only even values 0,
             ' 2, ..., 14568. That is 7285 players, each at 690 + p1 * 114, which is a 228-byte
             ' step. For example, p1 = 2 reads from offset 918.
@@ -132,7 +139,7 @@ Partial Public Class Form1
                 _ListOfPlayersEasy.oneononescoring = sa.Scoring1on1 'SA10
                 _ListOfPlayersEasy.postplayer = sa.PostPlayer '(Outside Of Feet) ODP 15
                 _ListOfPlayersEasy.lines = sa.DFPositioning
-                _ListOfPlayersEasy.midleshoot = sa.PostPlayer
+                _ListOfPlayersEasy.midleshoot = sa.LongShooting
                 _ListOfPlayersEasy.side = sa.Side 'SA21
                 _ListOfPlayersEasy.centre = sa.Centre 'SA22           
                 _ListOfPlayersEasy.penalties = sa.Penalties 'SA25
@@ -231,6 +238,9 @@ Partial Public Class Form1
 
             'Schließen der Datei 
             FileBinReader.Close()
+            listBoxPlayerList.EndUpdate()
+            listBoxPlayerAge.EndUpdate()
+            listBoxPlayerID.EndUpdate()
             'Auslesen Ende
 
             Try
@@ -426,8 +436,8 @@ Partial Public Class Form1
             ss.Scoring = OFpList.scoring
             ss.Scoring1on1 = OFpList.oneononescoring
             ss.PostPlayer = OFpList.postplayer
-            ss.DFPositioning = OFpList.positioning
-            ss.PostPlayer = OFpList.postplayer
+            ss.DFPositioning = OFpList.lines
+            ss.LongShooting = OFpList.midleshoot
             ss.Side = OFpList.side
             ss.Centre = OFpList.centre
             ss.Penalties = OFpList.penalties
@@ -559,8 +569,8 @@ Partial Public Class Form1
             ss3.Scoring = OFpList2.scoring
             ss3.Scoring1on1 = OFpList2.oneononescoring
             ss3.PostPlayer = OFpList2.postplayer
-            ss3.DFPositioning = OFpList2.positioning
-            ss3.PostPlayer = OFpList2.postplayer
+            ss3.DFPositioning = OFpList2.lines
+            ss3.LongShooting = OFpList2.midleshoot
             ss3.Side = OFpList2.side
             ss3.Centre = OFpList2.centre
             ss3.Penalties = OFpList2.penalties

@@ -197,19 +197,33 @@ Partial Public Class Form1
         End If
     End Sub
 
+    ''' <summary>
+    ''' Hands a document or web address to the desktop's opener. Mono's shell execute finds
+    ''' xdg-open but never starts it, so there the opener is started by name.
+    ''' </summary>
+    Private Function OpenInShell(ByVal target As String) As System.Diagnostics.Process
+        If Environment.OSVersion.Platform = PlatformID.Unix Then Return Process.Start("xdg-open", """" & target & """")
+        Return Process.Start(target)
+    End Function
+
+    Private Sub PesonlinedeToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PesonlinedeToolStripMenuItem.Click
+        Dim vModdingWay As System.Diagnostics.Process
+        vModdingWay = OpenInShell("http://www.pes-online.de")
+    End Sub
+
     Private Sub ModdingwaycomToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ModdingwaycomToolStripMenuItem.Click
         Dim vModdingWay As System.Diagnostics.Process
         ' On .NET Framework, Process.Start with a URL passes it to the shell, which opens the
         ' default browser. The returned process can be Nothing when an already running browser
         ' takes the request.
-        vModdingWay = Process.Start("http://www.moddingway.com")
+        vModdingWay = OpenInShell("http://www.moddingway.com")
     End Sub
 
     Private Sub PesconernetToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PesconernetToolStripMenuItem.Click
         Dim vModdingWay As System.Diagnostics.Process
         ' The shell opens this URL in the default browser. The result can be Nothing when an
         ' existing browser process handles it.
-        vModdingWay = Process.Start("http://pescorner.net")
+        vModdingWay = OpenInShell("http://pescorner.net")
     End Sub
 
 

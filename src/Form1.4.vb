@@ -414,7 +414,12 @@ Partial Public Class Form1
     ''' Every attribute box is re-parsed whenever any one of them loses focus. A single empty or
     ''' non-numeric box makes Integer.Parse throw and stops the write-back of all later fields.
     ''' </summary>
-    Private Sub textBox1to99_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub textBox1to99_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) _
+            Handles textBoxAttack.Leave, textBoxDefence.Leave, textBoxBalance.Leave, textBoxStamina.Leave, _
+            textBoxSpeed.Leave, textBoxAcc.Leave, textBoxResponse.Leave, textBoxAgility.Leave, _
+            textBoxDribleAcc.Leave, textBoxDribleSpd.Leave, textBoxShortPassAcc.Leave, _
+            textBoxShortPassSpd.Leave, textBoxLongPassAcc.Leave, textBoxLongPassSpd.Leave, _
+            textBoxShotAcc.Leave
         Dim loplayers As ListOfPlayers = _ListOfPlayers(listBoxPlayerList.SelectedIndex)
         loplayers.attack = Integer.Parse(textBoxAttack.Text)
         loplayers.defence = Integer.Parse(textBoxDefence.Text)

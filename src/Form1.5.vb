@@ -193,7 +193,12 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub textBoxAll_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub textBoxAll_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) _
+            Handles textBoxAttack.TextChanged, textBoxDefence.TextChanged, textBoxBalance.TextChanged, _
+            textBoxStamina.TextChanged, textBoxSpeed.TextChanged, textBoxAcc.TextChanged, _
+            textBoxResponse.TextChanged, textBoxAgility.TextChanged, textBoxDribleAcc.TextChanged, _
+            textBoxDribleSpd.TextChanged, textBoxShortPassAcc.TextChanged, textBoxShortPassSpd.TextChanged, _
+            textBoxLongPassAcc.TextChanged, textBoxLongPassSpd.TextChanged, textBoxShotAcc.TextChanged
         Dim MyTextbox As TextBox
 
         'If the sender is a text box
@@ -324,7 +329,7 @@ Partial Public Class Form1
 
 
 
-    Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
+    Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click, ExportToCSVToolStripMenuItem.Click
 
         'SaveFileDialog
         Dim saveFileDialog As SaveFileDialog = New SaveFileDialog()

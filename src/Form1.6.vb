@@ -609,6 +609,94 @@ Partial Public Class Form1
         _ListOfPlayers.Add(p)
     End Sub
 
+    ''' <summary>
+    ''' Same pattern as checkBoxDribling. Stores p.quickturn.
+    ''' </summary>
+    Private Sub checkBoxQuickTurn_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles checkBoxQuickTurn.CheckedChanged
+        Dim p As ListOfPlayers = _ListOfPlayers.Item(listBoxPlayerList.SelectedIndex)
+        p.quickturn = checkBoxQuickTurn.Checked
+        _ListOfPlayers.Add(p)
+    End Sub
+
+    ''' <summary>
+    ''' Same pattern as checkBoxDribling. Stores p.scooping.
+    ''' </summary>
+    Private Sub checkBoxScooping_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles checkBoxScooping.CheckedChanged
+        Dim p As ListOfPlayers = _ListOfPlayers.Item(listBoxPlayerList.SelectedIndex)
+        p.scooping = checkBoxScooping.Checked
+        _ListOfPlayers.Add(p)
+    End Sub
+
+    ''' <summary>
+    ''' Same pattern as checkBoxDribling. Stores p.superSub.
+    ''' </summary>
+    Private Sub checkBoxSuperSub_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles checkBoxSuperSub.CheckedChanged
+        Dim p As ListOfPlayers = _ListOfPlayers.Item(listBoxPlayerList.SelectedIndex)
+        p.superSub = checkBoxSuperSub.Checked
+        _ListOfPlayers.Add(p)
+    End Sub
+
+    ''' <summary>
+    ''' Player cards: the box that changed stores its state in p01 to p21 of the selected player,
+    ''' in the order listBoxPlayerList_SelectedIndexChanged shows them.
+    ''' </summary>
+    Private Sub checkBoxPlayerCards_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) _
+            Handles checkBoxoverlapping.CheckedChanged, checkBoxdeepCover.CheckedChanged, _
+            checkBoxclassic.CheckedChanged, checkBoxanchorMan.CheckedChanged, _
+            checkBoxtrickster.CheckedChanged, checkBoxspeedMerchant.CheckedChanged, _
+            checkboxmazingRun.CheckedChanged, checkBoxpinpointPass.CheckedChanged, _
+            checkBoxearlyCross.CheckedChanged, checkBoxBoxtoBox.CheckedChanged, _
+            checkBoxcutBackPass.CheckedChanged, checkBoxincisiveRun.CheckedChanged, _
+            checkBoxlongRanger.CheckedChanged, checkBoxenforcer.CheckedChanged, _
+            checkBoxcoalPoacer.CheckedChanged, checkBoxdummyRun.CheckedChanged, _
+            checkBoxfreeRoaming.CheckedChanged, checkBoxextraAttacker.CheckedChanged, _
+            checkBoxchasingBack.CheckedChanged, chackBoxtalisman.CheckedChanged, _
+            checkBoxfoxintheBox.CheckedChanged
+        Dim cards As CheckBox() = {checkBoxoverlapping, checkBoxdeepCover, checkBoxclassic, checkBoxanchorMan, _
+            checkBoxtrickster, checkBoxspeedMerchant, checkboxmazingRun, checkBoxpinpointPass, _
+            checkBoxearlyCross, checkBoxBoxtoBox, checkBoxcutBackPass, checkBoxincisiveRun, _
+            checkBoxlongRanger, checkBoxenforcer, checkBoxcoalPoacer, checkBoxdummyRun, _
+            checkBoxfreeRoaming, checkBoxextraAttacker, checkBoxchasingBack, chackBoxtalisman, _
+            checkBoxfoxintheBox}
+        Dim p As ListOfPlayers = _ListOfPlayers.Item(listBoxPlayerList.SelectedIndex)
+        CallByName(p, "p" & (Array.IndexOf(cards, sender) + 1).ToString("00"), CallType.Let, CType(sender, CheckBox).Checked)
+        _ListOfPlayers.Add(p)
+    End Sub
+
+    ''' <summary>
+    ''' Selects the first player whose name matches the search text (case is ignored), so
+    ''' tabPage5 shows that player. A name not in the list leaves the selection as it is.
+    ''' </summary>
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
+        Dim index As Integer = listBoxPlayerList.FindStringExact(searchPlayer.Text)
+        If index = ListBox.NoMatches Then
+            MessageBox.Show("Player " & searchPlayer.Text & " not found...", "Search...", MessageBoxButtons.OK)
+        Else
+            listBoxPlayerList.SelectedIndex = index
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' comboBoxPlayers holds one name per player row, so its index selects the same player.
+    ''' </summary>
+    Private Sub comboBoxPlayers_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles comboBoxPlayers.SelectedIndexChanged
+        listBoxPlayerList.SelectedIndex = comboBoxPlayers.SelectedIndex
+    End Sub
+
+    ''' <summary>
+    ''' The alphabetical list holds named players only, so the player row is found by name.
+    ''' </summary>
+    Private Sub listBoxSortetAlphaPlayer_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles listBoxSortetAlphaPlayer.SelectedIndexChanged
+        listBoxPlayerList.SelectedIndex = listBoxPlayerList.FindStringExact(listBoxSortetAlphaPlayer.Text)
+    End Sub
+
+    ''' <summary>
+    ''' "Alpha Player Order" shows the alphabetical list, any other order hides it again.
+    ''' </summary>
+    Private Sub comboBoxPlayerAuswahl_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles comboBoxPlayerAuswahl.SelectedIndexChanged
+        listBoxSortetAlphaPlayer.Visible = (comboBoxPlayerAuswahl.Text = "Alpha Player Order")
+    End Sub
+
 
     ''' <summary>
     ''' Style and celebration boxes store the number parsed from the shown text, not SelectedIndex.

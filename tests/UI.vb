@@ -145,6 +145,11 @@ Friend Module UI
         form.OpenOFToolStripMenuItem.PerformClick()
     End Sub
 
+    ''' <summary>A control of a form by its field name (most of Form1's are Private).</summary>
+    Friend Function Ctl(Of T)(form As Object, name As String) As T
+        Return CType(Member(form, name), T)
+    End Function
+
     Friend Function NewForm1() As WindowsApplication18.Form1
         Dim form = WindowsApplication18.My.MyProject.Forms.Form1
         form.Show()
