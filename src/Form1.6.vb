@@ -672,22 +672,36 @@ Partial Public Class Form1
         If index = ListBox.NoMatches Then
             MessageBox.Show("Player " & searchPlayer.Text & " not found...", "Search...", MessageBoxButtons.OK)
         Else
-            listBoxPlayerList.SelectedIndex = index
+            SelectPlayerRow(index)
         End If
+    End Sub
+
+    ''' <summary>
+    ''' listBoxPlayerList lets several rows be selected (MultiExtended), and there setting
+    ''' SelectedIndex adds a row. The rows selected before are let go after it, so only this
+    ''' player stays selected and shown, as after a click on the row.
+    ''' </summary>
+    Private Sub SelectPlayerRow(ByVal index As Integer)
+        If index < 0 Then Return
+        Dim previous As Integer() = listBoxPlayerList.SelectedIndices.Cast(Of Integer)().ToArray()
+        listBoxPlayerList.SelectedIndex = index
+        For Each row As Integer In previous
+            If row <> index Then listBoxPlayerList.SetSelected(row, False)
+        Next
     End Sub
 
     ''' <summary>
     ''' comboBoxPlayers holds one name per player row, so its index selects the same player.
     ''' </summary>
     Private Sub comboBoxPlayers_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles comboBoxPlayers.SelectedIndexChanged
-        listBoxPlayerList.SelectedIndex = comboBoxPlayers.SelectedIndex
+        SelectPlayerRow(comboBoxPlayers.SelectedIndex)
     End Sub
 
     ''' <summary>
     ''' The alphabetical list holds named players only, so the player row is found by name.
     ''' </summary>
     Private Sub listBoxSortetAlphaPlayer_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles listBoxSortetAlphaPlayer.SelectedIndexChanged
-        listBoxPlayerList.SelectedIndex = listBoxPlayerList.FindStringExact(listBoxSortetAlphaPlayer.Text)
+        SelectPlayerRow(listBoxPlayerList.FindStringExact(listBoxSortetAlphaPlayer.Text))
     End Sub
 
     ''' <summary>

@@ -2,6 +2,23 @@ Imports WindowsApplication18
 
 Public Class OptionFileTests
 
+    Private Shared Function Text(main As Form1, name As String) As String
+        Return Ctl(Of Control)(main, name).Text
+    End Function
+
+    Private Shared Sub Accept(main As Form1)
+        main.ButtonSaveOFNew.PerformClick()
+        Assert.Contains("Done...: Player saved...", Messages)
+    End Sub
+
+    ''' <summary>Types into a box and moves the focus on, as a user tabbing out of it.</summary>
+    Private Shared Sub TypeAndLeave(main As Form1, name As String, value As String)
+        Dim box = Ctl(Of TextBox)(main, name)
+        box.Focus()
+        box.Text = value
+        main.searchPlayer.Focus()
+    End Sub
+
     <Fact>
     Public Sub OpenFillsThePlayerListAndShowsTheFirstPlayer()
         Dim file = MakeEditBin()
@@ -10,16 +27,196 @@ Public Class OptionFileTests
                 OpenOF(main, file)
                 Assert.Equal(7285, main.listBoxPlayerList.Items.Count)
                 Assert.Equal("Player 7284", main.listBoxPlayerList.Items(7284))
-                Assert.Equal("Player 0", Ctl(Of TextBox)(main, "textBoxPlayerName").Text)
-                Assert.Equal("P0", Ctl(Of TextBox)(main, "textBoxPlayerShirtName").Text)
-                Assert.Equal("170", Ctl(Of TextBox)(main, "textBoxHeight").Text)
-                Assert.Equal("40", Ctl(Of TextBox)(main, "textBoxAttack").Text)
-                Assert.Equal("20", Ctl(Of TextBox)(main, "textBoxAge").Text)
+                Assert.Equal("<unnamed_", main.listBoxPlayerList.Items(5))
+                Assert.Equal("Player 0", Text(main, "textBoxPlayerName"))
+                Assert.Equal("P0", Text(main, "textBoxPlayerShirtName"))
+                Assert.Equal("170", Text(main, "textBoxHeight"))
+                Assert.Equal("Right", Text(main, "comboBoxFoot"))
+                Assert.Equal("40", Text(main, "textBoxAttack"))
+                Assert.Equal("20", Text(main, "textBoxAge"))
                 Assert.True(Ctl(Of CheckBox)(main, "checkBoxPosCF").Checked)
-                Assert.Equal("CF", Ctl(Of ComboBox)(main, "comboBoxRegPosition").Text)
+                Assert.False(Ctl(Of CheckBox)(main, "checkBoxPosGK").Checked)
+                Assert.Equal("CF", Text(main, "comboBoxRegPosition"))
                 Assert.True(Ctl(Of GroupBox)(main, "groupBoxAbilities").Enabled)
                 Assert.True(main.SaveOFToolStripMenuItem.Enabled)
             End Sub)
     End Sub
+
+    <Fact>
+    Public Sub CancellingASecondOpenKeepsTheFirstFile()
+        Dim file = MakeEditBin()
+        Run(Sub()
+                Dim main = NewForm1()
+                OpenOF(main, file)
+                ClickRow(main.listBoxPlayerList, 9)
+                OpenOF(main, Nothing)
+                Assert.Equal(7285, main.listBoxPlayerList.Items.Count)
+                Assert.Equal(file, Text(main, "textBoxPfad_PES2010_OF"))
+                Assert.Equal("Player 9", Text(main, "textBoxPlayerName"))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SelectingARowShowsThatPlayer()
+        Dim file = MakeEditBin()
+        Run(Sub()
+                Dim main = NewForm1()
+                OpenOF(main, file)
+                ClickRow(main.listBoxPlayerList, 123)
+                Assert.Equal("Player 123", Text(main, "textBoxPlayerName"))
+                Assert.Equal(CStr(40 + 123 Mod 50), Text(main, "textBoxAttack"))
+                Assert.Equal(CStr(170 + 123 Mod 30), Text(main, "textBoxHeight"))
+                Assert.Equal(CStr(20 + 123 Mod 15), Text(main, "textBoxAge"))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SearchSelectsTheNamedPlayerAndReportsAMissingOne()
+        Dim file = MakeEditBin()
+        Run(Sub()
+                Dim main = NewForm1()
+                OpenOF(main, file)
+                main.searchPlayer.Text = "player 4711"
+                main.Button3.PerformClick()
+                Assert.Equal(4711, main.listBoxPlayerList.SelectedIndex)
+                Assert.Equal("Player 4711", Text(main, "textBoxPlayerName"))
+
+                main.searchPlayer.Text = "Nobody"
+                main.Button3.PerformClick()
+                Assert.Equal(4711, main.listBoxPlayerList.SelectedIndex)
+                Assert.Contains("Search...: Player Nobody not found...", Messages)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub RatingsAreClampedAndColoured()
+        Dim file = MakeEditBin()
+        Run(Sub()
+                Dim main = NewForm1()
+                OpenOF(main, file)
+                Dim attack = Ctl(Of TextBox)(main, "textBoxAttack")
+                attack.Text = "150"
+                Assert.Equal("99", attack.Text)
+                Assert.Equal(Drawing.Color.Red, attack.BackColor)
+                attack.Text = "0"
+                Assert.Equal("1", attack.Text)
+                Assert.Equal(Drawing.Color.White, attack.BackColor)
+                attack.Text = "x"
+                Assert.Equal("", attack.Text)
+                attack.Text = "77"
+                Assert.Equal(Drawing.Color.GreenYellow, attack.BackColor)
+                attack.Text = "85"
+                Assert.Equal(Drawing.Color.Yellow, attack.BackColor)
+                attack.Text = "92"
+                Assert.Equal(Drawing.Color.Orange, attack.BackColor)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AcceptWritesTheEditedPlayerAndAgeIntoTheFile()
+        Dim file = MakeEditBin()
+        Dim before = IO.File.ReadAllBytes(file)
+        Run(Sub()
+                Dim main = NewForm1()
+                OpenOF(main, file)
+                ClickRow(main.listBoxPlayerList, 3)
+                Ctl(Of TextBox)(main, "textBoxPlayerName").Text = "Renamed"
+                TypeAndLeave(main, "textBoxShotAcc", "88")
+                TypeAndLeave(main, "textBoxDefence", "120")
+                Ctl(Of TextBox)(main, "textBoxAge").Text = "31"
+                Accept(main)
+
+                OpenOF(main, file)
+                ClickRow(main.listBoxPlayerList, 3)
+                Assert.Equal("Renamed", Text(main, "textBoxPlayerName"))
+                Assert.Equal("88", Text(main, "textBoxShotAcc"))
+                Assert.Equal("99", Text(main, "textBoxDefence"))
+                Assert.Equal("31", Text(main, "textBoxAge"))
+                ClickRow(main.listBoxPlayerList, 2)
+                Assert.Equal("Player 2", Text(main, "textBoxPlayerName"))
+                Assert.Equal("42", Text(main, "textBoxDefence"))
+            End Sub)
+        Dim after = IO.File.ReadAllBytes(file)
+        Assert.Equal(before.Take(Record(0)), after.Take(Record(0)))
+        Assert.Equal(before.Skip(Record(4)), after.Skip(Record(4)))
+    End Sub
+
+    <Fact>
+    Public Sub SpecialAbilitiesSurviveAcceptInTheirOwnBoxes()
+        Dim file = MakeEditBin()
+        Run(Sub()
+                Dim main = NewForm1()
+                OpenOF(main, file)
+                Ctl(Of CheckBox)(main, "checkBoxMidleShooting").Checked = True
+                Ctl(Of CheckBox)(main, "checkBoxLines").Checked = True
+                Accept(main)
+
+                OpenOF(main, file)
+                Assert.True(Ctl(Of CheckBox)(main, "checkBoxMidleShooting").Checked)
+                Assert.True(Ctl(Of CheckBox)(main, "checkBoxLines").Checked)
+                Assert.False(Ctl(Of CheckBox)(main, "checkBoxPositioning").Checked)
+                Assert.False(Ctl(Of CheckBox)(main, "checkBoxPostPlayer").Checked)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ASecondFileShowsItsOwnAges()
+        Dim first = MakeEditBin(20)
+        Dim second = MakeEditBin(30)
+        Run(Sub()
+                Dim main = NewForm1()
+                OpenOF(main, first)
+                OpenOF(main, second)
+                Assert.Equal(7285, Ctl(Of ListBox)(main, "listBoxPlayerAge").Items.Count)
+                ClickRow(main.listBoxPlayerList, 7)
+                Assert.Equal("37", Text(main, "textBoxAge"))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SkillAndCardBoxesAreKeptPerPlayer()
+        Dim file = MakeEditBin()
+        Run(Sub()
+                Dim main = NewForm1()
+                OpenOF(main, file)
+                Dim boxes = {"checkBoxQuickTurn", "checkBoxScooping", "checkBoxSuperSub", "checkBoxdeepCover", "checkBoxfoxintheBox"}
+                ClickRow(main.listBoxPlayerList, 1)
+                For Each name In boxes
+                    Ctl(Of CheckBox)(main, name).Checked = True
+                Next
+                ClickRow(main.listBoxPlayerList, 0)
+                Assert.All(boxes, Sub(name) Assert.False(Ctl(Of CheckBox)(main, name).Checked))
+                ClickRow(main.listBoxPlayerList, 1)
+                Assert.All(boxes, Sub(name) Assert.True(Ctl(Of CheckBox)(main, name).Checked))
+                Assert.False(Ctl(Of CheckBox)(main, "checkBoxoverlapping").Checked)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SaveOFStoresTheChecksumLittleEndian()
+        Dim file = MakeEditBin()
+        Run(Sub()
+                Dim main = NewForm1()
+                OpenOF(main, file)
+                main.SaveOFToolStripMenuItem.PerformClick()
+            End Sub)
+        Dim data = IO.File.ReadAllBytes(file)
+        Dim stored = BitConverter.ToUInt32(data, 392)
+        Array.Clear(data, 392, 4)
+        Assert.Equal(Crc32(data.Skip(384).ToArray()), stored)
+        Assert.NotEqual(0UI, stored)
+    End Sub
+
+    ''' <summary>The standard CRC-32 (reflected, polynomial EDB88320), bit by bit.</summary>
+    Private Shared Function Crc32(bytes As Byte()) As UInteger
+        Dim crc As UInteger = &HFFFFFFFFUI
+        For Each b In bytes
+            crc = crc Xor b
+            For i = 1 To 8
+                crc = If((crc And 1UI) <> 0, (crc >> 1) Xor &HEDB88320UI, crc >> 1)
+            Next
+        Next
+        Return Not crc
+    End Function
 
 End Class

@@ -99,14 +99,15 @@ Friend Module UI
     End Sub
 
     ''' <summary>An EDIT.bin in a new temp folder: player k is named "Player k" with rating
-    ''' 40 + k Mod 50 and age 20 + k Mod 15; English team slot t is named "Team t".</summary>
-    Friend Function MakeEditBin() As String
+    ''' 40 + k Mod 50 and age ageBase + k Mod 15, except player 5, who has no name; English team
+    ''' slot t is named "Team t".</summary>
+    Friend Function MakeEditBin(Optional ageBase As Integer = 20) As String
         Dim data(EditBinSize - 1) As Byte
         For k = 0 To 7284
             Dim rating = 40 + k Mod 50
             Poke(data, Record(k), 228, Sub()
                                            Dim n As New PlayerName
-                                           n.Name = "Player " & k
+                                           If k <> 5 Then n.Name = "Player " & k
                                            n.Shirts = "P" & k
                                        End Sub)
             Poke(data, Record(k) + 6, 228, Sub()
@@ -124,7 +125,7 @@ Friend Module UI
                                                pos.Registered = "CF"
                                                pos.CF = True
                                            End Sub)
-            data(Record(k) + 172) = CByte(20 + k Mod 15 + 17)
+            data(Record(k) + 172) = CByte(ageBase + k Mod 15 + 17)
         Next
         For t = 0 To 340
             Poke(data, 2774812 + t * 2 * 570, 570, Sub()
@@ -149,6 +150,15 @@ Friend Module UI
     Friend Function Ctl(Of T)(form As Object, name As String) As T
         Return CType(Member(form, name), T)
     End Function
+
+    ''' <summary>Leaves only row k selected, as a click on it does (the player list is MultiExtended).</summary>
+    Friend Sub ClickRow(list As ListBox, k As Integer)
+        Dim previous = list.SelectedIndices.Cast(Of Integer)().ToArray()
+        list.SetSelected(k, True)
+        For Each row In previous.Where(Function(r) r <> k)
+            list.SetSelected(row, False)
+        Next
+    End Sub
 
     Friend Function NewForm1() As WindowsApplication18.Form1
         Dim form = WindowsApplication18.My.MyProject.Forms.Form1
