@@ -265,6 +265,11 @@ Partial Public Class Form1
 
             '-------------------------------------- Enable Language Check Box
 
+            ' A box still ticked from the last file would not fire again, and its team list was
+            ' cleared above, so the boxes are cleared first.
+            For Each box As CheckBox In {checkBoxSelectEnglish, checkBoxSelectFrance, checkBoxSelectGerman, checkBoxSelectItaly, checkBoxSelectSpain, checkBoxSelectPortugal}
+                box.Checked = False
+            Next
             If CheckBoxEng.Checked = True Then
                 checkBoxSelectEnglish.Checked = True
             End If

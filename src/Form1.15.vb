@@ -377,7 +377,7 @@ Partial Public Class Form1
     ''' Same chant patch as ButtonSaveChants1973_Click, applied to unnamed_11.bin at the same offset
     ''' 398384.
     ''' </summary>
-    Private Sub ButtonRelinkSound1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ButtonRelinkSound1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonRelinkSound.Click
         Dim Chants11 As New OpenFileDialog
         Dim binary1 As BinaryWriter
 

@@ -8,7 +8,7 @@ Partial Public Class Form1
     ''' Copies the picked unnamed_1964.bin into Temp, unpacks it there with zlibtool, and walks the
     ''' entries in the unpacked data. The picked file itself is never written here.
     ''' </summary>
-    Private Sub ButtonLoadBoots1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ButtonLoadBoots1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonLoadBalls.Click
         Dim _OpenFileBott1 As New OpenFileDialog()
         _OpenFileBott1.Filter = "Bin-File (unnamed_1.bin)|unnamed_1964.bin"
 
@@ -80,7 +80,7 @@ Partial Public Class Form1
     ''' Round trip for unnamed_1.bin: copy into Temp, unpack, pack again with zlibtool, then replace
     ''' the picked file with the packed result.
     ''' </summary>
-    Private Sub ButtonSaveBalls1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ButtonSaveBalls1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonSaveBalls.Click
 
 
         Dim _OpenFileBoots1 As New OpenFileDialog()
@@ -229,19 +229,22 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub textBoxBalls1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
-
+    Private Sub textBoxBalls1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles textBoxBalls.TextChanged
+        ' The ball save reads BallName from the entry at the ball list's index.
+        If listBoxBalls.SelectedIndex < 0 Then Return
+        Dim OFpList As ListOfPlayers = _ListOfPlayers.Item(listBoxBalls.SelectedIndex)
+        OFpList.BallName = textBoxBalls.Text
     End Sub
 
-    Private Sub listBoxBalls1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
-
+    Private Sub listBoxBalls1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles listBoxBalls.SelectedIndexChanged
+        textBoxBalls.Text = listBoxBalls.Text.ToString
     End Sub
 
     ''' <summary>
     ''' Loads unnamed_1971.bin the same way as the unnamed_1964.bin loader, but with 38-byte
     ''' entries. It shares playerArray and Balls with that loader.
     ''' </summary>
-    Private Sub ButtonLoadBootsNeu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ButtonLoadBootsNeu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonLoadBoots.Click
         Dim _OpenFileBott1 As New OpenFileDialog()
         _OpenFileBott1.Filter = "Bin-File (unnamed_1971.bin)|unnamed_1971.bin"
 
@@ -444,12 +447,15 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub listBoxBoot1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
-
+    Private Sub listBoxBoot1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles listBoxBoot.SelectedIndexChanged
+        textBoxBoots.Text = listBoxBoot.Text.ToString
     End Sub
 
-    Private Sub textBoxBoots1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
-
+    Private Sub textBoxBoots1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles textBoxBoots.TextChanged
+        ' The boot save reads BootName from the entry at the boot list's index.
+        If listBoxBoot.SelectedIndex < 0 Then Return
+        Dim OFpList As ListOfPlayers = _ListOfPlayers.Item(listBoxBoot.SelectedIndex)
+        OFpList.BootName = textBoxBoots.Text
     End Sub
 
 

@@ -13,7 +13,7 @@ Partial Public Class Form1
     ''' result in for the original, then write the stadium byte. Nothing happens if the dialog is
     ''' cancelled.
     ''' </summary>
-    Private Sub ButtonSaveTeamDB_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonSaveTeamDB.Click
+    Private Sub ButtonSaveTeamDB_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonSaveTeamDB.Click, Button5.Click
         '''''''''''
         'OPEN FILE
         '''''''''''

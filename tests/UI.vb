@@ -11,7 +11,7 @@ Imports PESLib.Player
 Friend Module UI
 
     ''' <summary>Answers for the next dialogs, in order: a path for a file dialog (Nothing
-    ''' cancels it), or an Action(Of Form) for any other modal form.</summary>
+    ''' cancels it), or what is done in the next modal form of a given type (see Answer).</summary>
     Friend Answers As New Queue(Of Object)
     ''' <summary>Captions and texts of the message boxes shown, "caption: text".</summary>
     Friend Messages As New List(Of String)
@@ -42,7 +42,7 @@ Friend Module UI
     End Sub
 
     Private Sub AnswerDialog(sender As Object, e As EventArgs)
-        For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+        For Each f As Form In Application.OpenForms.Cast(Of Form)().Reverse().ToList()
             If Not f.Modal OrElse Not f.Visible Then Continue For
             Select Case f.GetType().Name
                 Case "MessageBoxForm"
@@ -56,11 +56,19 @@ Friend Module UI
                     If path IsNot Nothing Then all.Last(Function(c) c.GetType() Is GetType(ComboBox)).Text = path
                     CType(all.First(Function(c) TypeOf c Is Button AndAlso c.Text = If(path Is Nothing, "Cancel", "Open")), Button).PerformClick()
                 Case Else
-                    If Answers.Count = 0 OrElse Not TypeOf Answers.Peek() Is Action(Of Form) Then Continue For
-                    CType(Answers.Dequeue(), Action(Of Form))(f)
+                    Dim answer = If(Answers.Count = 0, Nothing, TryCast(Answers.Peek(), Tuple(Of Type, Action(Of Form))))
+                    If answer Is Nothing OrElse answer.Item1 IsNot f.GetType() Then Continue For
+                    Answers.Dequeue()
+                    ' Posted, so a dialog the action opens still gets its answer from the next tick.
+                    f.BeginInvoke(answer.Item2, f)
             End Select
             Return
         Next
+    End Sub
+
+    ''' <summary>Queues what the user does in the next modal form of type T.</summary>
+    Friend Sub Answer(Of T As Form)(action As Action(Of T))
+        Answers.Enqueue(Tuple.Create(GetType(T), New Action(Of Form)(Sub(f) action(CType(f, T)))))
     End Sub
 
     Friend Function AllControls(parent As Control) As List(Of Control)
