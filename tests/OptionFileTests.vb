@@ -124,6 +124,10 @@ Public Class OptionFileTests
                 TypeAndLeave(main, "textBoxShotAcc", "88")
                 TypeAndLeave(main, "textBoxDefence", "120")
                 Ctl(Of TextBox)(main, "textBoxAge").Text = "31"
+                Ctl(Of TextBox)(main, "textBoxHeight").Text = "190"
+                Ctl(Of ComboBox)(main, "comboBoxFoot").SelectedItem = "Left"
+                Ctl(Of CheckBox)(main, "checkBoxPosGK").Checked = True
+                Ctl(Of ComboBox)(main, "comboBoxDribbleStyle").SelectedItem = "3"
                 Accept(main)
 
                 OpenOF(main, file)
@@ -132,6 +136,10 @@ Public Class OptionFileTests
                 Assert.Equal("88", Text(main, "textBoxShotAcc"))
                 Assert.Equal("99", Text(main, "textBoxDefence"))
                 Assert.Equal("31", Text(main, "textBoxAge"))
+                Assert.Equal("190", Text(main, "textBoxHeight"))
+                Assert.Equal("Left", Text(main, "comboBoxFoot"))
+                Assert.True(Ctl(Of CheckBox)(main, "checkBoxPosGK").Checked)
+                Assert.Equal("3", Text(main, "comboBoxDribbleStyle"))
                 ClickRow(main.listBoxPlayerList, 2)
                 Assert.Equal("Player 2", Text(main, "textBoxPlayerName"))
                 Assert.Equal("42", Text(main, "textBoxDefence"))

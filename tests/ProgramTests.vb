@@ -2,12 +2,6 @@ Imports WindowsApplication18
 
 Public Class ProgramTests
 
-    ''' <summary>Runs a private handler of a form, as its event would.</summary>
-    Private Shared Sub Raise(target As Object, handler As String)
-        target.GetType().GetMethod(handler, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
-            Invoke(target, {target, EventArgs.Empty})
-    End Sub
-
     ''' <summary>What the opener stand-in was asked to open, waiting for it to start.</summary>
     Private Shared Function Opened(log As String, lines As Integer) As String()
         Dim deadline = DateTime.Now.AddSeconds(30)
@@ -113,6 +107,65 @@ Public Class ProgramTests
         Assert.Equal(16 + (31 << 10) + (1 << 15), BitConverter.ToUInt16(data, 1861514))
         Assert.Equal((31 << 5) + (1 << 15), BitConverter.ToUInt16(data, 1861322))
     End Sub
+
+    <Fact>
+    Public Sub KitRelinkUnpacksPatchesAndRepacksThroughZlibtool()
+        Dim file = MakeEditBin()
+        Dim edit = IO.File.ReadAllBytes(file)
+        For i = 0 To 127264
+            edit(1861216 + i) = CByte(i Mod 7 + 1)
+        Next
+        IO.File.WriteAllBytes(file, edit)
+        Dim original(199999) As Byte
+        For i = 0 To original.Length - 1
+            original(i) = CByte(i Mod 251)
+        Next
+        Dim kits = Path.Combine(Path.GetDirectoryName(file), "unnamed_13.bin")
+        IO.File.WriteAllBytes(kits, Zlib(original))
+        ' The program runs zlibtool.exe by its bare name, found in the current folder.
+        Dim folder = Environment.CurrentDirectory
+        Environment.CurrentDirectory = Path.Combine(Application.StartupPath, "Temp")
+        Try
+            Run(Sub()
+                    Dim main = NewForm1()
+                    OpenOF(main, file)
+                    Answers.Enqueue(kits)
+                    Raise(main, "Button4_Click_3")
+                    Assert.Contains("Done...: Kit´s relinked !!", Messages)
+                End Sub)
+        Finally
+            Environment.CurrentDirectory = folder
+        End Try
+        Dim expected = original.ToArray()
+        Array.Copy(edit, 1861216, expected, 32, 127265)
+        Assert.Equal(expected, Unzlib(IO.File.ReadAllBytes(kits)))
+        Assert.False(IO.File.Exists(Path.Combine(Application.StartupPath, "Temp", "unnamed_13.bin")))
+    End Sub
+
+    ''' <summary>zlib data: 2-byte header, deflate, big-endian Adler-32.</summary>
+    Private Shared Function Zlib(data As Byte()) As Byte()
+        Dim packed As New MemoryStream()
+        packed.Write({&H78, &H9C}, 0, 2)
+        Using deflate As New Compression.DeflateStream(packed, Compression.CompressionMode.Compress, True)
+            deflate.Write(data, 0, data.Length)
+        End Using
+        Dim a As UInteger = 1, b As UInteger = 0
+        For Each x In data
+            a = (a + x) Mod 65521UI
+            b = (b + a) Mod 65521UI
+        Next
+        packed.Write({CByte(b >> 8), CByte(b And 255), CByte(a >> 8), CByte(a And 255)}, 0, 4)
+        Return packed.ToArray()
+    End Function
+
+    Private Shared Function Unzlib(data As Byte()) As Byte()
+        Assert.Equal(&H78, CInt(data(0)))
+        Dim plain As New MemoryStream()
+        Using inflate As New Compression.DeflateStream(New MemoryStream(data, 2, data.Length - 6), Compression.CompressionMode.Decompress)
+            inflate.CopyTo(plain)
+        End Using
+        Return plain.ToArray()
+    End Function
 
     <Fact>
     Public Sub StadiumExportWritesOneLinePerItem()

@@ -47,4 +47,13 @@ Public Class StartTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub CloseEndsTheProgram()
+        Run(Sub()
+                Dim main = StartProgram("English")
+                main.CloseToolStripMenuItem.PerformClick()
+                Assert.Empty(Application.OpenForms)
+            End Sub)
+    End Sub
+
 End Class

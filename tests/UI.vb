@@ -154,6 +154,12 @@ Friend Module UI
         form.OpenOFToolStripMenuItem.PerformClick()
     End Sub
 
+    ''' <summary>Runs a private handler of a form, as its event would (for controls on removed tabs).</summary>
+    Friend Sub Raise(target As Object, handler As String)
+        target.GetType().GetMethod(handler, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+            Invoke(target, {target, EventArgs.Empty})
+    End Sub
+
     ''' <summary>A control of a form by its field name (most of Form1's are Private).</summary>
     Friend Function Ctl(Of T)(form As Object, name As String) As T
         Return CType(Member(form, name), T)
