@@ -14,12 +14,13 @@ Partial Public Class Form1
 
 	''' <summary>
 	''' Runs the whole save in one pass. It copies the chosen file into Temp, decompresses it,
-	''' patches the selected team's records once for each league switch, recompresses, puts the
-	''' result back at the chosen path, then writes the home stadium byte. Nothing happens unless
-	''' the dialog returns OK.
+	''' patches the selected team's records once for each league switch, writes the home stadium
+	''' byte, recompresses, then puts the result back at the chosen path. Nothing happens unless a
+	''' team is selected and the dialog returns OK.
 	''' </summary>
 	Private Sub Button10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonSave1973.Click
 
+		If listBoxTeamList.SelectedIndex < 0 Then Exit Sub
 		'home-, awaystadium und co
 		Dim oPfad As New OpenFileDialog 'definiert die Variable, sonst immer populäre Fehlermeldungen
 		' The filter only matches a file named exactly unnamed_1973.bin. All Temp names below are
@@ -1153,6 +1154,27 @@ Partial Public Class Form1
 				Next i
 				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", filePath)
 			End If
+			'////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////
+			'////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////
+			'////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////
+			' The stadium byte goes into the unpacked copy, before it is packed again.
+			Dim bwoDataBase As New System.IO.BinaryWriter(IO.File.Open(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", IO.FileMode.Open))
+			Try
+				For i As Integer = listBoxTeamList.SelectedIndex To listBoxTeamList.SelectedIndex
+					' The record for team i starts at 1214 + i * 1140, and the byte is written at
+					' offset 0 of it. Example: index 2 gives 1214 + 2280 = 3494.
+					bwoDataBase.BaseStream.Position = 1214 + i * 1140 + 0 '1214 = ersten bytes mit HomeStadiumDATEN
+					' Assigning Text to a Byte relies on VB's implicit string conversion. Text that is
+					' not numeric throws InvalidCastException, and numbers outside 0 to 255 throw
+					' OverflowException. Fractions are rounded to even, so "2.5" becomes 2. Any of
+					' these happens before the original is replaced.
+					Dim teamplayerstadiumB0 As Byte = TextBoxHomeStadium.Text : bwoDataBase.Write(teamplayerstadiumB0)
+
+				Next i
+			Finally
+				' Closing flushes the stadium byte to disk and releases the file.
+				bwoDataBase.Close()
+			End Try
 			'------
 			Dim oztoolunnamed_1173zlib As New System.Diagnostics.Process
 			oztoolunnamed_1173zlib.StartInfo.WorkingDirectory = Application.StartupPath + ".\Temp\"
@@ -1180,24 +1202,6 @@ Partial Public Class Form1
 			' After this the chosen path holds the recompressed data, and nothing remains in Temp
 			' for the next run to clean up.
 			My.Computer.FileSystem.MoveFile(Application.StartupPath + "./Temp/unnamed_1973.bin", textBoxPfadunnamed_1973.Text.ToString)
-
-			'////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////
-			'////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////
-			'////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////
-			Dim bwoDataBase As New System.IO.BinaryWriter(IO.File.Open(textBoxPfadunnamed_1973.Text, IO.FileMode.Open))
-			For i As Integer = listBoxTeamList.SelectedIndex To listBoxTeamList.SelectedIndex
-				' The record for team i starts at 1214 + i * 1140, and the byte is written at
-				' offset 0 of it. Example: index 2 gives 1214 + 2280 = 3494.
-				bwoDataBase.BaseStream.Position = 1214 + i * 1140 + 0 '1214 = ersten bytes mit HomeStadiumDATEN
-				' Assigning Text to a Byte relies on VB's implicit string conversion. Text that is
-				' not numeric throws InvalidCastException, and numbers outside 0 to 255 throw
-				' OverflowException. Fractions are rounded to even, so "2.5" becomes 2. Any of
-				' these happens after the original has already been replaced.
-				Dim teamplayerstadiumB0 As Byte = TextBoxHomeStadium.Text : bwoDataBase.Write(teamplayerstadiumB0)
-
-			Next i
-			' Closing flushes the stadium byte to disk and releases the file.
-			bwoDataBase.Close()
 
 			' This message is only reached when every step above completed without an exception.
 			MessageBox.Show("Team´s relinked !!", "Done...", MessageBoxButtons.OK)

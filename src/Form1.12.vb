@@ -59,6 +59,7 @@ Partial Public Class Form1
             _ListOfPlayers.RemoveRange(0, _ListOfPlayers.Count) '--------------- Clear List Player
             comboBoxPlayers.Items.Clear()                       '--------------- Clear Spieler Auswahl Combobox
             listBoxPlayerList.Items.Clear()                     '--------------- Clear Spieler Auswahl
+            listBoxSortetAlphaPlayer.Items.Clear()
             listBoxFaces.Items.Clear()
             listBoxHair.Items.Clear()
             listBoxTeamList.Items.Clear()
@@ -598,17 +599,20 @@ Partial Public Class Form1
         ' load reads.
         FileBinWriter = New BinaryWriter(System.IO.File.Open(Me.textBoxPfad_PES2010_OF.Text, IO.FileMode.Open))
         Dim k As Integer
-        ' Start and end are both SelectedIndex, so this runs exactly once.
-        For k = Me.listBoxPlayerList.SelectedIndex To Me.listBoxPlayerList.SelectedIndex
-            FileBinWriter.BaseStream.Position = 862 + k * 228
-            ' Non-numeric text, or a value outside 0 to 255, throws here after the earlier passes
-            ' were already saved.
-            Dim n As Byte = CByte(Me.textBoxAge.Text)
-            ' n + 17 is an Integer, and CByte throws for ages above 238. Age 25 is stored as 42,
-            ' matching the - 17 on load.
-            FileBinWriter.Write(CByte(n + 17))
-        Next
-        FileBinWriter.Close()
+        Try
+            ' Start and end are both SelectedIndex, so this runs exactly once.
+            For k = Me.listBoxPlayerList.SelectedIndex To Me.listBoxPlayerList.SelectedIndex
+                FileBinWriter.BaseStream.Position = 862 + k * 228
+                ' Non-numeric text, or a value outside 0 to 255, throws here after the earlier passes
+                ' were already saved.
+                Dim n As Byte = CByte(Me.textBoxAge.Text)
+                ' n + 17 is an Integer, and CByte throws for ages above 238. Age 25 is stored as 42,
+                ' matching the - 17 on load.
+                FileBinWriter.Write(CByte(n + 17))
+            Next
+        Finally
+            FileBinWriter.Close()
+        End Try
 
         MessageBox.Show("Player saved...", "Done...", MessageBoxButtons.OK)
 
@@ -740,12 +744,13 @@ Partial Public Class Form1
         ' Needs a league to be selected; with none, Item(-1) throws.
         OFpList = _ListOfPlayers.Item(listboxLeague1.SelectedIndex)
         OFpList.LeagueName = textBoxLeagues.Text
-        _ListOfPlayers.Add(OFpList)
+        _ListOfPlayers(listboxLeague1.SelectedIndex) = OFpList
     End Sub
 
     Private Sub listboxLeague1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles listboxLeague1.SelectedIndexChanged
         ' The two league lists mirror each other's selection, so either one can drive the edit.
-        listBoxLeagues.SelectedIndex = listboxLeague1.SelectedIndex
+        ' listBoxLeagues stays empty after Open OF..., and a row it does not have cannot be selected.
+        If listboxLeague1.SelectedIndex < listBoxLeagues.Items.Count Then listBoxLeagues.SelectedIndex = listboxLeague1.SelectedIndex
         ' Setting the text can fire textBoxLeagues_TextChanged, which copies the shown name into
         ' the entry the save reads. SelectedItem is Nothing when nothing is selected.
         textBoxLeagues.Text = listboxLeague1.SelectedItem.ToString
@@ -802,19 +807,21 @@ Partial Public Class Form1
 
             FileBinWriterUnnamed13 = New BinaryWriter(File.Open(Application.StartupPath & "\Temp\unnamed_13.bin.unzlib", FileMode.Open))
 
-            ' An upper bound of 121056 + 6208 = 127264 makes a 127,265-byte buffer.
-            Dim FileContentunnamed_13((121056 + 6208) * 1) As Byte
-            ' The block comes from the loaded file starting at 1861216. Without an opened file
-            ' kompletniOF is Nothing and this throws.
-            System.Buffer.BlockCopy(kompletniOF, 1861216, FileContentunnamed_13, 0, FileContentunnamed_13.Length)
+            Try
+                ' An upper bound of 121056 + 6208 = 127264 makes a 127,265-byte buffer.
+                Dim FileContentunnamed_13((121056 + 6208) * 1) As Byte
+                ' The block comes from the loaded file starting at 1861216. Without an opened file
+                ' kompletniOF is Nothing and this throws.
+                System.Buffer.BlockCopy(kompletniOF, 1861216, FileContentunnamed_13, 0, FileContentunnamed_13.Length)
 
-            ' The first 32 bytes of the decompressed data are kept, and the block overwrites the
-            ' bytes after them. Anything past 32 + 127,265 is left unchanged.
-            FileBinWriterUnnamed13.BaseStream.Position = 32
-            FileBinWriterUnnamed13.Write(FileContentunnamed_13)
-
-            'Schließen
-            FileBinWriterUnnamed13.Close()
+                ' The first 32 bytes of the decompressed data are kept, and the block overwrites the
+                ' bytes after them. Anything past 32 + 127,265 is left unchanged.
+                FileBinWriterUnnamed13.BaseStream.Position = 32
+                FileBinWriterUnnamed13.Write(FileContentunnamed_13)
+            Finally
+                'Schließen
+                FileBinWriterUnnamed13.Close()
+            End Try
 
             Dim prozessEnd As New Process 'Erstelle neuen Prozess
             prozessEnd.StartInfo.WorkingDirectory = Application.StartupPath & ".\Temp\"

@@ -6,6 +6,7 @@ Partial Public Class Form1
 
     Private Sub ButtonSaveBoots_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonSaveBoots.Click
         If textBoxPfadunnamed_9.Text = Nothing Then Exit Sub
+        If listBoxBoot.SelectedIndex < 0 Then Exit Sub
         Dim originalData As Byte() = File.ReadAllBytes(Application.StartupPath & "/Temp/unnamed_9.bin.unzlib")
 
         Dim index As Integer
@@ -172,7 +173,8 @@ Partial Public Class Form1
             zcomp.WaitForExit()
             zcomp.Close()
 
-            Dim br As New BinaryWriter(File.Open(Application.StartupPath & "\Temp\" & "tempd.bin", FileMode.Open))
+            ' The colours go into the unpacked copy, which is packed again below.
+            Dim br As New BinaryWriter(File.Open(Application.StartupPath & "\Temp\" & "unnamed_1975.bin.unzlib", FileMode.Open))
 
             My.Forms.color.TextBox12.Text = My.Forms.color.NumericUpDown7.Text
             ' Dividing by 8.2258… (255 / 31) scales a 0–255 channel to 0–31, so it fits in 5

@@ -201,6 +201,41 @@ Public Class OptionFileTests
     End Sub
 
     <Fact>
+    Public Sub SaveIntoTheOnlineCopyWritesEveryPlayerUpToTheSelectedOneAndAOneByteAge()
+        Dim file = MakeEditBin()
+        Dim copy = Path.Combine(Application.StartupPath, "Temp", "tempd.bin")
+        IO.File.WriteAllBytes(copy, Enumerable.Repeat(CByte(&HAA), 4000).ToArray())
+        Try
+            Run(Sub()
+                    Dim main = NewForm1()
+                    OpenOF(main, file)
+                    ClickRow(main.listBoxPlayerList, 3)
+                    Ctl(Of TextBox)(main, "textBoxPlayerName").Text = "Renamed"
+                    Ctl(Of TextBox)(main, "textBoxAge").Text = "31"
+                    Raise(main, "SaveToolStripMenuItem1_Click")
+                End Sub)
+            Dim data = IO.File.ReadAllBytes(copy)
+            Dim names = Enumerable.Range(0, 4).Select(Function(k) System.Text.Encoding.UTF8.GetString(data, 298 + k * 220, 8))
+            Assert.Equal({"Player 0", "Player 1", "Player 2", "Renamed" & ChrW(0)}, names.ToArray())
+            ' age 31 is stored as 16 in one byte; the bytes after it keep their value
+            Assert.Equal({CByte(16), CByte(&HAA), CByte(&HAA), CByte(&HAA)}, data.Skip(470 + 3 * 220).Take(4).ToArray())
+        Finally
+            IO.File.Delete(copy)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub PickingALeagueShowsItsName()
+        Dim file = MakeEditBin()
+        Run(Sub()
+                Dim main = NewForm1()
+                OpenOF(main, file)
+                Ctl(Of ListBox)(main, "listboxLeague1").SelectedIndex = 2
+                Assert.Equal("Französicher Pokal", Text(main, "textBoxLeagues"))
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub SaveOFStoresTheChecksumLittleEndian()
         Dim file = MakeEditBin()
         Run(Sub()

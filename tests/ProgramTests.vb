@@ -142,6 +142,85 @@ Public Class ProgramTests
         Assert.False(IO.File.Exists(Path.Combine(Application.StartupPath, "Temp", "unnamed_13.bin")))
     End Sub
 
+    ''' <summary>Runs a save in the program's Temp folder, where zlibtool.exe is found by its bare name.</summary>
+    Private Shared Sub InTemp(test As Action)
+        Dim folder = Environment.CurrentDirectory
+        Environment.CurrentDirectory = Path.Combine(Application.StartupPath, "Temp")
+        Try
+            Run(test)
+        Finally
+            Environment.CurrentDirectory = folder
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub TeamSaveWritesTheNameAndHomeStadiumIntoThePackedFile()
+        Dim file = MakeEditBin()
+        Dim teams = Path.Combine(Path.GetDirectoryName(file), "unnamed_1973.bin")
+        IO.File.WriteAllBytes(teams, Zlib(New Byte(409999) {}))
+        InTemp(Sub()
+                   Dim main = NewForm1()
+                   main.CheckBoxEng.Checked = True
+                   OpenOF(main, file)
+                   main.listBoxTeamList.SelectedIndex = 2
+                   Ctl(Of TextBox)(main, "TextBoxHomeStadium").Text = "7"
+                   Answers.Enqueue(teams)
+                   Raise(main, "Button10_Click")
+                   Assert.Contains("Done...: Team´s relinked !!", Messages)
+               End Sub)
+        Dim data = Unzlib(IO.File.ReadAllBytes(teams))
+        Assert.Equal(7, CInt(data(1214 + 2 * 1140)))
+        ' the name of the entry at the team's index (see textBoxTeamsRename_TextChanged)
+        Assert.Equal("Player 2", Text.Encoding.UTF8.GetString(data, 401132 + 2 * 148, 8))
+    End Sub
+
+    <Fact>
+    Public Sub CardColoursGoIntoThePackedFile()
+        Dim file = MakeEditBin()
+        Dim cards = Path.Combine(Path.GetDirectoryName(file), "unnamed_1975.bin")
+        IO.File.WriteAllBytes(cards, Zlib(New Byte(1899999) {}))
+        InTemp(Sub()
+                   Dim main = NewForm1()
+                   main.CheckBoxEng.Checked = True
+                   OpenOF(main, file)
+                   main.listBoxTeamList.SelectedIndex = 1
+                   Dim colours = WindowsApplication18.My.MyProject.Forms.color
+                   colours.NumericUpDown5.Value = 255
+                   colours.NumericUpDown9.Value = 255
+                   Answers.Enqueue(cards)
+                   Raise(main, "Button9_Click")
+                   Assert.Contains("Done...: Radar Color´s relinked !!", Messages)
+               End Sub)
+        Dim data = Unzlib(IO.File.ReadAllBytes(cards))
+        Assert.Equal((31 << 10) + (1 << 15), BitConverter.ToUInt16(data, &H1C678A + &H184))
+        Assert.Equal((31 << 5) + (1 << 15), BitConverter.ToUInt16(data, &H1C66CA + &H184))
+    End Sub
+
+    <Fact>
+    Public Sub BootSaveWritesTheSelectedEntrysNameAndNothingWithoutOne()
+        Dim file = MakeEditBin()
+        Dim boots = Path.Combine(Path.GetDirectoryName(file), "unnamed_9.bin")
+        IO.File.WriteAllBytes(boots, Zlib(New Byte(999) {}))
+        ' what unpacking the picked file leaves in Temp
+        Dim temp = Path.Combine(Application.StartupPath, "Temp", "unnamed_9.bin")
+        IO.File.Copy(boots, temp, True)
+        IO.File.WriteAllBytes(temp & ".unzlib", New Byte(999) {})
+        InTemp(Sub()
+                   Dim main = NewForm1()
+                   OpenOF(main, file)
+                   Ctl(Of TextBox)(main, "textBoxPfadunnamed_9").Text = boots
+                   Dim list = Ctl(Of ListBox)(main, "listBoxBoot")
+                   list.Items.AddRange({"Boot 0", "Boot 1"})
+                   Raise(main, "ButtonSaveBoots_Click")
+                   Assert.Empty(Messages)
+                   list.SelectedIndex = 1
+                   Ctl(Of TextBox)(main, "textBoxBoots").Text = "Speed"
+                   Raise(main, "ButtonSaveBoots_Click")
+                   Assert.Contains("Done...: Boot´s Saved... !!", Messages)
+               End Sub)
+        Assert.Equal("Speed", Text.Encoding.UTF8.GetString(Unzlib(IO.File.ReadAllBytes(boots)), &H1C + &H4C, 5))
+    End Sub
+
     ''' <summary>zlib data: 2-byte header, deflate, big-endian Adler-32.</summary>
     Private Shared Function Zlib(data As Byte()) As Byte()
         Dim packed As New MemoryStream()
