@@ -18,7 +18,7 @@ Partial Public Class Form1
         Or listBoxTeams2.SelectedIndex = 167 Or listBoxTeams2.SelectedIndex = 172 Or listBoxTeams2.SelectedIndex = 176 Or listBoxTeams2.SelectedIndex = 177 Or listBoxTeams2.SelectedIndex = 179 _
         Or listBoxTeams2.SelectedIndex = 180 Or listBoxTeams2.SelectedIndex = 191 Or listBoxTeams2.SelectedIndex = 197 Or listBoxTeams2.SelectedIndex = 198 Or listBoxTeams2.SelectedIndex = 208 _
         Or listBoxTeams2.SelectedIndex = 215 Or listBoxTeams2.SelectedIndex = 227 Or listBoxTeams2.SelectedIndex = 234 Or listBoxTeams2.SelectedIndex = 236 Or listBoxTeams2.SelectedIndex = 284 _
-        Or listBoxTeams2.SelectedIndex = 286 Or listBoxTeams2.SelectedIndex = 290 Or listBoxTeams2.SelectedIndex = 291 Or listBoxTeams2.SelectedIndex = 284 Or listBoxTeams2.SelectedIndex = 296 _
+        Or listBoxTeams2.SelectedIndex = 286 Or listBoxTeams2.SelectedIndex = 290 Or listBoxTeams2.SelectedIndex = 291 Or listBoxTeams2.SelectedIndex = 294 Or listBoxTeams2.SelectedIndex = 296 _
         Or listBoxTeams2.SelectedIndex = 297 _
         Then
 
@@ -163,41 +163,45 @@ Partial Public Class Form1
         If CheckBoxBannerRelink18.Checked = True Then
 
             Dim Schreibfunktion As New IO.BinaryWriter(IO.File.Open(Application.StartupPath & "/temp/unnamed_11.bin.unzlib", IO.FileMode.Open))
-            ' Both bounds are the selected index, so the body runs exactly once.
-            For ib = listBoxTeams2.SelectedIndex To listBoxTeams2.SelectedIndex
-                ' Each team has a 12-byte record starting at 394288. For example, team index 5
-                ' gives 394288 + 5 * 12 = 394348.
-                Schreibfunktion.BaseStream.Position = (394288 + ib * 12)
+            Try
+                ' Both bounds are the selected index, so the body runs exactly once.
+                For ib = listBoxTeams2.SelectedIndex To listBoxTeams2.SelectedIndex
+                    ' Each team has a 12-byte record starting at 394288. For example, team index 5
+                    ' gives 394288 + 5 * 12 = 394348.
+                    Schreibfunktion.BaseStream.Position = (394288 + ib * 12)
 
-                ' The combo text is converted to Byte. Text that is not a whole number from 0 to
-                ' 255 throws here, before anything is written.
-                aa = ComboBoxBannerRelink.Text.ToString
-                ' Byte minus the Integer literal 18 is an Integer, so four little-endian bytes are
-                ' written at the record start. For example, banner 25 is written as 07 00 00 00.
-                Schreibfunktion.Write(aa - 18)
+                    ' The combo text is converted to Byte. Text that is not a whole number from 0 to
+                    ' 255 throws here, before anything is written.
+                    aa = ComboBoxBannerRelink.Text.ToString
+                    ' Byte minus the Integer literal 18 is an Integer, so four little-endian bytes are
+                    ' written at the record start. For example, banner 25 is written as 07 00 00 00.
+                    Schreibfunktion.Write(aa - 18)
 
-            Next
-
-            ' The writer must be closed before zlibtool runs, so that the tool can read the
-            ' patched file.
-            Schreibfunktion.Close()
+                Next
+            Finally
+                ' The writer must be closed before zlibtool runs, so that the tool can read the
+                ' patched file.
+                Schreibfunktion.Close()
+            End Try
         End If
 
         ' If both boxes are checked, this second write goes to the same position and replaces the
         ' first one.
         If CheckBoxBannerRelink4.Checked = True Then
             Dim Schreibfunktion As New IO.BinaryWriter(IO.File.Open(Application.StartupPath & "/temp/unnamed_11.bin.unzlib", IO.FileMode.Open))
-            For ib = listBoxTeams2.SelectedIndex To listBoxTeams2.SelectedIndex
-                Schreibfunktion.BaseStream.Position = (394288 + ib * 12)
+            Try
+                For ib = listBoxTeams2.SelectedIndex To listBoxTeams2.SelectedIndex
+                    Schreibfunktion.BaseStream.Position = (394288 + ib * 12)
 
-                bb = ComboBoxBannerRelink.Text.ToString
-                ' The offset is 4 here instead of 18. For example, banner 25 is written as 15 00
-                ' 00 00.
-                Schreibfunktion.Write(bb - 4)
+                    bb = ComboBoxBannerRelink.Text.ToString
+                    ' The offset is 4 here instead of 18. For example, banner 25 is written as 15 00
+                    ' 00 00.
+                    Schreibfunktion.Write(bb - 4)
 
-            Next
-
-            Schreibfunktion.Close()
+                Next
+            Finally
+                Schreibfunktion.Close()
+            End Try
         End If
 
         Dim newUnzip As New Process()
@@ -290,35 +294,39 @@ Partial Public Class Form1
         If CheckBoxBannerRelink18.Checked = True Then
 
             Dim Schreibfunktion As New IO.BinaryWriter(IO.File.Open(Application.StartupPath & "/temp/unnamed_1973.bin.unzlib", IO.FileMode.Open))
-            For ib = listBoxTeams2.SelectedIndex To listBoxTeams2.SelectedIndex
-                ' Record position is 394288 + index * 12. For example, index 0 gives 394288.
-                Schreibfunktion.BaseStream.Position = (394288 + ib * 12)
+            Try
+                For ib = listBoxTeams2.SelectedIndex To listBoxTeams2.SelectedIndex
+                    ' Record position is 394288 + index * 12. For example, index 0 gives 394288.
+                    Schreibfunktion.BaseStream.Position = (394288 + ib * 12)
 
-                ' Text outside 0 to 255, or text that is not a number, throws on conversion to
-                ' Byte.
-                aa = ComboBoxBannerRelink.Text.ToString
-                ' This writes an Integer (four bytes), not a single byte. For example, banner 20
-                ' is written as 02 00 00 00.
-                Schreibfunktion.Write(aa - 18)
+                    ' Text outside 0 to 255, or text that is not a number, throws on conversion to
+                    ' Byte.
+                    aa = ComboBoxBannerRelink.Text.ToString
+                    ' This writes an Integer (four bytes), not a single byte. For example, banner 20
+                    ' is written as 02 00 00 00.
+                    Schreibfunktion.Write(aa - 18)
 
-            Next
-
-            ' The file must be closed before recompression reads it.
-            Schreibfunktion.Close()
+                Next
+            Finally
+                ' The file must be closed before recompression reads it.
+                Schreibfunktion.Close()
+            End Try
         End If
 
         If CheckBoxBannerRelink4.Checked = True Then
             Dim Schreibfunktion As New IO.BinaryWriter(IO.File.Open(Application.StartupPath & "/temp/unnamed_1973.bin.unzlib", IO.FileMode.Open))
-            For ib = listBoxTeams2.SelectedIndex To listBoxTeams2.SelectedIndex
-                Schreibfunktion.BaseStream.Position = (394288 + ib * 12)
+            Try
+                For ib = listBoxTeams2.SelectedIndex To listBoxTeams2.SelectedIndex
+                    Schreibfunktion.BaseStream.Position = (394288 + ib * 12)
 
-                bb = ComboBoxBannerRelink.Text.ToString
-                ' For example, banner 10 is written as 06 00 00 00.
-                Schreibfunktion.Write(bb - 4)
+                    bb = ComboBoxBannerRelink.Text.ToString
+                    ' For example, banner 10 is written as 06 00 00 00.
+                    Schreibfunktion.Write(bb - 4)
 
-            Next
-
-            Schreibfunktion.Close()
+                Next
+            Finally
+                Schreibfunktion.Close()
+            End Try
         End If
 
         Dim newUnzip As New Process()

@@ -13,12 +13,13 @@ Partial Public Class Form1
         ' The item text is converted to a number for each comparison, so every list item must be
         ' numeric text or the conversion throws. Numbers outside 1 to 22 leave the combo box as it
         ' was. The number in brackets is not the home-stadium number: for example, 1 maps to "(21)
-        ' SAN SIRO" and 9 to "(1) KONAMI STADIUM".
+        ' SAN SIRO" and 9 to "(1)  KONAMI STADIUM". The texts are the ones the combo box handler
+        ' below matches, spacing included.
         If listBoxHomeStadium.Text = 1 Then
             comboBoxHomeStadium.Text = "(21) SAN SIRO"
         End If
         If listBoxHomeStadium.Text = 2 Then
-            comboBoxHomeStadium.Text = "(5) CAMP NOU"
+            comboBoxHomeStadium.Text = "(5)  CAMP NOU"
         End If
         If listBoxHomeStadium.Text = 3 Then
             comboBoxHomeStadium.Text = "(10) AMSTERDAM ARENA"
@@ -27,7 +28,7 @@ Partial Public Class Form1
             comboBoxHomeStadium.Text = "(14) STADE LOUIS II"
         End If
         If listBoxHomeStadium.Text = 5 Then
-            comboBoxHomeStadium.Text = "(3) OLD TRAFFORD"
+            comboBoxHomeStadium.Text = "(3)  OLD TRAFFORD"
         End If
         If listBoxHomeStadium.Text = 6 Then
             comboBoxHomeStadium.Text = "(19) VILLE MARIE STADIUM"
@@ -39,34 +40,34 @@ Partial Public Class Form1
             comboBoxHomeStadium.Text = "(18) MOHAMED LEWIS STADIUM"
         End If
         If listBoxHomeStadium.Text = 9 Then
-            comboBoxHomeStadium.Text = "(1) KONAMI STADIUM"
+            comboBoxHomeStadium.Text = "(1)  KONAMI STADIUM"
         End If
         If listBoxHomeStadium.Text = 10 Then
             comboBoxHomeStadium.Text = "(22) STADIO OLIMPICO"
         End If
         If listBoxHomeStadium.Text = 11 Then
-            comboBoxHomeStadium.Text = "(2) ANFIELD"
+            comboBoxHomeStadium.Text = "(2)  ANFIELD"
         End If
         If listBoxHomeStadium.Text = 12 Then
-            comboBoxHomeStadium.Text = "(6) SANTIAGO BERNABEU"
+            comboBoxHomeStadium.Text = "(6)  SANTIAGO BERNABEU"
         End If
         If listBoxHomeStadium.Text = 13 Then
             comboBoxHomeStadium.Text = "(11) EL MONUMENTAL"
         End If
         If listBoxHomeStadium.Text = 14 Then
-            comboBoxHomeStadium.Text = "(9) ESTADIO DA LUZ"
+            comboBoxHomeStadium.Text = "(9)  ESTA" & ChrW(&H81) & "DIO DA LUZ"
         End If
         If listBoxHomeStadium.Text = 15 Then
-            comboBoxHomeStadium.Text = "(7) ESTADIO DO DRAGAO"
+            comboBoxHomeStadium.Text = "(7)  ESTA" & ChrW(&H81) & "DIO DO DRAGAO"
         End If
         If listBoxHomeStadium.Text = 16 Then
-            comboBoxHomeStadium.Text = "(8) ESTADIO JOSE ALVALADE"
+            comboBoxHomeStadium.Text = "(8)  ESTA" & ChrW(&H81) & "DIO JOSE ALVALADE"
         End If
         If listBoxHomeStadium.Text = 17 Then
             comboBoxHomeStadium.Text = "(13) STADE DE FRANCE"
         End If
         If listBoxHomeStadium.Text = 18 Then
-            comboBoxHomeStadium.Text = "(4) WEMBLEY STADIUM"
+            comboBoxHomeStadium.Text = "(4)  WEMBLEY STADIUM"
         End If
         If listBoxHomeStadium.Text = 19 Then
             comboBoxHomeStadium.Text = "(12) SAITAMA STADIUM 2002"

@@ -136,6 +136,7 @@ Partial Public Class Form1
             Dim sOFile As String
             sOFile = ofd.FileName
             textBoxPfad_PES2010_OF.Text = sOFile
+            playerArray = IO.File.ReadAllBytes(sOFile)
 
             'wenn die Liste nicht hinzugefügt wird, überspringt er bei Dateiwechsel einen Spieler!
             _ListOfPlayers.RemoveRange(0, _ListOfPlayers.Count)
@@ -143,9 +144,13 @@ Partial Public Class Form1
             listBoxPlayerList.Items.Clear()
             listBoxFaces.Items.Clear()
             listBoxHair.Items.Clear()
+            listBoxBoots.Items.Clear()
             listBoxTeamList.Items.Clear()
             listBoxTeamsShort.Items.Clear()
+            listBoxTeamID.Items.Clear()
             comboBoxPlayerAuswahl.Text = "Default Player Order"
+        Else
+            Exit Sub
         End If
         OFPlayer = New BinaryReader(ofd.OpenFile(), System.Text.Encoding.Default)
 
@@ -411,8 +416,8 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Every attribute box is re-parsed whenever any one of them loses focus. A single empty or
-    ''' non-numeric box makes Integer.Parse throw and stops the write-back of all later fields.
+    ''' Every attribute box is re-parsed whenever any one of them loses focus. An empty or
+    ''' non-numeric box keeps the player's last value.
     ''' </summary>
     Private Sub textBox1to99_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) _
             Handles textBoxAttack.Leave, textBoxDefence.Leave, textBoxBalance.Leave, textBoxStamina.Leave, _
@@ -421,34 +426,34 @@ Partial Public Class Form1
             textBoxShortPassSpd.Leave, textBoxLongPassAcc.Leave, textBoxLongPassSpd.Leave, _
             textBoxShotAcc.Leave
         Dim loplayers As ListOfPlayers = _ListOfPlayers(listBoxPlayerList.SelectedIndex)
-        loplayers.attack = Integer.Parse(textBoxAttack.Text)
-        loplayers.defence = Integer.Parse(textBoxDefence.Text)
-        loplayers.body = Integer.Parse(textBoxBalance.Text)
-        loplayers.stamina = Integer.Parse(textBoxStamina.Text)
-        loplayers.topspeed = Integer.Parse(textBoxSpeed.Text)
-        loplayers.acceleration = Integer.Parse(textBoxAcc.Text)
-        loplayers.response = Integer.Parse(textBoxResponse.Text)
-        loplayers.agility = Integer.Parse(textBoxAgility.Text)
-        loplayers.dribleacc = Integer.Parse(textBoxDribleAcc.Text)
-        loplayers.driblespeed = Integer.Parse(textBoxDribleSpd.Text)
-        loplayers.shortpassacc = Integer.Parse(textBoxShortPassAcc.Text)
-        loplayers.shortpassspd = Integer.Parse(textBoxShortPassSpd.Text)
-        loplayers.longpassacc = Integer.Parse(textBoxLongPassAcc.Text)
-        loplayers.longpassspeed = Integer.Parse(textBoxLongPassSpd.Text)
-        loplayers.shotacc = Integer.Parse(textBoxShotAcc.Text)
-        loplayers.shotpower = Integer.Parse(textBoxShotPwr.Text)
-        loplayers.shottech = Integer.Parse(textBoxShotTech.Text)
-        loplayers.fkacc = Integer.Parse(textBoxFKAcc.Text)
-        loplayers.swerve = Integer.Parse(textBoxSwerveCurving.Text)
-        loplayers.header = Integer.Parse(textBoxHeading.Text)
-        loplayers.jump = Integer.Parse(textBoxJump.Text)
-        loplayers.technique = Integer.Parse(textBoxTechnique.Text)
-        loplayers.aggression = Integer.Parse(textBoxAgression.Text)
-        loplayers.mentality = Integer.Parse(textBoxMentality.Text)
-        loplayers.gkskill = Integer.Parse(textBoxGKSkill.Text)
-        loplayers.teamwork = Integer.Parse(textBoxTeamWork.Text)
+        If IsNumeric(textBoxAttack.Text) Then loplayers.attack = CInt(textBoxAttack.Text)
+        If IsNumeric(textBoxDefence.Text) Then loplayers.defence = CInt(textBoxDefence.Text)
+        If IsNumeric(textBoxBalance.Text) Then loplayers.body = CInt(textBoxBalance.Text)
+        If IsNumeric(textBoxStamina.Text) Then loplayers.stamina = CInt(textBoxStamina.Text)
+        If IsNumeric(textBoxSpeed.Text) Then loplayers.topspeed = CInt(textBoxSpeed.Text)
+        If IsNumeric(textBoxAcc.Text) Then loplayers.acceleration = CInt(textBoxAcc.Text)
+        If IsNumeric(textBoxResponse.Text) Then loplayers.response = CInt(textBoxResponse.Text)
+        If IsNumeric(textBoxAgility.Text) Then loplayers.agility = CInt(textBoxAgility.Text)
+        If IsNumeric(textBoxDribleAcc.Text) Then loplayers.dribleacc = CInt(textBoxDribleAcc.Text)
+        If IsNumeric(textBoxDribleSpd.Text) Then loplayers.driblespeed = CInt(textBoxDribleSpd.Text)
+        If IsNumeric(textBoxShortPassAcc.Text) Then loplayers.shortpassacc = CInt(textBoxShortPassAcc.Text)
+        If IsNumeric(textBoxShortPassSpd.Text) Then loplayers.shortpassspd = CInt(textBoxShortPassSpd.Text)
+        If IsNumeric(textBoxLongPassAcc.Text) Then loplayers.longpassacc = CInt(textBoxLongPassAcc.Text)
+        If IsNumeric(textBoxLongPassSpd.Text) Then loplayers.longpassspeed = CInt(textBoxLongPassSpd.Text)
+        If IsNumeric(textBoxShotAcc.Text) Then loplayers.shotacc = CInt(textBoxShotAcc.Text)
+        If IsNumeric(textBoxShotPwr.Text) Then loplayers.shotpower = CInt(textBoxShotPwr.Text)
+        If IsNumeric(textBoxShotTech.Text) Then loplayers.shottech = CInt(textBoxShotTech.Text)
+        If IsNumeric(textBoxFKAcc.Text) Then loplayers.fkacc = CInt(textBoxFKAcc.Text)
+        If IsNumeric(textBoxSwerveCurving.Text) Then loplayers.swerve = CInt(textBoxSwerveCurving.Text)
+        If IsNumeric(textBoxHeading.Text) Then loplayers.header = CInt(textBoxHeading.Text)
+        If IsNumeric(textBoxJump.Text) Then loplayers.jump = CInt(textBoxJump.Text)
+        If IsNumeric(textBoxTechnique.Text) Then loplayers.technique = CInt(textBoxTechnique.Text)
+        If IsNumeric(textBoxAgression.Text) Then loplayers.aggression = CInt(textBoxAgression.Text)
+        If IsNumeric(textBoxMentality.Text) Then loplayers.mentality = CInt(textBoxMentality.Text)
+        If IsNumeric(textBoxGKSkill.Text) Then loplayers.gkskill = CInt(textBoxGKSkill.Text)
+        If IsNumeric(textBoxTeamWork.Text) Then loplayers.teamwork = CInt(textBoxTeamWork.Text)
 
-        _ListOfPlayers.Add(loplayers)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = loplayers
 
     End Sub
 
@@ -460,28 +465,28 @@ Partial Public Class Form1
         Dim loplayers As ListOfPlayers = _ListOfPlayers(listBoxPlayerList.SelectedIndex)
         loplayers.dribling = checkBoxDribling.Checked
 
-        _ListOfPlayers.Add(loplayers)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = loplayers
     End Sub
 
     Private Sub checkBoxTacticDribling_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim loplayers As ListOfPlayers = _ListOfPlayers(listBoxPlayerList.SelectedIndex)
         loplayers.tacticdrible = checkBoxTacticDribling.Checked
 
-        _ListOfPlayers.Add(loplayers)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = loplayers
     End Sub
 
     Private Sub checkBoxPositioning_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim loplayers As ListOfPlayers = _ListOfPlayers(listBoxPlayerList.SelectedIndex)
         loplayers.positioning = checkBoxPositioning.Checked
 
-        _ListOfPlayers.Add(loplayers)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = loplayers
     End Sub
 
     Private Sub checkBoxReaction_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim loplayers As ListOfPlayers = _ListOfPlayers(listBoxPlayerList.SelectedIndex)
         loplayers.reaction = checkBoxReaction.Checked
 
-        _ListOfPlayers.Add(loplayers)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = loplayers
     End Sub
 
 #Region "Deklaration OF Spielerdatenbank"

@@ -150,6 +150,26 @@ Public Class OptionFileTests
     End Sub
 
     <Fact>
+    Public Sub RatingAndSkillEditsStayInTheSelectedPlayersEntry()
+        Dim file = MakeEditBin()
+        Run(Sub()
+                Dim main = NewForm1()
+                OpenOF(main, file)
+                ClickRow(main.listBoxPlayerList, 3)
+                Dim players = CType(Member(main, "_ListOfPlayers"), IList)
+                Dim count = players.Count
+                TypeAndLeave(main, "textBoxShotAcc", "88")
+                TypeAndLeave(main, "textBoxAttack", "")
+                For Each handler In {"checkBoxDribling_CheckedChanged", "checkBoxTacticDribling_CheckedChanged", "checkBoxPositioning_CheckedChanged", "checkBoxReaction_CheckedChanged"}
+                    Raise(main, handler)
+                Next
+                Assert.Equal(count, players.Count)
+                Assert.Equal(88, Member(players(3), "shotacc"))
+                Assert.Equal(43, Member(players(3), "attack"))
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub SpecialAbilitiesSurviveAcceptInTheirOwnBoxes()
         Dim file = MakeEditBin()
         Run(Sub()

@@ -167,6 +167,119 @@ Public Class ProgramTests
         Return plain.ToArray()
     End Function
 
+    ''' <summary>A file for the hidden "Open OF...alt": team k's short name at 2775932 + k * 1140,
+    ''' team ID i at 2016416 + i * 1896.</summary>
+    Private Shared Function MakeAltEditBin(prefix As String) As String
+        Dim data(2016416 + 680 * 1896 + 1) As Byte
+        For k = 0 To 340
+            Poke(data, 2775932 + k * 1140, 570, Sub()
+                                                     Dim n As New PESLib.Player.PlayerName
+                                                     n.Name = prefix & k
+                                                 End Sub)
+        Next
+        For i = 0 To 680
+            BitConverter.GetBytes(CUShort(If(prefix = "B", 1000, 0) + i)).CopyTo(data, 2016416 + i * 1896)
+        Next
+        Dim folder = Path.Combine(Path.GetTempPath(), "ofedit-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(folder)
+        Dim file = Path.Combine(folder, "PES2010_EDIT.bin")
+        IO.File.WriteAllBytes(file, data)
+        Return file
+    End Function
+
+    <Fact>
+    Public Sub AltOpenReadsTheChosenFileOnlyAndACancelReadsNothing()
+        Dim first = MakeAltEditBin("A")
+        Dim second = MakeAltEditBin("B")
+        Run(Sub()
+                Dim main = NewForm1()
+                Dim shorts = Ctl(Of ListBox)(main, "listBoxTeamsShort")
+                Dim ids = Ctl(Of ListBox)(main, "listBoxTeamID")
+                Answers.Enqueue(Nothing)
+                Raise(main, "OFLadenToolStripMenuItem_Click")
+                Assert.Equal(0, ids.Items.Count)
+                Answers.Enqueue(first)
+                Raise(main, "OFLadenToolStripMenuItem_Click")
+                Assert.Equal("A1", shorts.Items(1))
+                Answers.Enqueue(second)
+                Raise(main, "OFLadenToolStripMenuItem_Click")
+                Assert.Equal("B1", shorts.Items(1))
+                Assert.Equal(341, shorts.Items.Count)
+                Assert.Equal(681, ids.Items.Count)
+                Assert.Equal(1003US, ids.Items(3))
+                Assert.Equal(14265, Ctl(Of ListBox)(main, "listBoxBoots").Items.Count)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub BannerBoxesFollowTheSelectedTeam()
+        Dim file = MakeEditBin()
+        Run(Sub()
+                Dim main = NewForm1()
+                main.CheckBoxEng.Checked = True
+                OpenOF(main, file)
+                Dim teams = Ctl(Of ListBox)(main, "listBoxTeams2")
+                Dim four = Ctl(Of CheckBox)(main, "CheckBoxBannerRelink4")
+                Dim eighteen = Ctl(Of CheckBox)(main, "CheckBoxBannerRelink18")
+                teams.SelectedIndex = 293
+                Assert.True(eighteen.Checked)
+                teams.SelectedIndex = 294
+                Assert.True(four.Checked)
+                Assert.False(eighteen.Checked)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub HomeStadiumListAndComboNameTheSameStadium()
+        Run(Sub()
+                Dim main = NewForm1()
+                Dim list = Ctl(Of ListBox)(main, "listBoxHomeStadium")
+                For n = 1 To 22
+                    list.Items.Add(CStr(n))
+                Next
+                For n = 1 To 22
+                    list.SelectedIndex = n - 1
+                    Raise(main, "comboBoxHomeStadium_SelectedIndexChanged")
+                    Assert.Equal(CStr(n), Ctl(Of TextBox)(main, "TextBoxHomeStadium").Text)
+                Next
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub BootAndBallSavesWriteTheTypedNameIntoTheirRecord()
+        Dim file = MakeEditBin()
+        Dim folder = Path.GetDirectoryName(file)
+        Dim boots = Path.Combine(folder, "unnamed_1971.bin")
+        Dim balls = Path.Combine(folder, "unnamed_1964.bin")
+        IO.File.WriteAllBytes(boots, Zlib(New Byte(28 + 3 * 76 - 1) {}))
+        IO.File.WriteAllBytes(balls, Zlib(New Byte(28 + 3 * 72 - 1) {}))
+        Dim current = Environment.CurrentDirectory
+        Environment.CurrentDirectory = Path.Combine(Application.StartupPath, "Temp")
+        Try
+            Run(Sub()
+                    Dim main = NewForm1()
+                    OpenOF(main, file)
+                    Dim bootList = Ctl(Of ListBox)(main, "listBoxBoot")
+                    bootList.Items.AddRange({"Boot 0", "Boot 1", "Boot 2"})
+                    bootList.SelectedIndex = 1
+                    Ctl(Of TextBox)(main, "textBoxBoots").Text = "New Boot"
+                    Answers.Enqueue(boots)
+                    Raise(main, "ButtonSaveBoots1971_Click")
+                    Dim ballList = Ctl(Of ListBox)(main, "listBoxBalls")
+                    ballList.Items.AddRange({"Ball 0", "Ball 1", "Ball 2"})
+                    ballList.SelectedIndex = 2
+                    Ctl(Of TextBox)(main, "textBoxBalls").Text = "New Ball"
+                    Answers.Enqueue(balls)
+                    Raise(main, "ButtonSaveBalls1964_Click")
+                    Assert.Equal({"Done...: Boot´s Saved... !!", "Done...: Ball´s Saved... !!"}, Messages)
+                End Sub)
+        Finally
+            Environment.CurrentDirectory = current
+        End Try
+        Assert.Equal("New Boot", Text.Encoding.UTF8.GetString(Unzlib(IO.File.ReadAllBytes(boots)), 28 + 76, 8))
+        Assert.Equal("New Ball", Text.Encoding.UTF8.GetString(Unzlib(IO.File.ReadAllBytes(balls)), 28 + 2 * 72, 8))
+    End Sub
+
     <Fact>
     Public Sub StadiumExportWritesOneLinePerItem()
         Dim csv = Path.Combine(Application.StartupPath, "output", "Stadium.csv")
