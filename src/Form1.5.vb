@@ -9,133 +9,133 @@ Partial Public Class Form1
         ' player must be selected, because SelectedIndex is -1 when nothing is selected.
         Dim Player As ListOfPlayers = _ListOfPlayers.Item(listBoxPlayerList.SelectedIndex)
         Player.playmaking = checkBoxPlaymaking.Checked
-        _ListOfPlayers.Add(Player)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = Player
 
     End Sub
 
     Private Sub checkBoxPassing_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim Player As ListOfPlayers = _ListOfPlayers.Item(listBoxPlayerList.SelectedIndex)
         Player.passing = checkBoxPassing.Checked
-        _ListOfPlayers.Add(Player)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = Player
 
     End Sub
 
     Private Sub checkBoxScoring_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim Player As ListOfPlayers = _ListOfPlayers.Item(listBoxPlayerList.SelectedIndex)
         Player.scoring = checkBoxScoring.Checked
-        _ListOfPlayers.Add(Player)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = Player
 
     End Sub
 
     Private Sub checkBox1on1Scoring_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim Player As ListOfPlayers = _ListOfPlayers.Item(listBoxPlayerList.SelectedIndex)
         Player.oneononescoring = checkBox1on1Scoring.Checked
-        _ListOfPlayers.Add(Player)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = Player
 
     End Sub
 
     Private Sub checkBoxPostPlayer_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim Player As ListOfPlayers = _ListOfPlayers.Item(listBoxPlayerList.SelectedIndex)
         Player.postplayer = checkBoxPostPlayer.Checked
-        _ListOfPlayers.Add(Player)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = Player
 
     End Sub
 
     Private Sub checkBoxLines_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim Player As ListOfPlayers = _ListOfPlayers.Item(listBoxPlayerList.SelectedIndex)
         Player.lines = checkBoxLines.Checked
-        _ListOfPlayers.Add(Player)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = Player
 
     End Sub
 
     Private Sub checkBoxMidleShooting_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim Player As ListOfPlayers = _ListOfPlayers.Item(listBoxPlayerList.SelectedIndex)
         Player.midleshoot = checkBoxMidleShooting.Checked
-        _ListOfPlayers.Add(Player)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = Player
 
     End Sub
 
     Private Sub checkBoxSide_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim Player As ListOfPlayers = _ListOfPlayers.Item(listBoxPlayerList.SelectedIndex)
         Player.side = checkBoxSide.Checked
-        _ListOfPlayers.Add(Player)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = Player
 
     End Sub
 
     Private Sub checkBoxCentre_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim Player As ListOfPlayers = _ListOfPlayers.Item(listBoxPlayerList.SelectedIndex)
         Player.centre = checkBoxCentre.Checked
-        _ListOfPlayers.Add(Player)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = Player
 
     End Sub
 
     Private Sub checkBoxPenalties_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim Player As ListOfPlayers = _ListOfPlayers.Item(listBoxPlayerList.SelectedIndex)
         Player.penalties = checkBoxPenalties.Checked
-        _ListOfPlayers.Add(Player)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = Player
 
     End Sub
 
     Private Sub checkBox1TouchPass_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim Player As ListOfPlayers = _ListOfPlayers.Item(listBoxPlayerList.SelectedIndex)
         Player.onetouchpass = checkBox1TouchPass.Checked
-        _ListOfPlayers.Add(Player)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = Player
 
     End Sub
 
     Private Sub checkBoxOutside_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim Player As ListOfPlayers = _ListOfPlayers.Item(listBoxPlayerList.SelectedIndex)
         Player.outside = checkBoxOutside.Checked
-        _ListOfPlayers.Add(Player)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = Player
 
     End Sub
 
     Private Sub checkBoxMarking_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim Player As ListOfPlayers = _ListOfPlayers.Item(listBoxPlayerList.SelectedIndex)
         Player.marking = checkBoxMarking.Checked
-        _ListOfPlayers.Add(Player)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = Player
 
     End Sub
 
     Private Sub checkBoxSliding_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim Player As ListOfPlayers = _ListOfPlayers.Item(listBoxPlayerList.SelectedIndex)
         Player.sliding = checkBoxSliding.Checked
-        _ListOfPlayers.Add(Player)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = Player
 
     End Sub
 
     Private Sub checkBoxCovering_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim Player As ListOfPlayers = _ListOfPlayers.Item(listBoxPlayerList.SelectedIndex)
         Player.covering = checkBoxCovering.Checked
-        _ListOfPlayers.Add(Player)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = Player
 
     End Sub
 
     Private Sub checkBoxDLineControl_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim Player As ListOfPlayers = _ListOfPlayers.Item(listBoxPlayerList.SelectedIndex)
         Player.dlinecontrol = checkBoxDLineControl.Checked
-        _ListOfPlayers.Add(Player)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = Player
 
     End Sub
 
     Private Sub checkBoxPenaltyStopper_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim Player As ListOfPlayers = _ListOfPlayers.Item(listBoxPlayerList.SelectedIndex)
         Player.penaltystop = checkBoxPenaltyStopper.Checked
-        _ListOfPlayers.Add(Player)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = Player
 
     End Sub
 
     Private Sub checkBox1on1Stopper_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim Player As ListOfPlayers = _ListOfPlayers.Item(listBoxPlayerList.SelectedIndex)
         Player.oneononestop = checkBox1on1Stopper.Checked
-        _ListOfPlayers.Add(Player)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = Player
 
     End Sub
 
     Private Sub checkBoxLongThrow_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim Player As ListOfPlayers = _ListOfPlayers.Item(listBoxPlayerList.SelectedIndex)
         Player.longthrow = checkBoxLongThrow.Checked
-        _ListOfPlayers.Add(Player)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = Player
 
     End Sub
 
@@ -145,7 +145,7 @@ Partial Public Class Form1
         ' The combo text is parsed as a whole number, so every item in this list must be plain
         ' digits. Text such as "A" or an empty box makes Parse throw.
         Player.dribblestyle = Integer.Parse(comboBoxDribbleStyle.Text)
-        _ListOfPlayers.Add(Player)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = Player
 
     End Sub
 
@@ -153,7 +153,7 @@ Partial Public Class Form1
 
         Dim Player As ListOfPlayers = _ListOfPlayers.Item(listBoxPlayerList.SelectedIndex)
         Player.fkstyle = Integer.Parse(comboBoxFKStyle.Text)
-        _ListOfPlayers.Add(Player)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = Player
 
     End Sub
 
@@ -161,7 +161,7 @@ Partial Public Class Form1
 
         Dim Player As ListOfPlayers = _ListOfPlayers.Item(listBoxPlayerList.SelectedIndex)
         Player.pkstyle = Integer.Parse(comboBoxPKStyle.Text)
-        _ListOfPlayers.Add(Player)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = Player
 
     End Sub
 
@@ -169,7 +169,7 @@ Partial Public Class Form1
 
         Dim Player As ListOfPlayers = _ListOfPlayers.Item(listBoxPlayerList.SelectedIndex)
         Player.dkstyle = Integer.Parse(comboBoxDKStyle.Text)
-        _ListOfPlayers.Add(Player)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = Player
 
     End Sub
 
@@ -177,7 +177,7 @@ Partial Public Class Form1
 
         Dim Player As ListOfPlayers = _ListOfPlayers.Item(listBoxPlayerList.SelectedIndex)
         Player.goalceleb1 = Integer.Parse(comboBoxGoalCeleb1.Text)
-        _ListOfPlayers.Add(Player)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = Player
 
     End Sub
 
@@ -185,7 +185,7 @@ Partial Public Class Form1
 
         Dim Player As ListOfPlayers = _ListOfPlayers.Item(listBoxPlayerList.SelectedIndex)
         Player.goalceleb2 = Integer.Parse(comboBoxGoalCeleb2.Text)
-        _ListOfPlayers.Add(Player)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = Player
 
     End Sub
 
@@ -270,9 +270,10 @@ Partial Public Class Form1
         ' The player gets the typed value before any clamping below. When the box is rewritten to
         ' 1 or 99 the event fires again and stores the clamped number on that pass, so typing 150
         ' stores 150 and then 99.
+        If listBoxPlayerList.SelectedIndex < 0 Then Exit Sub
         Dim Player As ListOfPlayers = _ListOfPlayers.Item(listBoxPlayerList.SelectedIndex)
-        Player.mentality = CInt(textBoxMentality.Text)
-        _ListOfPlayers.Add(Player)
+        If IsNumeric(textBoxMentality.Text) Then Player.mentality = CInt(textBoxMentality.Text)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = Player
 
         Dim MyTextbox As TextBox
 
@@ -360,6 +361,8 @@ Partial Public Class Form1
             Next
 
 
+        Else
+            Exit Sub
         End If
 
         ' The ArrayList holds Objects, while WriteAllLines takes a String array, so each entry is
@@ -388,201 +391,227 @@ Partial Public Class Form1
     End Sub
 
     Private Sub textBoxPlayerName_TextChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles textBoxPlayerName.TextChanged
+        If listBoxPlayerList.SelectedIndex < 0 Then Exit Sub
         Dim Player As ListOfPlayers = _ListOfPlayers.Item(listBoxPlayerList.SelectedIndex)
         ' The name is stored on every keystroke, and an empty name is accepted.
         Player.name = textBoxPlayerName.Text
-        _ListOfPlayers.Add(Player)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = Player
 
     End Sub
 
     Private Sub textBoxPlayerShirtName_TextChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles textBoxPlayerShirtName.TextChanged
+        If listBoxPlayerList.SelectedIndex < 0 Then Exit Sub
         Dim Player As ListOfPlayers = _ListOfPlayers.Item(listBoxPlayerList.SelectedIndex)
         Player.shirtname = textBoxPlayerShirtName.Text
-        _ListOfPlayers.Add(Player)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = Player
 
     End Sub
 
     Private Sub textBoxPlayerSpacing_TextChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles textBoxPlayerSpacing.TextChanged
+        If listBoxPlayerList.SelectedIndex < 0 Then Exit Sub
         Dim Player As ListOfPlayers = _ListOfPlayers.Item(listBoxPlayerList.SelectedIndex)
-        ' Parse throws when the box is empty or not a whole number. Clearing the box before typing
-        ' a new value therefore fails here, and the same holds for age, height, weight and
-        ' commentary.
-        Player.spacing = Integer.Parse(textBoxPlayerSpacing.Text)
-        _ListOfPlayers.Add(Player)
+        ' An empty or non-numeric box keeps the last value, so the box can be cleared before a new
+        ' value is typed. The same holds for age, height, weight and commentary.
+        If IsNumeric(textBoxPlayerSpacing.Text) Then Player.spacing = CInt(textBoxPlayerSpacing.Text)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = Player
 
     End Sub
 
     Private Sub textBoxAge_TextChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles textBoxAge.TextChanged
+        If listBoxPlayerList.SelectedIndex < 0 Then Exit Sub
         Dim Player As ListOfPlayers = _ListOfPlayers.Item(listBoxPlayerList.SelectedIndex)
-        Player.age = Integer.Parse(textBoxAge.Text)
-        _ListOfPlayers.Add(Player)
+        If IsNumeric(textBoxAge.Text) Then Player.age = CInt(textBoxAge.Text)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = Player
 
     End Sub
 
     Private Sub comboBoxNationality_SelectedIndexChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles comboBoxNationality.SelectedIndexChanged
+        If listBoxPlayerList.SelectedIndex < 0 Then Exit Sub
         Dim Player As ListOfPlayers = _ListOfPlayers.Item(listBoxPlayerList.SelectedIndex)
         ' The stored number is the item's position in the combo list, not its text. Reordering the
         ' items changes what a saved value means, and a cleared selection stores -1.
         Player.nationality = comboBoxNationality.SelectedIndex
-        _ListOfPlayers.Add(Player)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = Player
 
     End Sub
 
     Private Sub comboBoxFoot_SelectedIndexChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles comboBoxFoot.SelectedIndexChanged
+        If listBoxPlayerList.SelectedIndex < 0 Then Exit Sub
         Dim Player As ListOfPlayers = _ListOfPlayers.Item(listBoxPlayerList.SelectedIndex)
         ' The foot is stored as the displayed text, so the combo wording is the stored value.
         Player.strongerfoot = comboBoxFoot.Text
-        _ListOfPlayers.Add(Player)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = Player
 
     End Sub
 
 
     Private Sub comboBoxFavSide_SelectedIndexChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles comboBoxFavSide.SelectedIndexChanged
+        If listBoxPlayerList.SelectedIndex < 0 Then Exit Sub
         Dim Player As ListOfPlayers = _ListOfPlayers.Item(listBoxPlayerList.SelectedIndex)
         Player.favoriteside = comboBoxFavSide.Text
-        _ListOfPlayers.Add(Player)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = Player
 
     End Sub
 
     Private Sub textBoxHeight_TextChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles textBoxHeight.TextChanged
+        If listBoxPlayerList.SelectedIndex < 0 Then Exit Sub
         Dim Player As ListOfPlayers = _ListOfPlayers.Item(listBoxPlayerList.SelectedIndex)
-        Player.height = Integer.Parse(textBoxHeight.Text)
-        _ListOfPlayers.Add(Player)
+        If IsNumeric(textBoxHeight.Text) Then Player.height = CInt(textBoxHeight.Text)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = Player
 
     End Sub
 
     Private Sub textBoxWeight_TextChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles textBoxWeight.TextChanged
+        If listBoxPlayerList.SelectedIndex < 0 Then Exit Sub
         Dim Player As ListOfPlayers = _ListOfPlayers.Item(listBoxPlayerList.SelectedIndex)
-        Player.weight = Integer.Parse(textBoxWeight.Text)
-        _ListOfPlayers.Add(Player)
+        If IsNumeric(textBoxWeight.Text) Then Player.weight = CInt(textBoxWeight.Text)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = Player
 
     End Sub
 
     Private Sub comboBoxWeakFootAcc_SelectedIndexChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles comboBoxWeakFootAcc.SelectedIndexChanged
+        If listBoxPlayerList.SelectedIndex < 0 Then Exit Sub
         Dim Player As ListOfPlayers = _ListOfPlayers.Item(listBoxPlayerList.SelectedIndex)
         ' Weak-foot, condition and style combos are parsed as numbers, so their items must be
         ' plain digits.
         Player.weakfootacc = Integer.Parse(comboBoxWeakFootAcc.Text)
-        _ListOfPlayers.Add(Player)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = Player
 
     End Sub
 
     Private Sub comboBoxWeakFootFreq_SelectedIndexChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles comboBoxWeakFootFreq.SelectedIndexChanged
+        If listBoxPlayerList.SelectedIndex < 0 Then Exit Sub
         Dim Player As ListOfPlayers = _ListOfPlayers.Item(listBoxPlayerList.SelectedIndex)
         Player.weakfootfreq = Integer.Parse(comboBoxWeakFootFreq.Text)
-        _ListOfPlayers.Add(Player)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = Player
 
     End Sub
 
     Private Sub comboBoxCondition_SelectedIndexChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles comboBoxCondition.SelectedIndexChanged
+        If listBoxPlayerList.SelectedIndex < 0 Then Exit Sub
         Dim Player As ListOfPlayers = _ListOfPlayers.Item(listBoxPlayerList.SelectedIndex)
         Player.condition = Integer.Parse(comboBoxCondition.Text)
-        _ListOfPlayers.Add(Player)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = Player
 
     End Sub
 
     Private Sub comboBoxInjuryTolerancy_SelectedIndexChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles comboBoxInjuryTolerancy.SelectedIndexChanged
+        If listBoxPlayerList.SelectedIndex < 0 Then Exit Sub
         Dim Player As ListOfPlayers = _ListOfPlayers.Item(listBoxPlayerList.SelectedIndex)
         ' Injury tolerance is stored as text, unlike condition, which is parsed as a number.
         Player.injury = comboBoxInjuryTolerancy.Text
-        _ListOfPlayers.Add(Player)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = Player
 
     End Sub
 
     Private Sub textBoxCommentary_TextChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles textBoxCommentary.TextChanged
+        If listBoxPlayerList.SelectedIndex < 0 Then Exit Sub
         Dim Player As ListOfPlayers = _ListOfPlayers.Item(listBoxPlayerList.SelectedIndex)
-        Player.commentary = Integer.Parse(textBoxCommentary.Text)
-        _ListOfPlayers.Add(Player)
+        If IsNumeric(textBoxCommentary.Text) Then Player.commentary = CInt(textBoxCommentary.Text)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = Player
 
     End Sub
 
     Private Sub checkBoxPosGK_CheckedChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles checkBoxPosGK.CheckedChanged
+        If listBoxPlayerList.SelectedIndex < 0 Then Exit Sub
         Dim Player As ListOfPlayers = _ListOfPlayers.Item(listBoxPlayerList.SelectedIndex)
         ' Position boxes are also ticked from the registered-position combo. A tick made there
         ' runs this handler and stores the flag the same way.
         Player.GK = checkBoxPosGK.Checked
-        _ListOfPlayers.Add(Player)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = Player
 
     End Sub
 
     Private Sub checkBoxPosSW_CheckedChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles checkBoxPosSW.CheckedChanged
+        If listBoxPlayerList.SelectedIndex < 0 Then Exit Sub
         Dim Player As ListOfPlayers = _ListOfPlayers.Item(listBoxPlayerList.SelectedIndex)
         Player.SW = checkBoxPosSW.Checked
-        _ListOfPlayers.Add(Player)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = Player
 
     End Sub
 
     Private Sub checkBoxPosCB_CheckedChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles checkBoxPosCB.CheckedChanged
+        If listBoxPlayerList.SelectedIndex < 0 Then Exit Sub
         Dim Player As ListOfPlayers = _ListOfPlayers.Item(listBoxPlayerList.SelectedIndex)
         Player.CB = checkBoxPosCB.Checked
-        _ListOfPlayers.Add(Player)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = Player
 
     End Sub
 
     Private Sub checkBoxPosSB_CheckedChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles checkBoxPosSB.CheckedChanged
+        If listBoxPlayerList.SelectedIndex < 0 Then Exit Sub
         Dim Player As ListOfPlayers = _ListOfPlayers.Item(listBoxPlayerList.SelectedIndex)
         Player.SB = checkBoxPosSB.Checked
-        _ListOfPlayers.Add(Player)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = Player
 
     End Sub
 
     Private Sub checkBoxPosWB_CheckedChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles checkBoxPosWB.CheckedChanged
+        If listBoxPlayerList.SelectedIndex < 0 Then Exit Sub
         Dim Player As ListOfPlayers = _ListOfPlayers.Item(listBoxPlayerList.SelectedIndex)
         Player.WB = checkBoxPosWB.Checked
-        _ListOfPlayers.Add(Player)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = Player
 
     End Sub
 
     Private Sub checkBoxPosDM_CheckedChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles checkBoxPosDM.CheckedChanged
+        If listBoxPlayerList.SelectedIndex < 0 Then Exit Sub
         Dim Player As ListOfPlayers = _ListOfPlayers.Item(listBoxPlayerList.SelectedIndex)
         Player.DM = checkBoxPosDM.Checked
-        _ListOfPlayers.Add(Player)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = Player
 
     End Sub
 
     Private Sub checkBoxPosCM_CheckedChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles checkBoxPosCM.CheckedChanged
+        If listBoxPlayerList.SelectedIndex < 0 Then Exit Sub
         Dim Player As ListOfPlayers = _ListOfPlayers.Item(listBoxPlayerList.SelectedIndex)
         Player.CM = checkBoxPosCM.Checked
-        _ListOfPlayers.Add(Player)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = Player
 
     End Sub
 
     Private Sub checkBoxPosSM_CheckedChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles checkBoxPosSM.CheckedChanged
+        If listBoxPlayerList.SelectedIndex < 0 Then Exit Sub
         Dim Player As ListOfPlayers = _ListOfPlayers.Item(listBoxPlayerList.SelectedIndex)
         Player.SM = checkBoxPosSM.Checked
-        _ListOfPlayers.Add(Player)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = Player
 
     End Sub
 
     Private Sub checkBoxPosAM_CheckedChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles checkBoxPosAM.CheckedChanged
+        If listBoxPlayerList.SelectedIndex < 0 Then Exit Sub
         Dim Player As ListOfPlayers = _ListOfPlayers.Item(listBoxPlayerList.SelectedIndex)
         Player.AM = checkBoxPosAM.Checked
-        _ListOfPlayers.Add(Player)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = Player
 
     End Sub
 
     Private Sub checkBoxPosWF_CheckedChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles checkBoxPosWF.CheckedChanged
+        If listBoxPlayerList.SelectedIndex < 0 Then Exit Sub
         Dim Player As ListOfPlayers = _ListOfPlayers.Item(listBoxPlayerList.SelectedIndex)
         Player.WF = checkBoxPosWF.Checked
-        _ListOfPlayers.Add(Player)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = Player
 
     End Sub
 
     Private Sub checkBoxPosSS_CheckedChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles checkBoxPosSS.CheckedChanged
+        If listBoxPlayerList.SelectedIndex < 0 Then Exit Sub
         Dim Player As ListOfPlayers = _ListOfPlayers.Item(listBoxPlayerList.SelectedIndex)
         Player.SS = checkBoxPosSS.Checked
-        _ListOfPlayers.Add(Player)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = Player
 
     End Sub
 
     Private Sub checkBoxPosCF_CheckedChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles checkBoxPosCF.CheckedChanged
+        If listBoxPlayerList.SelectedIndex < 0 Then Exit Sub
         Dim Player As ListOfPlayers = _ListOfPlayers.Item(listBoxPlayerList.SelectedIndex)
         Player.CF = checkBoxPosCF.Checked
-        _ListOfPlayers.Add(Player)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = Player
 
     End Sub
 
     Private Sub comboBoxRegPosition_SelectedIndexChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles comboBoxRegPosition.SelectedIndexChanged
+        If listBoxPlayerList.SelectedIndex < 0 Then Exit Sub
         Dim Player As ListOfPlayers = _ListOfPlayers.Item(listBoxPlayerList.SelectedIndex)
         ' The registered position is stored as the combo text. Its codes "SWP", "DMF", "CMF",
         ' "SMF" and "AMF" differ from the checkbox names, so each is matched explicitly below.
@@ -604,7 +633,7 @@ Partial Public Class Form1
         If comboBoxRegPosition.Text = "SS" Then checkBoxPosSS.Checked = True
         If comboBoxRegPosition.Text = "CF" Then checkBoxPosCF.Checked = True
 
-        _ListOfPlayers.Add(Player)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = Player
 
     End Sub
 

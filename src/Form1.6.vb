@@ -7,13 +7,14 @@ Partial Public Class Form1
     ''' the box by strength. The other rating boxes below repeat this exact sequence.
     ''' </summary>
     Private Sub textBoxShotPwr_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles textBoxShotPwr.TextChanged
+        If listBoxPlayerList.SelectedIndex < 0 Then Exit Sub
         Dim p As ListOfPlayers = _ListOfPlayers.Item(listBoxPlayerList.SelectedIndex)
         ' CInt runs before the range checks below, so on the first pass the raw typed number is
-        ' stored. For example, 150 is stored as 150 first.
-        p.shotpower = CInt(textBoxShotPwr.Text)
-        ' Add appends p to the end of the list. Entries at existing indexes keep their positions,
-        ' so later lookups by SelectedIndex still reach the same entries.
-        _ListOfPlayers.Add(p)
+        ' stored. For example, 150 is stored as 150 first. An empty or non-numeric box keeps the
+        ' last value, and the check below blanks it.
+        If IsNumeric(textBoxShotPwr.Text) Then p.shotpower = CInt(textBoxShotPwr.Text)
+        ' p goes back to its own index, so the list keeps one entry per player row.
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = p
 
         Dim s = TryCast(sender, TextBox)
         If s IsNot Nothing Then
@@ -60,9 +61,10 @@ Partial Public Class Form1
     ''' Same validation and colouring as textBoxShotPwr_TextChanged. The value goes to p.shottech.
     ''' </summary>
     Private Sub textBoxShotTech_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles textBoxShotTech.TextChanged
+        If listBoxPlayerList.SelectedIndex < 0 Then Exit Sub
         Dim p As ListOfPlayers = _ListOfPlayers.Item(listBoxPlayerList.SelectedIndex)
-        p.shottech = CInt(textBoxShotTech.Text)
-        _ListOfPlayers.Add(p)
+        If IsNumeric(textBoxShotTech.Text) Then p.shottech = CInt(textBoxShotTech.Text)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = p
 
         Dim s = TryCast(sender, TextBox)
         If s IsNot Nothing Then
@@ -98,9 +100,10 @@ Partial Public Class Form1
     ''' Same validation and colouring as textBoxShotPwr_TextChanged. The value goes to p.fkacc.
     ''' </summary>
     Private Sub textBoxFKAcc_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles textBoxFKAcc.TextChanged
+        If listBoxPlayerList.SelectedIndex < 0 Then Exit Sub
         Dim p As ListOfPlayers = _ListOfPlayers.Item(listBoxPlayerList.SelectedIndex)
-        p.fkacc = CInt(textBoxFKAcc.Text)
-        _ListOfPlayers.Add(p)
+        If IsNumeric(textBoxFKAcc.Text) Then p.fkacc = CInt(textBoxFKAcc.Text)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = p
 
         Dim s = TryCast(sender, TextBox)
         If s IsNot Nothing Then
@@ -137,9 +140,10 @@ Partial Public Class Form1
     ''' Same validation and colouring as textBoxShotPwr_TextChanged. The value goes to p.swerve.
     ''' </summary>
     Private Sub textBoxSwerveCurving_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles textBoxSwerveCurving.TextChanged
+        If listBoxPlayerList.SelectedIndex < 0 Then Exit Sub
         Dim p As ListOfPlayers = _ListOfPlayers.Item(listBoxPlayerList.SelectedIndex)
-        p.swerve = CInt(textBoxSwerveCurving.Text)
-        _ListOfPlayers.Add(p)
+        If IsNumeric(textBoxSwerveCurving.Text) Then p.swerve = CInt(textBoxSwerveCurving.Text)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = p
 
         Dim s = TryCast(sender, TextBox)
         If s IsNot Nothing Then
@@ -175,9 +179,10 @@ Partial Public Class Form1
     ''' Same validation and colouring as textBoxShotPwr_TextChanged. The value goes to p.header.
     ''' </summary>
     Private Sub textBoxHeading_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles textBoxHeading.TextChanged
+        If listBoxPlayerList.SelectedIndex < 0 Then Exit Sub
         Dim p As ListOfPlayers = _ListOfPlayers.Item(listBoxPlayerList.SelectedIndex)
-        p.header = CInt(textBoxHeading.Text)
-        _ListOfPlayers.Add(p)
+        If IsNumeric(textBoxHeading.Text) Then p.header = CInt(textBoxHeading.Text)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = p
 
         Dim s = TryCast(sender, TextBox)
         If s IsNot Nothing Then
@@ -213,9 +218,10 @@ Partial Public Class Form1
     ''' Same validation and colouring as textBoxShotPwr_TextChanged. The value goes to p.jump.
     ''' </summary>
     Private Sub textBoxJump_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles textBoxJump.TextChanged
+        If listBoxPlayerList.SelectedIndex < 0 Then Exit Sub
         Dim p As ListOfPlayers = _ListOfPlayers.Item(listBoxPlayerList.SelectedIndex)
-        p.jump = CInt(textBoxJump.Text)
-        _ListOfPlayers.Add(p)
+        If IsNumeric(textBoxJump.Text) Then p.jump = CInt(textBoxJump.Text)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = p
 
         Dim s = TryCast(sender, TextBox)
         If s IsNot Nothing Then
@@ -251,9 +257,10 @@ Partial Public Class Form1
     ''' Same validation and colouring as textBoxShotPwr_TextChanged. The value goes to p.technique.
     ''' </summary>
     Private Sub textBoxTechnique_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles textBoxTechnique.TextChanged
+        If listBoxPlayerList.SelectedIndex < 0 Then Exit Sub
         Dim p As ListOfPlayers = _ListOfPlayers.Item(listBoxPlayerList.SelectedIndex)
-        p.technique = CInt(textBoxTechnique.Text)
-        _ListOfPlayers.Add(p)
+        If IsNumeric(textBoxTechnique.Text) Then p.technique = CInt(textBoxTechnique.Text)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = p
 
         Dim s = TryCast(sender, TextBox)
         If s IsNot Nothing Then
@@ -289,9 +296,10 @@ Partial Public Class Form1
     ''' Same validation and colouring as textBoxShotPwr_TextChanged. The value goes to p.aggression.
     ''' </summary>
     Private Sub textBoxAgression_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles textBoxAgression.TextChanged
+        If listBoxPlayerList.SelectedIndex < 0 Then Exit Sub
         Dim p As ListOfPlayers = _ListOfPlayers.Item(listBoxPlayerList.SelectedIndex)
-        p.aggression = CInt(textBoxAgression.Text)
-        _ListOfPlayers.Add(p)
+        If IsNumeric(textBoxAgression.Text) Then p.aggression = CInt(textBoxAgression.Text)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = p
 
         Dim s = TryCast(sender, TextBox)
         If s IsNot Nothing Then
@@ -327,9 +335,10 @@ Partial Public Class Form1
     ''' Same validation and colouring as textBoxShotPwr_TextChanged. The value goes to p.gkskill.
     ''' </summary>
     Private Sub textBoxGKSkill_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles textBoxGKSkill.TextChanged
+        If listBoxPlayerList.SelectedIndex < 0 Then Exit Sub
         Dim p As ListOfPlayers = _ListOfPlayers.Item(listBoxPlayerList.SelectedIndex)
-        p.gkskill = CInt(textBoxGKSkill.Text)
-        _ListOfPlayers.Add(p)
+        If IsNumeric(textBoxGKSkill.Text) Then p.gkskill = CInt(textBoxGKSkill.Text)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = p
 
         Dim s = TryCast(sender, TextBox)
         If s IsNot Nothing Then
@@ -365,9 +374,10 @@ Partial Public Class Form1
     ''' Same validation and colouring as textBoxShotPwr_TextChanged. The value goes to p.teamwork.
     ''' </summary>
     Private Sub textBoxTeamWork_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles textBoxTeamWork.TextChanged
+        If listBoxPlayerList.SelectedIndex < 0 Then Exit Sub
         Dim p As ListOfPlayers = _ListOfPlayers.Item(listBoxPlayerList.SelectedIndex)
-        p.teamwork = CInt(textBoxTeamWork.Text)
-        _ListOfPlayers.Add(p)
+        If IsNumeric(textBoxTeamWork.Text) Then p.teamwork = CInt(textBoxTeamWork.Text)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = p
 
         Dim s = TryCast(sender, TextBox)
         If s IsNot Nothing Then
@@ -406,234 +416,260 @@ Partial Public Class Form1
     ''' whichever player is selected at that moment.
     ''' </summary>
     Private Sub checkBoxDribling_CheckedChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles checkBoxDribling.CheckedChanged
+        If listBoxPlayerList.SelectedIndex < 0 Then Exit Sub
         Dim p As ListOfPlayers = _ListOfPlayers.Item(listBoxPlayerList.SelectedIndex)
         p.dribling = checkBoxDribling.Checked
-        _ListOfPlayers.Add(p)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = p
     End Sub
 
     ''' <summary>
     ''' Same pattern as checkBoxDribling. Stores p.tacticdrible.
     ''' </summary>
     Private Sub checkBoxTacticDribling_CheckedChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles checkBoxTacticDribling.CheckedChanged
+        If listBoxPlayerList.SelectedIndex < 0 Then Exit Sub
         Dim p As ListOfPlayers = _ListOfPlayers.Item(listBoxPlayerList.SelectedIndex)
         p.tacticdrible = checkBoxTacticDribling.Checked
-        _ListOfPlayers.Add(p)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = p
     End Sub
 
     ''' <summary>
     ''' Same pattern as checkBoxDribling. Stores p.positioning.
     ''' </summary>
     Private Sub checkBoxPositioning_CheckedChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles checkBoxPositioning.CheckedChanged
+        If listBoxPlayerList.SelectedIndex < 0 Then Exit Sub
         Dim p As ListOfPlayers = _ListOfPlayers.Item(listBoxPlayerList.SelectedIndex)
         p.positioning = checkBoxPositioning.Checked
-        _ListOfPlayers.Add(p)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = p
     End Sub
 
     ''' <summary>
     ''' Same pattern as checkBoxDribling. Stores p.reaction.
     ''' </summary>
     Private Sub checkBoxReaction_CheckedChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles checkBoxReaction.CheckedChanged
+        If listBoxPlayerList.SelectedIndex < 0 Then Exit Sub
         Dim p As ListOfPlayers = _ListOfPlayers.Item(listBoxPlayerList.SelectedIndex)
         p.reaction = checkBoxReaction.Checked
-        _ListOfPlayers.Add(p)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = p
     End Sub
 
     ''' <summary>
     ''' Same pattern as checkBoxDribling. Stores p.playmaking.
     ''' </summary>
     Private Sub checkBoxPlaymaking_CheckedChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles checkBoxPlaymaking.CheckedChanged
+        If listBoxPlayerList.SelectedIndex < 0 Then Exit Sub
         Dim p As ListOfPlayers = _ListOfPlayers.Item(listBoxPlayerList.SelectedIndex)
         p.playmaking = checkBoxPlaymaking.Checked
-        _ListOfPlayers.Add(p)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = p
     End Sub
 
     ''' <summary>
     ''' Same pattern as checkBoxDribling. Stores p.passing.
     ''' </summary>
     Private Sub checkBoxPassing_CheckedChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles checkBoxPassing.CheckedChanged
+        If listBoxPlayerList.SelectedIndex < 0 Then Exit Sub
         Dim p As ListOfPlayers = _ListOfPlayers.Item(listBoxPlayerList.SelectedIndex)
         p.passing = checkBoxPassing.Checked
-        _ListOfPlayers.Add(p)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = p
     End Sub
 
     ''' <summary>
     ''' Same pattern as checkBoxDribling. Stores p.scoring.
     ''' </summary>
     Private Sub checkBoxScoring_CheckedChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles checkBoxScoring.CheckedChanged
+        If listBoxPlayerList.SelectedIndex < 0 Then Exit Sub
         Dim p As ListOfPlayers = _ListOfPlayers.Item(listBoxPlayerList.SelectedIndex)
         p.scoring = checkBoxScoring.Checked
-        _ListOfPlayers.Add(p)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = p
     End Sub
 
     ''' <summary>
     ''' Same pattern as checkBoxDribling. Stores p.oneononescoring.
     ''' </summary>
     Private Sub checkBox1on1Scoring_CheckedChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles checkBox1on1Scoring.CheckedChanged
+        If listBoxPlayerList.SelectedIndex < 0 Then Exit Sub
         Dim p As ListOfPlayers = _ListOfPlayers.Item(listBoxPlayerList.SelectedIndex)
         p.oneononescoring = checkBox1on1Scoring.Checked
-        _ListOfPlayers.Add(p)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = p
     End Sub
 
     ''' <summary>
     ''' Same pattern as checkBoxDribling. Stores p.postplayer.
     ''' </summary>
     Private Sub checkBoxPostPlayer_CheckedChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles checkBoxPostPlayer.CheckedChanged
+        If listBoxPlayerList.SelectedIndex < 0 Then Exit Sub
         Dim p As ListOfPlayers = _ListOfPlayers.Item(listBoxPlayerList.SelectedIndex)
         p.postplayer = checkBoxPostPlayer.Checked
-        _ListOfPlayers.Add(p)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = p
     End Sub
 
     ''' <summary>
     ''' Same pattern as checkBoxDribling. Stores p.lines.
     ''' </summary>
     Private Sub checkBoxLines_CheckedChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles checkBoxLines.CheckedChanged
+        If listBoxPlayerList.SelectedIndex < 0 Then Exit Sub
         Dim p As ListOfPlayers = _ListOfPlayers.Item(listBoxPlayerList.SelectedIndex)
         p.lines = checkBoxLines.Checked
-        _ListOfPlayers.Add(p)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = p
     End Sub
 
     ''' <summary>
     ''' Same pattern as checkBoxDribling. Stores p.midleshoot.
     ''' </summary>
     Private Sub checkBoxMidleShooting_CheckedChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles checkBoxMidleShooting.CheckedChanged
+        If listBoxPlayerList.SelectedIndex < 0 Then Exit Sub
         Dim p As ListOfPlayers = _ListOfPlayers.Item(listBoxPlayerList.SelectedIndex)
         p.midleshoot = checkBoxMidleShooting.Checked
-        _ListOfPlayers.Add(p)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = p
     End Sub
 
     ''' <summary>
     ''' Same pattern as checkBoxDribling. Stores p.side.
     ''' </summary>
     Private Sub checkBoxSide_CheckedChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles checkBoxSide.CheckedChanged
+        If listBoxPlayerList.SelectedIndex < 0 Then Exit Sub
         Dim p As ListOfPlayers = _ListOfPlayers.Item(listBoxPlayerList.SelectedIndex)
         p.side = checkBoxSide.Checked
-        _ListOfPlayers.Add(p)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = p
     End Sub
 
     ''' <summary>
     ''' Same pattern as checkBoxDribling. Stores p.centre.
     ''' </summary>
     Private Sub checkBoxCentre_CheckedChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles checkBoxCentre.CheckedChanged
+        If listBoxPlayerList.SelectedIndex < 0 Then Exit Sub
         Dim p As ListOfPlayers = _ListOfPlayers.Item(listBoxPlayerList.SelectedIndex)
         p.centre = checkBoxCentre.Checked
-        _ListOfPlayers.Add(p)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = p
     End Sub
 
     ''' <summary>
     ''' Same pattern as checkBoxDribling. Stores p.penalties.
     ''' </summary>
     Private Sub checkBoxPenalties_CheckedChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles checkBoxPenalties.CheckedChanged
+        If listBoxPlayerList.SelectedIndex < 0 Then Exit Sub
         Dim p As ListOfPlayers = _ListOfPlayers.Item(listBoxPlayerList.SelectedIndex)
         p.penalties = checkBoxPenalties.Checked
-        _ListOfPlayers.Add(p)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = p
     End Sub
 
     ''' <summary>
     ''' Same pattern as checkBoxDribling. Stores p.onetouchpass.
     ''' </summary>
     Private Sub checkBox1TouchPass_CheckedChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles checkBox1TouchPass.CheckedChanged
+        If listBoxPlayerList.SelectedIndex < 0 Then Exit Sub
         Dim p As ListOfPlayers = _ListOfPlayers.Item(listBoxPlayerList.SelectedIndex)
         p.onetouchpass = checkBox1TouchPass.Checked
-        _ListOfPlayers.Add(p)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = p
     End Sub
 
     ''' <summary>
     ''' Same pattern as checkBoxDribling. Stores p.outside.
     ''' </summary>
     Private Sub checkBoxOutside_CheckedChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles checkBoxOutside.CheckedChanged
+        If listBoxPlayerList.SelectedIndex < 0 Then Exit Sub
         Dim p As ListOfPlayers = _ListOfPlayers.Item(listBoxPlayerList.SelectedIndex)
         p.outside = checkBoxOutside.Checked
-        _ListOfPlayers.Add(p)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = p
     End Sub
 
     ''' <summary>
     ''' Same pattern as checkBoxDribling. Stores p.marking.
     ''' </summary>
     Private Sub checkBoxMarking_CheckedChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles checkBoxMarking.CheckedChanged
+        If listBoxPlayerList.SelectedIndex < 0 Then Exit Sub
         Dim p As ListOfPlayers = _ListOfPlayers.Item(listBoxPlayerList.SelectedIndex)
         p.marking = checkBoxMarking.Checked
-        _ListOfPlayers.Add(p)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = p
     End Sub
 
     ''' <summary>
     ''' Same pattern as checkBoxDribling. Stores p.sliding.
     ''' </summary>
     Private Sub checkBoxSliding_CheckedChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles checkBoxSliding.CheckedChanged
+        If listBoxPlayerList.SelectedIndex < 0 Then Exit Sub
         Dim p As ListOfPlayers = _ListOfPlayers.Item(listBoxPlayerList.SelectedIndex)
         p.sliding = checkBoxSliding.Checked
-        _ListOfPlayers.Add(p)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = p
     End Sub
 
     ''' <summary>
     ''' Same pattern as checkBoxDribling. Stores p.covering.
     ''' </summary>
     Private Sub checkBoxCovering_CheckedChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles checkBoxCovering.CheckedChanged
+        If listBoxPlayerList.SelectedIndex < 0 Then Exit Sub
         Dim p As ListOfPlayers = _ListOfPlayers.Item(listBoxPlayerList.SelectedIndex)
         p.covering = checkBoxCovering.Checked
-        _ListOfPlayers.Add(p)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = p
     End Sub
 
     ''' <summary>
     ''' Same pattern as checkBoxDribling. Stores p.dlinecontrol.
     ''' </summary>
     Private Sub checkBoxDLineControl_CheckedChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles checkBoxDLineControl.CheckedChanged
+        If listBoxPlayerList.SelectedIndex < 0 Then Exit Sub
         Dim p As ListOfPlayers = _ListOfPlayers.Item(listBoxPlayerList.SelectedIndex)
         p.dlinecontrol = checkBoxDLineControl.Checked
-        _ListOfPlayers.Add(p)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = p
     End Sub
 
     ''' <summary>
     ''' Same pattern as checkBoxDribling. Stores p.penaltystop.
     ''' </summary>
     Private Sub checkBoxPenaltyStopper_CheckedChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles checkBoxPenaltyStopper.CheckedChanged
+        If listBoxPlayerList.SelectedIndex < 0 Then Exit Sub
         Dim p As ListOfPlayers = _ListOfPlayers.Item(listBoxPlayerList.SelectedIndex)
         p.penaltystop = checkBoxPenaltyStopper.Checked
-        _ListOfPlayers.Add(p)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = p
     End Sub
 
     ''' <summary>
     ''' Same pattern as checkBoxDribling. Stores p.oneononestop.
     ''' </summary>
     Private Sub checkBox1on1Stopper_CheckedChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles checkBox1on1Stopper.CheckedChanged
+        If listBoxPlayerList.SelectedIndex < 0 Then Exit Sub
         Dim p As ListOfPlayers = _ListOfPlayers.Item(listBoxPlayerList.SelectedIndex)
         p.oneononestop = checkBox1on1Stopper.Checked
-        _ListOfPlayers.Add(p)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = p
     End Sub
 
     ''' <summary>
     ''' Same pattern as checkBoxDribling. Stores p.longthrow.
     ''' </summary>
     Private Sub checkBoxLongThrow_CheckedChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles checkBoxLongThrow.CheckedChanged
+        If listBoxPlayerList.SelectedIndex < 0 Then Exit Sub
         Dim p As ListOfPlayers = _ListOfPlayers.Item(listBoxPlayerList.SelectedIndex)
         p.longthrow = checkBoxLongThrow.Checked
-        _ListOfPlayers.Add(p)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = p
     End Sub
 
     ''' <summary>
     ''' Same pattern as checkBoxDribling. Stores p.quickturn.
     ''' </summary>
     Private Sub checkBoxQuickTurn_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles checkBoxQuickTurn.CheckedChanged
+        If listBoxPlayerList.SelectedIndex < 0 Then Exit Sub
         Dim p As ListOfPlayers = _ListOfPlayers.Item(listBoxPlayerList.SelectedIndex)
         p.quickturn = checkBoxQuickTurn.Checked
-        _ListOfPlayers.Add(p)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = p
     End Sub
 
     ''' <summary>
     ''' Same pattern as checkBoxDribling. Stores p.scooping.
     ''' </summary>
     Private Sub checkBoxScooping_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles checkBoxScooping.CheckedChanged
+        If listBoxPlayerList.SelectedIndex < 0 Then Exit Sub
         Dim p As ListOfPlayers = _ListOfPlayers.Item(listBoxPlayerList.SelectedIndex)
         p.scooping = checkBoxScooping.Checked
-        _ListOfPlayers.Add(p)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = p
     End Sub
 
     ''' <summary>
     ''' Same pattern as checkBoxDribling. Stores p.superSub.
     ''' </summary>
     Private Sub checkBoxSuperSub_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles checkBoxSuperSub.CheckedChanged
+        If listBoxPlayerList.SelectedIndex < 0 Then Exit Sub
         Dim p As ListOfPlayers = _ListOfPlayers.Item(listBoxPlayerList.SelectedIndex)
         p.superSub = checkBoxSuperSub.Checked
-        _ListOfPlayers.Add(p)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = p
     End Sub
 
     ''' <summary>
@@ -658,9 +694,10 @@ Partial Public Class Form1
             checkBoxlongRanger, checkBoxenforcer, checkBoxcoalPoacer, checkBoxdummyRun, _
             checkBoxfreeRoaming, checkBoxextraAttacker, checkBoxchasingBack, chackBoxtalisman, _
             checkBoxfoxintheBox}
+        If listBoxPlayerList.SelectedIndex < 0 Then Exit Sub
         Dim p As ListOfPlayers = _ListOfPlayers.Item(listBoxPlayerList.SelectedIndex)
         CallByName(p, "p" & (Array.IndexOf(cards, sender) + 1).ToString("00"), CallType.Let, CType(sender, CheckBox).Checked)
-        _ListOfPlayers.Add(p)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = p
     End Sub
 
     ''' <summary>
@@ -718,11 +755,12 @@ Partial Public Class Form1
     ''' wherever it sits in the list, and empty or non-numeric text throws FormatException.
     ''' </summary>
     Private Sub comboBoxDribbleStyle_SelectedIndexChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles comboBoxDribbleStyle.SelectedIndexChanged
+        If listBoxPlayerList.SelectedIndex < 0 Then Exit Sub
         Dim p As ListOfPlayers = _ListOfPlayers.Item(listBoxPlayerList.SelectedIndex)
-        ' The combo text is parsed here, after the player lookup. With no player selected, the
-        ' lookup throws before the text is read.
+        ' The combo text is parsed here, after the player lookup. With no player selected, nothing
+        ' is stored.
         p.dribblestyle = Integer.Parse(comboBoxDribbleStyle.Text)
-        _ListOfPlayers.Add(p)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = p
     End Sub
 
 
@@ -730,9 +768,10 @@ Partial Public Class Form1
     ''' Same pattern as comboBoxDribbleStyle. Stores p.fkstyle.
     ''' </summary>
     Private Sub comboBoxFKStyle_SelectedIndexChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles comboBoxFKStyle.SelectedIndexChanged
+        If listBoxPlayerList.SelectedIndex < 0 Then Exit Sub
         Dim p As ListOfPlayers = _ListOfPlayers.Item(listBoxPlayerList.SelectedIndex)
         p.fkstyle = Integer.Parse(comboBoxFKStyle.Text)
-        _ListOfPlayers.Add(p)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = p
     End Sub
 
 
@@ -740,36 +779,40 @@ Partial Public Class Form1
     ''' Same pattern as comboBoxDribbleStyle. Stores p.pkstyle.
     ''' </summary>
     Private Sub comboBoxPKStyle_SelectedIndexChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles comboBoxPKStyle.SelectedIndexChanged
+        If listBoxPlayerList.SelectedIndex < 0 Then Exit Sub
         Dim p As ListOfPlayers = _ListOfPlayers.Item(listBoxPlayerList.SelectedIndex)
         p.pkstyle = Integer.Parse(comboBoxPKStyle.Text)
-        _ListOfPlayers.Add(p)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = p
     End Sub
 
     ''' <summary>
     ''' Same pattern as comboBoxDribbleStyle. Stores p.dkstyle.
     ''' </summary>
     Private Sub comboBoxDKStyle_SelectedIndexChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles comboBoxDKStyle.SelectedIndexChanged
+        If listBoxPlayerList.SelectedIndex < 0 Then Exit Sub
         Dim p As ListOfPlayers = _ListOfPlayers.Item(listBoxPlayerList.SelectedIndex)
         p.dkstyle = Integer.Parse(comboBoxDKStyle.Text)
-        _ListOfPlayers.Add(p)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = p
     End Sub
 
     ''' <summary>
     ''' Same pattern as comboBoxDribbleStyle. Stores p.goalceleb1.
     ''' </summary>
     Private Sub comboBoxGoalCeleb1_SelectedIndexChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles comboBoxGoalCeleb1.SelectedIndexChanged
+        If listBoxPlayerList.SelectedIndex < 0 Then Exit Sub
         Dim p As ListOfPlayers = _ListOfPlayers.Item(listBoxPlayerList.SelectedIndex)
         p.goalceleb1 = Integer.Parse(comboBoxGoalCeleb1.Text)
-        _ListOfPlayers.Add(p)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = p
     End Sub
 
     ''' <summary>
     ''' Same pattern as comboBoxDribbleStyle. Stores p.goalceleb2.
     ''' </summary>
     Private Sub comboBoxGoalCeleb2_SelectedIndexChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles comboBoxGoalCeleb2.SelectedIndexChanged
+        If listBoxPlayerList.SelectedIndex < 0 Then Exit Sub
         Dim p As ListOfPlayers = _ListOfPlayers.Item(listBoxPlayerList.SelectedIndex)
         p.goalceleb2 = Integer.Parse(comboBoxGoalCeleb2.Text)
-        _ListOfPlayers.Add(p)
+        _ListOfPlayers(listBoxPlayerList.SelectedIndex) = p
     End Sub
 
     Private Sub AboutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutToolStripMenuItem.Click

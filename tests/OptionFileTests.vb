@@ -113,6 +113,43 @@ Public Class OptionFileTests
     End Sub
 
     <Fact>
+    Public Sub EditsReplaceThePlayerAndAClearedBoxKeepsItsValue()
+        Dim file = MakeEditBin()
+        Run(Sub()
+                Dim main = NewForm1()
+                OpenOF(main, file)
+                Dim players = CType(Member(main, "_ListOfPlayers"), List(Of Form1.ListOfPlayers))
+                ClickRow(main.listBoxPlayerList, 3)
+                Ctl(Of TextBox)(main, "textBoxPlayerName").Text = "Renamed"
+                Ctl(Of CheckBox)(main, "checkBoxDribling").Checked = True
+                Ctl(Of ComboBox)(main, "comboBoxDribbleStyle").SelectedItem = "3"
+                For Each name In {"textBoxShotPwr", "textBoxMentality", "textBoxAge", "textBoxPlayerSpacing"}
+                    Dim box = Ctl(Of TextBox)(main, name)
+                    box.Text = "88"
+                    box.Text = ""
+                    box.Text = "x"
+                Next
+                Assert.Equal("", Text(main, "textBoxShotPwr"))
+                ClickRow(main.listBoxPlayerList, 4)
+                Assert.Equal(7285, players.Count)
+                Assert.Equal("Renamed", players(3).name)
+                Assert.True(players(3).dribling)
+                Assert.Equal(3, players(3).dribblestyle)
+                Assert.Equal({88, 88, 88, 88}, {players(3).shotpower, players(3).mentality, players(3).age, players(3).spacing})
+
+                ' Letting go of the row also runs the list's own handler, which fails with no row.
+                Try
+                    main.listBoxPlayerList.ClearSelected()
+                Catch ex As ArgumentOutOfRangeException
+                End Try
+                Ctl(Of TextBox)(main, "textBoxPlayerName").Text = "Nobody"
+                Ctl(Of TextBox)(main, "textBoxShotPwr").Text = "50"
+                Assert.Equal("Player 4", players(4).name)
+                Assert.Equal(7285, players.Count)
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub AcceptWritesTheEditedPlayerAndAgeIntoTheFile()
         Dim file = MakeEditBin()
         Dim before = IO.File.ReadAllBytes(file)
