@@ -73,8 +73,6 @@ Partial Public Class Form1
                 ' edited keep their original values.
                 Buffer.BlockCopy(b1, 0, b2, 298 + i * 220, 220)
 
-                i = i + 1
-
             End With
         Next
         For i As Integer = 0 To listBoxPlayerList.SelectedIndex
@@ -121,8 +119,6 @@ Partial Public Class Form1
 
                 Buffer.BlockCopy(b1, 0, b2, 296 + i * 220, 220)
 
-                i = i + 1
-
             End With
 
         Next
@@ -141,6 +137,7 @@ Partial Public Class Form1
         If _ListOfPlayers.Count = 0 Then
             Return
         End If
+        If listBoxPlayerList.SelectedIndex < 0 Then Return
 
         Dim b1() As Byte
         Dim b2() As Byte
@@ -504,212 +501,216 @@ Partial Public Class Form1
         ' FileMode.Open keeps the existing contents and length, so only the bytes at the positions
         ' set below change. The file exists here because it was just written.
         bw = New BinaryWriter(File.Open(TextBox3.Text, FileMode.Open))
+        Try
 
-        ' This loop runs exactly once, with i equal to the selected index.
-        For i As Integer = listBoxPlayerList.SelectedIndex To listBoxPlayerList.SelectedIndex
-
-            ' The age sits at 470 + i * 220, which is 172 bytes into record i as framed by the 298
-            ' base. For example, i = 1 gives 690.
-            bw.BaseStream.Position = 470 + (i * 220)
-
-
-            Dim B As Byte
-            ' The text converts implicitly to Byte. Non-numeric text throws, and numbers outside 0
-            ' to 255 overflow.
-            B = textBoxAge.Text
-
-
-            ' The file stores the age minus 15. For example, 25 is stored as 10.
-            bw.Write(B - 15)
-
-
-        Next
-
-        ' The combo text is matched exactly. Each known name writes a fixed 16-bit value at 456 +
-        ' i * 220, which is 158 bytes into the record framed by the 298 base.
-        If comboBoxBoots.Text = "Adidas Predator" Then
-
-
+            ' This loop runs exactly once, with i equal to the selected index.
             For i As Integer = listBoxPlayerList.SelectedIndex To listBoxPlayerList.SelectedIndex
-                bw.BaseStream.Position = 456 + (i * 220)
 
-                Dim S5 As Short
-                ' The string converts to Short at assignment. Any value here must fit in -32768 to
-                ' 32767, or the assignment overflows.
-                S5 = "8192"
-                bw.Write(S5)
+                ' The age sits at 470 + i * 220, which is 172 bytes into record i as framed by the 298
+                ' base. For example, i = 1 gives 690.
+                bw.BaseStream.Position = 470 + (i * 220)
 
-                ' There is no Using block, so each branch closes the writer itself. Closing
-                ' flushes the written bytes to the file.
-                bw.Close()
+
+                Dim B As Byte
+                ' The text converts implicitly to Byte. Non-numeric text throws, and numbers outside 0
+                ' to 255 overflow.
+                B = textBoxAge.Text
+
+
+                ' The file stores the age minus 15 in one byte. For example, 25 is stored as 10.
+                bw.Write(CByte(B - 15))
+
+
             Next
 
-        ElseIf comboBoxBoots.Text = "Adidas Adipur" Then
+            ' The combo text is matched exactly. Each known name writes a fixed 16-bit value at 456 +
+            ' i * 220, which is 158 bytes into the record framed by the 298 base.
+            If comboBoxBoots.Text = "Adidas Predator" Then
 
 
-            For i As Integer = listBoxPlayerList.SelectedIndex To listBoxPlayerList.SelectedIndex
-                bw.BaseStream.Position = 456 + (i * 220)
+                For i As Integer = listBoxPlayerList.SelectedIndex To listBoxPlayerList.SelectedIndex
+                    bw.BaseStream.Position = 456 + (i * 220)
 
-                Dim S4 As UShort
-                ' 33552 is above Short.MaxValue (32767), so it has to be held in a UShort. Short
-                ' and UShort both write two little-endian bytes.
-                S4 = "33552"
-                bw.Write(S4)
+                    Dim S5 As Short
+                    ' The string converts to Short at assignment. Any value here must fit in -32768 to
+                    ' 32767, or the assignment overflows.
+                    S5 = "8192"
+                    bw.Write(S5)
 
+                    ' There is no Using block, so each branch closes the writer itself. Closing
+                    ' flushes the written bytes to the file.
+                    bw.Close()
+                Next
+
+            ElseIf comboBoxBoots.Text = "Adidas Adipur" Then
+
+
+                For i As Integer = listBoxPlayerList.SelectedIndex To listBoxPlayerList.SelectedIndex
+                    bw.BaseStream.Position = 456 + (i * 220)
+
+                    Dim S4 As UShort
+                    ' 33552 is above Short.MaxValue (32767), so it has to be held in a UShort. Short
+                    ' and UShort both write two little-endian bytes.
+                    S4 = "33552"
+                    bw.Write(S4)
+
+                    bw.Close()
+                Next
+
+            ElseIf comboBoxBoots.Text = "Adidas F50" Then
+
+
+                For i As Integer = listBoxPlayerList.SelectedIndex To listBoxPlayerList.SelectedIndex
+                    bw.BaseStream.Position = 456 + (i * 220)
+
+                    Dim S3 As Short
+                    S3 = "25376"
+                    bw.Write(S3)
+
+                    bw.Close()
+                Next
+            ElseIf comboBoxBoots.Text = "Nike Mercurial Vapor" Then
+
+
+                For i As Integer = listBoxPlayerList.SelectedIndex To listBoxPlayerList.SelectedIndex
+                    bw.BaseStream.Position = 456 + (i * 220)
+
+                    Dim S8 As UShort
+                    S8 = "49152"
+                    bw.Write(S8)
+
+                    bw.Close()
+                Next
+            ElseIf comboBoxBoots.Text = "Nike 2" Then
+
+
+                For i As Integer = listBoxPlayerList.SelectedIndex To listBoxPlayerList.SelectedIndex
+                    bw.BaseStream.Position = 456 + (i * 220)
+
+                    Dim S7 As UShort
+                    S7 = "57360"
+                    bw.Write(S7)
+
+                    bw.Close()
+                Next
+            ElseIf comboBoxBoots.Text = "Nike 3" Then
+
+
+                For i As Integer = listBoxPlayerList.SelectedIndex To listBoxPlayerList.SelectedIndex
+                    bw.BaseStream.Position = 456 + (i * 220)
+
+                    Dim S2 As Short
+                    S2 = "785"
+                    bw.Write(S2)
+
+                    bw.Close()
+                Next
+            ElseIf comboBoxBoots.Text = "Nike 4" Then
+
+
+                For i As Integer = listBoxPlayerList.SelectedIndex To listBoxPlayerList.SelectedIndex
+                    bw.BaseStream.Position = 456 + (i * 220)
+
+                    Dim S1 As UShort
+                    S1 = "41136"
+                    bw.Write(S1)
+
+                    bw.Close()
+                Next
+            ElseIf comboBoxBoots.Text = "Black Standard" Then
+
+
+                For i As Integer = listBoxPlayerList.SelectedIndex To listBoxPlayerList.SelectedIndex
+                    bw.BaseStream.Position = 456 + (i * 220)
+
+                    Dim T1 As UShort
+                    T1 = "33329"
+                    bw.Write(T1)
+
+                    bw.Close()
+
+                Next
+            ElseIf comboBoxBoots.Text = "White Standard" Then
+
+
+                For i As Integer = listBoxPlayerList.SelectedIndex To listBoxPlayerList.SelectedIndex
+                    bw.BaseStream.Position = 456 + (i * 220)
+
+                    Dim T2 As UShort
+                    T2 = "41489"
+                    bw.Write(T2)
+
+                    bw.Close()
+
+                Next
+            ElseIf comboBoxBoots.Text = "Red Standard" Then
+
+
+                For i As Integer = listBoxPlayerList.SelectedIndex To listBoxPlayerList.SelectedIndex
+                    bw.BaseStream.Position = 456 + (i * 220)
+
+                    Dim T3 As UShort
+                    T3 = "65041"
+                    bw.Write(T3)
+
+                    bw.Close()
+                Next
+            ElseIf comboBoxBoots.Text = "Yellow/Gold Standard" Then
+
+
+                For i As Integer = listBoxPlayerList.SelectedIndex To listBoxPlayerList.SelectedIndex
+                    bw.BaseStream.Position = 456 + (i * 220)
+
+                    Dim T4 As Short
+                    T4 = "8210"
+                    bw.Write(T4)
+
+                    bw.Close()
+                Next
+            ElseIf comboBoxBoots.Text = "Black-Red Adidas Predator" Then
+
+
+                For i As Integer = listBoxPlayerList.SelectedIndex To listBoxPlayerList.SelectedIndex
+                    bw.BaseStream.Position = 456 + (i * 220)
+
+                    Dim T5 As Short
+                    T5 = "16912"
+                    bw.Write(T5)
+
+                    bw.Close()
+                Next
+            ElseIf comboBoxBoots.Text = "Puma 1" Then
+
+
+                For i As Integer = listBoxPlayerList.SelectedIndex To listBoxPlayerList.SelectedIndex
+                    bw.BaseStream.Position = 456 + (i * 220)
+
+                    Dim T6 As Short
+                    T6 = "16641"
+                    bw.Write(T6)
+
+                    bw.Close()
+                Next
+            ElseIf comboBoxBoots.Text = "Puma 2" Then
+
+
+                For i As Integer = listBoxPlayerList.SelectedIndex To listBoxPlayerList.SelectedIndex
+                    bw.BaseStream.Position = 456 + (i * 220)
+
+                    Dim T7 As Short
+                    T7 = "8721"
+                    bw.Write(T7)
+
+                    bw.Close()
+                Next
+            Else
+                ' Unrecognised boot text writes nothing here, but the writer still has to be closed to
+                ' release the file handle.
                 bw.Close()
-            Next
-
-        ElseIf comboBoxBoots.Text = "Adidas F50" Then
-
-
-            For i As Integer = listBoxPlayerList.SelectedIndex To listBoxPlayerList.SelectedIndex
-                bw.BaseStream.Position = 456 + (i * 220)
-
-                Dim S3 As Short
-                S3 = "25376"
-                bw.Write(S3)
-
-                bw.Close()
-            Next
-        ElseIf comboBoxBoots.Text = "Nike Mercurial Vapor" Then
-
-
-            For i As Integer = listBoxPlayerList.SelectedIndex To listBoxPlayerList.SelectedIndex
-                bw.BaseStream.Position = 456 + (i * 220)
-
-                Dim S8 As UShort
-                S8 = "49152"
-                bw.Write(S8)
-
-                bw.Close()
-            Next
-        ElseIf comboBoxBoots.Text = "Nike 2" Then
-
-
-            For i As Integer = listBoxPlayerList.SelectedIndex To listBoxPlayerList.SelectedIndex
-                bw.BaseStream.Position = 456 + (i * 220)
-
-                Dim S7 As UShort
-                S7 = "57360"
-                bw.Write(S7)
-
-                bw.Close()
-            Next
-        ElseIf comboBoxBoots.Text = "Nike 3" Then
-
-
-            For i As Integer = listBoxPlayerList.SelectedIndex To listBoxPlayerList.SelectedIndex
-                bw.BaseStream.Position = 456 + (i * 220)
-
-                Dim S2 As Short
-                S2 = "785"
-                bw.Write(S2)
-
-                bw.Close()
-            Next
-        ElseIf comboBoxBoots.Text = "Nike 4" Then
-
-
-            For i As Integer = listBoxPlayerList.SelectedIndex To listBoxPlayerList.SelectedIndex
-                bw.BaseStream.Position = 456 + (i * 220)
-
-                Dim S1 As UShort
-                S1 = "41136"
-                bw.Write(S1)
-
-                bw.Close()
-            Next
-        ElseIf comboBoxBoots.Text = "Black Standard" Then
-
-
-            For i As Integer = listBoxPlayerList.SelectedIndex To listBoxPlayerList.SelectedIndex
-                bw.BaseStream.Position = 456 + (i * 220)
-
-                Dim T1 As UShort
-                T1 = "33329"
-                bw.Write(T1)
-
-                bw.Close()
-
-            Next
-        ElseIf comboBoxBoots.Text = "White Standard" Then
-
-
-            For i As Integer = listBoxPlayerList.SelectedIndex To listBoxPlayerList.SelectedIndex
-                bw.BaseStream.Position = 456 + (i * 220)
-
-                Dim T2 As UShort
-                T2 = "41489"
-                bw.Write(T2)
-
-                bw.Close()
-
-            Next
-        ElseIf comboBoxBoots.Text = "Red Standard" Then
-
-
-            For i As Integer = listBoxPlayerList.SelectedIndex To listBoxPlayerList.SelectedIndex
-                bw.BaseStream.Position = 456 + (i * 220)
-
-                Dim T3 As UShort
-                T3 = "65041"
-                bw.Write(T3)
-
-                bw.Close()
-            Next
-        ElseIf comboBoxBoots.Text = "Yellow/Gold Standard" Then
-
-
-            For i As Integer = listBoxPlayerList.SelectedIndex To listBoxPlayerList.SelectedIndex
-                bw.BaseStream.Position = 456 + (i * 220)
-
-                Dim T4 As Short
-                T4 = "8210"
-                bw.Write(T4)
-
-                bw.Close()
-            Next
-        ElseIf comboBoxBoots.Text = "Black-Red Adidas Predator" Then
-
-
-            For i As Integer = listBoxPlayerList.SelectedIndex To listBoxPlayerList.SelectedIndex
-                bw.BaseStream.Position = 456 + (i * 220)
-
-                Dim T5 As Short
-                T5 = "16912"
-                bw.Write(T5)
-
-                bw.Close()
-            Next
-        ElseIf comboBoxBoots.Text = "Puma 1" Then
-
-
-            For i As Integer = listBoxPlayerList.SelectedIndex To listBoxPlayerList.SelectedIndex
-                bw.BaseStream.Position = 456 + (i * 220)
-
-                Dim T6 As Short
-                T6 = "16641"
-                bw.Write(T6)
-
-                bw.Close()
-            Next
-        ElseIf comboBoxBoots.Text = "Puma 2" Then
-
-
-            For i As Integer = listBoxPlayerList.SelectedIndex To listBoxPlayerList.SelectedIndex
-                bw.BaseStream.Position = 456 + (i * 220)
-
-                Dim T7 As Short
-                T7 = "8721"
-                bw.Write(T7)
-
-                bw.Close()
-            Next
-        Else
-            ' Unrecognised boot text writes nothing here, but the writer still has to be closed to
-            ' release the file handle.
+            End If
+        Finally
             bw.Close()
-        End If
+        End Try
 
     End Sub
 

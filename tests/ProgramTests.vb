@@ -167,6 +167,64 @@ Public Class ProgramTests
         Return plain.ToArray()
     End Function
 
+    ''' <summary>An online database file beside the option file: 220-byte records from 298, all bytes 170.</summary>
+    Private Shared Function MakeDatabase(file As String) As String
+        Dim db = Path.Combine(Path.GetDirectoryName(file), "db.bin")
+        IO.File.WriteAllBytes(db, Enumerable.Repeat(CByte(170), 298 + 8 * 220).ToArray())
+        Return db
+    End Function
+
+    ''' <summary>The name read through the window of a database record.</summary>
+    Private Shared Function DbName(data As Byte(), k As Integer) As String
+        Dim current As New PESLib.Player.Player(data.Skip(298 + k * 220).Take(220).ToArray())
+        Return New PESLib.Player.PlayerName().Name
+    End Function
+
+    <Fact>
+    Public Sub OnlineDatabaseSaveWritesEveryPlayerUpToTheSelectedOne()
+        Dim file = MakeEditBin()
+        Dim db = MakeDatabase(file)
+        Run(Sub()
+                Dim main = NewForm1()
+                OpenOF(main, file)
+                ClickRow(main.listBoxPlayerList, 3)
+                Ctl(Of TextBox)(main, "TextBox3").Text = db
+                Raise(main, "SaveToolStripMenuItem_Click")
+            End Sub)
+        Dim data = IO.File.ReadAllBytes(db)
+        For k = 0 To 3
+            Assert.Equal("Player " & k, DbName(data, k))
+            Dim current As New PESLib.Player.Player(data.Skip(296 + k * 220).Take(220).ToArray())
+            Assert.Equal(40 + k, New PESLib.Player.Abilities().Attack)
+        Next
+        Assert.Equal(170, CInt(data(298 + 4 * 220)))
+    End Sub
+
+    <Fact>
+    Public Sub OnlineDatabaseAcceptWritesTheAgeAsOneByteAndNothingWithoutARow()
+        Dim file = MakeEditBin()
+        Dim db = MakeDatabase(file)
+        Run(Sub()
+                Dim main = NewForm1()
+                OpenOF(main, file)
+                ClickRow(main.listBoxPlayerList, 1)
+                Ctl(Of TextBox)(main, "TextBox3").Text = db
+                Ctl(Of TextBox)(main, "textBoxAge").Text = "25"
+                Raise(main, "Button1_Click")
+                ' Letting go of the row also runs the list's own handler, which fails with no row.
+                Try
+                    main.listBoxPlayerList.ClearSelected()
+                Catch ex As ArgumentOutOfRangeException
+                End Try
+                Ctl(Of TextBox)(main, "textBoxAge").Text = "25"
+                Raise(main, "Button1_Click")
+            End Sub)
+        Dim data = IO.File.ReadAllBytes(db)
+        Assert.Equal({10, 170, 170, 170}, data.Skip(470 + 220).Take(4).Select(Function(b) CInt(b)))
+        Assert.Equal("Player 1", DbName(data, 1))
+        Assert.Equal(Enumerable.Repeat(170, 298), data.Take(298).Select(Function(b) CInt(b)))
+    End Sub
+
     <Fact>
     Public Sub StadiumExportWritesOneLinePerItem()
         Dim csv = Path.Combine(Application.StartupPath, "output", "Stadium.csv")
