@@ -9,11 +9,12 @@ Partial Public Class Form1
 #Region "Methods"
     ''' <summary>
     ''' Runs the whole save in one fixed sequence. Copy the chosen file to Temp, decompress it,
-    ''' apply each enabled section to unnamed_11.bin.unzlib in source order, recompress, swap the
-    ''' result in for the original, then write the stadium byte. Nothing happens if the dialog is
-    ''' cancelled.
+    ''' apply each enabled section to unnamed_11.bin.unzlib in source order, write the stadium byte
+    ''' into it, recompress, swap the result in for the original. Nothing happens if no team is
+    ''' selected or the dialog is cancelled.
     ''' </summary>
     Private Sub ButtonSaveTeamDB_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonSaveTeamDB.Click, Button5.Click
+        If listBoxTeamList.SelectedIndex < 0 Then Exit Sub
         '''''''''''
         'OPEN FILE
         '''''''''''
@@ -96,9 +97,7 @@ Partial Public Class Form1
                 ' Cycle through all selected players
                 For i1 As Int32 = Me.listBoxTeamList.SelectedIndex To _
                     Me.listBoxTeamList.SelectedIndex
-                    ' There is exactly one pass, for the selected team index. With no selection
-                    ' SelectedIndex is -1; the 148-stride offsets then point one record before the
-                    ' base, and the 1140-stride ones go negative and make BlockCopy throw.
+                    ' There is exactly one pass, for the selected team index.
                     Dim pl1 As ListOfPlayers = _ListOfPlayers(i1)
                     ' This is the offset of a 148-byte window with a 148-byte stride per index.
                     ' For index 3 it is 401206 + 444 = 401650. The name window starts at 401132
@@ -1744,6 +1743,34 @@ Partial Public Class Form1
                 IO.File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_11.bin.unzlib", allZlibBytes40)
             End If
 
+            ' FileMode.Open requires the file to exist and opens it for reading and writing. The
+            ' stadium offset below is one of the decompressed data, like the sections' offsets,
+            ' so the byte goes into the .unzlib before it is recompressed.
+            Dim streamer1 As New System.IO.BinaryWriter _
+             (System.IO.File.Open(Application.StartupPath & "\Temp\unnamed_11.bin.unzlib", IO.FileMode.Open))
+
+            Try
+                ' This is one pass for the selected team index, like the sections above.
+                For i1 As Int32 = Me.listBoxTeamList.SelectedIndex To _
+                 Me.listBoxTeamList.SelectedIndex
+                    ' The stadium position is 18 bytes past the zonal base, at 1214 + i * 1140. For
+                    ' index 3 that is 4634.
+                    streamer1.BaseStream.Position = 1214 + i1 * 1140
+                    Dim b1 As Byte
+                    ' This assignment compiles only with Option Strict Off, because the text is
+                    ' converted to Byte at run time. Only whole numbers 0 to 255 get through;
+                    ' fractions are rounded, so "12.5" becomes 12. Empty, non-numeric or out-of-range
+                    ' text throws here, before anything is recompressed, so the original file is
+                    ' left as it was.
+                    b1 = TextBoxHomeStadium.Text
+                    streamer1.Write(b1)
+                Next
+            Finally
+                ' Close flushes the written byte and releases the file handle, also when the
+                ' conversion throws. The compress step below opens this file again.
+                streamer1.Close()
+            End Try
+
             '''''''''''''
             ' Compress to Zlibtool.exe (c)
             '''''''''''''
@@ -1780,33 +1807,6 @@ Partial Public Class Form1
             ' Replace new File with orig File Path
             My.Computer.FileSystem.MoveFile(Application.StartupPath & "./Temp/unnamed_11.bin", _
                                              textBoxPfadunnamed_11.Text.ToString())
-
-            ' FileMode.Open requires the file to exist and opens it for reading and writing. At
-            ' this point it is the recompressed file now at the original path.
-            Dim streamer1 As New System.IO.BinaryWriter _
-             (System.IO.File.Open(Me.textBoxPfadunnamed_11.Text, IO.FileMode.Open))
-
-            ' This is one pass for the selected team index, like the sections above.
-            For i1 As Int32 = Me.listBoxTeamList.SelectedIndex To _
-             Me.listBoxTeamList.SelectedIndex
-                ' The stadium position is 18 bytes past the zonal base, at 1214 + i * 1140. For
-                ' index 3 that is 4634. It lies in the file at the original path, which now holds
-                ' the recompressed data.
-                streamer1.BaseStream.Position = 1214 + i1 * 1140
-                Dim b1 As Byte
-                ' This assignment compiles only with Option Strict Off, because the text is
-                ' converted to Byte at run time. Only whole numbers 0 to 255 get through;
-                ' fractions are rounded, so "12.5" becomes 12. Empty, non-numeric or out-of-range
-                ' text throws here, after the original has already been replaced by the
-                ' recompressed file, so that file keeps whatever stadium byte it had.
-                b1 = TextBoxHomeStadium.Text
-                streamer1.Write(b1)
-            Next
-
-            ' Close flushes the written byte and releases the file handle. Any later open of this
-            ' path depends on the handle being released here.
-            streamer1.Close()
-
 
             ' Tell the user that the changes were made and saved
             MessageBox.Show("Team´s relinked !!", "Done...", MessageBoxButtons.OK)

@@ -4,8 +4,8 @@ Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Runs on every change to the text, and each run appends one more entry to _ListOfPlayers. A
-    ''' team must be selected; index -1 makes the list indexer throw.
+    ''' Runs on every change to the text and stores the entry back at the selected team's index of
+    ''' _ListOfPlayers. A team must be selected; index -1 makes the list indexer throw.
     ''' </summary>
     Private Sub textBoxTeamsRename_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles textBoxTeamsRename.TextChanged
 
@@ -14,7 +14,7 @@ Partial Public Class Form1
         ' The injury field gets the new name with spaces replaced by underscores, so "Real Club"
         ' becomes "Real_Club".
         tempListOfPlayer.injury = textBoxTeamsRename.Text.Replace(" ", "_")
-        _ListOfPlayers.Add(tempListOfPlayer)
+        _ListOfPlayers(listBoxTeamList.SelectedIndex) = tempListOfPlayer
 
 
     End Sub

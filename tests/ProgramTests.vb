@@ -142,6 +142,45 @@ Public Class ProgramTests
         Assert.False(IO.File.Exists(Path.Combine(Application.StartupPath, "Temp", "unnamed_13.bin")))
     End Sub
 
+    <Fact>
+    Public Sub TeamSaveRenamesInPlaceAndStoresTheStadiumBeforeRepacking()
+        Dim file = MakeEditBin()
+        Dim original(409999) As Byte
+        For i = 0 To original.Length - 1
+            original(i) = CByte(i Mod 251)
+        Next
+        Dim teams = Path.Combine(Path.GetDirectoryName(file), "unnamed_11.bin")
+        IO.File.WriteAllBytes(teams, Zlib(original))
+        Dim folder = Environment.CurrentDirectory
+        Environment.CurrentDirectory = Path.Combine(Application.StartupPath, "Temp")
+        Try
+            Run(Sub()
+                    Dim main = NewForm1()
+                    ' No team list yet, so no team is selected: nothing is asked for.
+                    Answers.Enqueue(teams)
+                    Raise(main, "ButtonSaveTeamDB_Click")
+                    Assert.Equal(teams, Answers.Dequeue())
+                    main.CheckBoxEng.Checked = True
+                    OpenOF(main, file)
+                    main.listBoxTeamList.SelectedIndex = 2
+                    Dim players = CType(Member(main, "_ListOfPlayers"), IList)
+                    Dim count = players.Count
+                    Dim rename = Ctl(Of TextBox)(main, "textBoxTeamsRename")
+                    For Each c In "Club"
+                        rename.Text &= c
+                    Next
+                    Assert.Equal(count, players.Count)
+                    Ctl(Of TextBox)(main, "TextBoxHomeStadium").Text = "7"
+                    Answers.Enqueue(teams)
+                    Raise(main, "ButtonSaveTeamDB_Click")
+                    Assert.Contains("Done...: Team´s relinked !!", Messages)
+                End Sub)
+        Finally
+            Environment.CurrentDirectory = folder
+        End Try
+        Assert.Equal(7, CInt(Unzlib(IO.File.ReadAllBytes(teams))(1214 + 2 * 1140)))
+    End Sub
+
     ''' <summary>zlib data: 2-byte header, deflate, big-endian Adler-32.</summary>
     Private Shared Function Zlib(data As Byte()) As Byte()
         Dim packed As New MemoryStream()
