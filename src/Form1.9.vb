@@ -23,6 +23,7 @@ Partial Public Class Form1
     ''' selected player's age and boot model straight to disk.
     ''' </summary>
     Private Sub Button4_Click_2(sender As Object, e As EventArgs) Handles ButtonSavePlayerOF.Click
+        If listBoxPlayerList.SelectedIndex < 0 Then Exit Sub
 
         ' An empty list means no players are loaded. The file is not touched.
         If _ListOfPlayers.Count = 0 Then
@@ -94,7 +95,6 @@ Partial Public Class Form1
                 basicSettings.Nationality = listOfPlayer.nationality
 
                 Buffer.BlockCopy(byteArray, 0, playerFile, 341 * 2 + 8 + i * 220, 220)
-                Math.Max(Threading.Interlocked.Increment(i), i - 1)
             Next
 
             For i = 0 To listBoxPlayerList.SelectedIndex
@@ -327,150 +327,154 @@ Partial Public Class Form1
 
             ' FileMode.Open requires the file to already exist at the path in the text box.
             Dim aFileStream As New BinaryWriter(File.Open(textBoxPfad_PES2010_OF.Text, FileMode.Open))
-            ' This loop runs exactly once, for the selected player. With no selection
-            ' SelectedIndex is -1, which makes the stream position negative.
-            For i = listBoxPlayerList.SelectedIndex To listBoxPlayerList.SelectedIndex
-                aFileStream.BaseStream.Position = 854 + i * 220
-                ' The text must convert to a whole number from 0 to 255, or the conversion throws.
-                Dim Dez As Byte = textBoxAge.Text
-                ' The file stores the age minus 15, so an age of 25 is written as 10.
-                aFileStream.Write(Dez - 15)
-            Next
-
-
-            'habe nur die standart vorhandenen Möglichkeiten im 2011er OF belasse
-            If comboBoxBoots.Text = "Adidas Predator" Then
+            Try
+                ' This loop runs exactly once, for the selected player.
                 For i = listBoxPlayerList.SelectedIndex To listBoxPlayerList.SelectedIndex
-                    ' Boot data sits 456 bytes into each 220-byte block. For player 2 that is 456
-                    ' + 440 = 896.
-                    aFileStream.BaseStream.Position = 456 + i * 220
-                    Dim Dez As Short = "8192"
-                    aFileStream.Write(Dez)
-                    ' Closing here ends the writer, so no later branch can write. The Close at the
-                    ' end of the handler then runs on an already closed writer, which BinaryWriter
-                    ' accepts.
-                    aFileStream.Close()
-                Next
-            ElseIf comboBoxBoots.Text = "Adidas Adipur" Then
-                For i = listBoxPlayerList.SelectedIndex To listBoxPlayerList.SelectedIndex
-                    aFileStream.BaseStream.Position = 456 + i * 220
-                    ' Values above 32767 are declared UShort because they do not fit in a Short.
-                    ' Both types write two bytes, low byte first.
-                    Dim Dez As UShort = "33552"
-                    aFileStream.Write(Dez)
-                    aFileStream.Close()
+                    aFileStream.BaseStream.Position = 854 + i * 220
+                    ' The text must convert to a whole number from 0 to 255, or the conversion throws.
+                    Dim Dez As Byte = textBoxAge.Text
+                    ' The file stores the age minus 15 in one byte, so an age of 25 is written as 10.
+                    ' An age below 15 does not fit in the byte and throws.
+                    aFileStream.Write(CByte(Dez - 15))
                 Next
 
-            ElseIf comboBoxBoots.Text = "Adidas F50" Then
-                For i = listBoxPlayerList.SelectedIndex To listBoxPlayerList.SelectedIndex
-                    aFileStream.BaseStream.Position = 456 + i * 220
-                    Dim Dez As Short = "25376"
-                    aFileStream.Write(Dez)
-                    aFileStream.Close()
-                Next
-            End If
 
-            ' Every boot name is distinct, so at most one branch writes. Text that matches no name
-            ' leaves the boot bytes unchanged.
-            If comboBoxBoots.Text = "Nike Mercurial Vapor" Then
-                For i = listBoxPlayerList.SelectedIndex To listBoxPlayerList.SelectedIndex
-                    aFileStream.BaseStream.Position = 456 + i * 220
-                    Dim Dez As UShort = "49152"
-                    aFileStream.Write(Dez)
-                    aFileStream.Close()
-                Next
-            End If
+                'habe nur die standart vorhandenen Möglichkeiten im 2011er OF belasse
+                If comboBoxBoots.Text = "Adidas Predator" Then
+                    For i = listBoxPlayerList.SelectedIndex To listBoxPlayerList.SelectedIndex
+                        ' Boot data sits 456 bytes into each 220-byte block. For player 2 that is 456
+                        ' + 440 = 896.
+                        aFileStream.BaseStream.Position = 456 + i * 220
+                        Dim Dez As Short = "8192"
+                        aFileStream.Write(Dez)
+                        ' Closing here ends the writer, so no later branch can write. The Close at the
+                        ' end of the handler then runs on an already closed writer, which BinaryWriter
+                        ' accepts.
+                        aFileStream.Close()
+                    Next
+                ElseIf comboBoxBoots.Text = "Adidas Adipur" Then
+                    For i = listBoxPlayerList.SelectedIndex To listBoxPlayerList.SelectedIndex
+                        aFileStream.BaseStream.Position = 456 + i * 220
+                        ' Values above 32767 are declared UShort because they do not fit in a Short.
+                        ' Both types write two bytes, low byte first.
+                        Dim Dez As UShort = "33552"
+                        aFileStream.Write(Dez)
+                        aFileStream.Close()
+                    Next
 
-            If comboBoxBoots.Text = "Nike 2" Then
-                For i = listBoxPlayerList.SelectedIndex To listBoxPlayerList.SelectedIndex
-                    aFileStream.BaseStream.Position = 456 + i * 220
-                    Dim Dez As UShort = "57360"
-                    aFileStream.Write(Dez)
-                    aFileStream.Close()
-                Next
-            End If
+                ElseIf comboBoxBoots.Text = "Adidas F50" Then
+                    For i = listBoxPlayerList.SelectedIndex To listBoxPlayerList.SelectedIndex
+                        aFileStream.BaseStream.Position = 456 + i * 220
+                        Dim Dez As Short = "25376"
+                        aFileStream.Write(Dez)
+                        aFileStream.Close()
+                    Next
+                End If
 
-            If comboBoxBoots.Text = "Nike 3" Then
-                For i = listBoxPlayerList.SelectedIndex To listBoxPlayerList.SelectedIndex
-                    aFileStream.BaseStream.Position = 456 + i * 220
-                    Dim Dez As Short = "785"
-                    aFileStream.Write(Dez)
-                    aFileStream.Close()
-                Next
-            End If
+                ' Every boot name is distinct, so at most one branch writes. Text that matches no name
+                ' leaves the boot bytes unchanged.
+                If comboBoxBoots.Text = "Nike Mercurial Vapor" Then
+                    For i = listBoxPlayerList.SelectedIndex To listBoxPlayerList.SelectedIndex
+                        aFileStream.BaseStream.Position = 456 + i * 220
+                        Dim Dez As UShort = "49152"
+                        aFileStream.Write(Dez)
+                        aFileStream.Close()
+                    Next
+                End If
 
-            If comboBoxBoots.Text = "Nike 4" Then
-                For i = listBoxPlayerList.SelectedIndex To listBoxPlayerList.SelectedIndex
-                    aFileStream.BaseStream.Position = 456 + i * 220
-                    Dim Dez As UShort = "41136"
-                    aFileStream.Write(Dez)
-                    aFileStream.Close()
-                Next
-            End If
+                If comboBoxBoots.Text = "Nike 2" Then
+                    For i = listBoxPlayerList.SelectedIndex To listBoxPlayerList.SelectedIndex
+                        aFileStream.BaseStream.Position = 456 + i * 220
+                        Dim Dez As UShort = "57360"
+                        aFileStream.Write(Dez)
+                        aFileStream.Close()
+                    Next
+                End If
 
-            If comboBoxBoots.Text = "Black Standard" Then
-                For i = listBoxPlayerList.SelectedIndex To listBoxPlayerList.SelectedIndex
-                    aFileStream.BaseStream.Position = 456 + i * 220
-                    Dim Dez As UShort = "33329"
-                    aFileStream.Write(Dez)
-                    aFileStream.Close()
-                Next
-            End If
+                If comboBoxBoots.Text = "Nike 3" Then
+                    For i = listBoxPlayerList.SelectedIndex To listBoxPlayerList.SelectedIndex
+                        aFileStream.BaseStream.Position = 456 + i * 220
+                        Dim Dez As Short = "785"
+                        aFileStream.Write(Dez)
+                        aFileStream.Close()
+                    Next
+                End If
+
+                If comboBoxBoots.Text = "Nike 4" Then
+                    For i = listBoxPlayerList.SelectedIndex To listBoxPlayerList.SelectedIndex
+                        aFileStream.BaseStream.Position = 456 + i * 220
+                        Dim Dez As UShort = "41136"
+                        aFileStream.Write(Dez)
+                        aFileStream.Close()
+                    Next
+                End If
+
+                If comboBoxBoots.Text = "Black Standard" Then
+                    For i = listBoxPlayerList.SelectedIndex To listBoxPlayerList.SelectedIndex
+                        aFileStream.BaseStream.Position = 456 + i * 220
+                        Dim Dez As UShort = "33329"
+                        aFileStream.Write(Dez)
+                        aFileStream.Close()
+                    Next
+                End If
 
 
-            If comboBoxBoots.Text = "White Standard" Then
-                For i = listBoxPlayerList.SelectedIndex To listBoxPlayerList.SelectedIndex
-                    aFileStream.BaseStream.Position = 456 + i * 220
-                    Dim Dez As UShort = "41489"
-                    aFileStream.Write(Dez)
-                    aFileStream.Close()
-                Next
-            End If
+                If comboBoxBoots.Text = "White Standard" Then
+                    For i = listBoxPlayerList.SelectedIndex To listBoxPlayerList.SelectedIndex
+                        aFileStream.BaseStream.Position = 456 + i * 220
+                        Dim Dez As UShort = "41489"
+                        aFileStream.Write(Dez)
+                        aFileStream.Close()
+                    Next
+                End If
 
-            If comboBoxBoots.Text = "Red Standard" Then
-                For i = listBoxPlayerList.SelectedIndex To listBoxPlayerList.SelectedIndex
-                    aFileStream.BaseStream.Position = 456 + i * 220
-                    Dim Dez As UShort = "65041"
-                    aFileStream.Write(Dez)
-                    aFileStream.Close()
-                Next
-            End If
+                If comboBoxBoots.Text = "Red Standard" Then
+                    For i = listBoxPlayerList.SelectedIndex To listBoxPlayerList.SelectedIndex
+                        aFileStream.BaseStream.Position = 456 + i * 220
+                        Dim Dez As UShort = "65041"
+                        aFileStream.Write(Dez)
+                        aFileStream.Close()
+                    Next
+                End If
 
-            If comboBoxBoots.Text = "Yellow/Gold Standard" Then
-                For i = listBoxPlayerList.SelectedIndex To listBoxPlayerList.SelectedIndex
-                    aFileStream.BaseStream.Position = 456 + i * 220
-                    Dim Dez As Short = "8210"
-                    aFileStream.Write(Dez)
-                    aFileStream.Close()
-                Next
-            End If
-            If comboBoxBoots.Text = "Black-Red Adidas Predator" Then
-                For i = listBoxPlayerList.SelectedIndex To listBoxPlayerList.SelectedIndex
-                    aFileStream.BaseStream.Position = 456 + i * 220
-                    Dim Dez As Short = "16912"
-                    aFileStream.Write(Dez)
-                    aFileStream.Close()
-                Next
-            End If
-            If comboBoxBoots.Text = "Puma 1" Then
-                For i = listBoxPlayerList.SelectedIndex To listBoxPlayerList.SelectedIndex
-                    aFileStream.BaseStream.Position = 456 + i * 220
-                    Dim Dez As Short = "16641"
-                    aFileStream.Write(Dez)
-                    aFileStream.Close()
-                Next
-            End If
+                If comboBoxBoots.Text = "Yellow/Gold Standard" Then
+                    For i = listBoxPlayerList.SelectedIndex To listBoxPlayerList.SelectedIndex
+                        aFileStream.BaseStream.Position = 456 + i * 220
+                        Dim Dez As Short = "8210"
+                        aFileStream.Write(Dez)
+                        aFileStream.Close()
+                    Next
+                End If
+                If comboBoxBoots.Text = "Black-Red Adidas Predator" Then
+                    For i = listBoxPlayerList.SelectedIndex To listBoxPlayerList.SelectedIndex
+                        aFileStream.BaseStream.Position = 456 + i * 220
+                        Dim Dez As Short = "16912"
+                        aFileStream.Write(Dez)
+                        aFileStream.Close()
+                    Next
+                End If
+                If comboBoxBoots.Text = "Puma 1" Then
+                    For i = listBoxPlayerList.SelectedIndex To listBoxPlayerList.SelectedIndex
+                        aFileStream.BaseStream.Position = 456 + i * 220
+                        Dim Dez As Short = "16641"
+                        aFileStream.Write(Dez)
+                        aFileStream.Close()
+                    Next
+                End If
 
-            If comboBoxBoots.Text = "Puma 2" Then
-                For i = listBoxPlayerList.SelectedIndex To listBoxPlayerList.SelectedIndex
-                    aFileStream.BaseStream.Position = 456 + i * 220
-                    Dim Dez As Short = "8721"
-                    aFileStream.Write(Dez)
-                    aFileStream.Close()
-                Next
+                If comboBoxBoots.Text = "Puma 2" Then
+                    For i = listBoxPlayerList.SelectedIndex To listBoxPlayerList.SelectedIndex
+                        aFileStream.BaseStream.Position = 456 + i * 220
+                        Dim Dez As Short = "8721"
+                        aFileStream.Write(Dez)
+                        aFileStream.Close()
+                    Next
 
-            End If
-            aFileStream.Close()
+                End If
+            Finally
+                ' Also closes the writer when the age conversion throws, so the file is released.
+                aFileStream.Close()
+            End Try
 
 
         End If

@@ -150,6 +150,25 @@ Public Class OptionFileTests
     End Sub
 
     <Fact>
+    Public Sub OldPlayerSaveWritesTheAgeAsOneByte()
+        Dim file = MakeEditBin()
+        Dim data = IO.File.ReadAllBytes(file)
+        ' The old save ("Save Player Data ( OF ) alt") keeps player k's age at 854 + k * 220.
+        For b = 1515 To 1517
+            data(b) = 99
+        Next
+        IO.File.WriteAllBytes(file, data)
+        Run(Sub()
+                Dim main = NewForm1()
+                OpenOF(main, file)
+                ClickRow(main.listBoxPlayerList, 3)
+                Ctl(Of TextBox)(main, "textBoxAge").Text = "31"
+                Raise(main, "Button4_Click_2")
+            End Sub)
+        Assert.Equal({16, 99, 99, 99}, IO.File.ReadAllBytes(file).Skip(854 + 3 * 220).Take(4).Select(Function(b) CInt(b)))
+    End Sub
+
+    <Fact>
     Public Sub SpecialAbilitiesSurviveAcceptInTheirOwnBoxes()
         Dim file = MakeEditBin()
         Run(Sub()
