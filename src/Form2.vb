@@ -20,15 +20,14 @@ Public Class Form2
     Public Shared Function GetFileSize(ByVal path As String) As String
         Try
             Dim inf As New System.IO.FileInfo(path)
-            Dim siz As Single
+            Dim siz As Long
             If Not inf.Exists Then
                 siz = 0
             Else
                 siz = inf.Length
             End If
 
-            ' Length is held as Single, so sizes above 16777216 bytes get rounded; every branch
-            ' returns bare digits with no unit.
+            ' Every branch returns the exact byte count as bare digits with no unit.
             Select Case siz
                 Case 0 To 1023
                     Return siz

@@ -7,7 +7,7 @@ Public Class Size
     ''' </summary>
     Public Shared Function GetFileSize(ByVal path As String) As String
         Dim sz As System.IO.FileInfo
-        Dim len As Single
+        Dim len As Long
 
         Try
             sz = New System.IO.FileInfo(path)
@@ -15,24 +15,22 @@ Public Class Size
             If Not sz.Exists Then
                 len = 0
             Else
-                ' The Long length is stored in a Single, so very large sizes are not kept to the
-                ' exact byte.
                 len = sz.Length()
             End If
             Select Case len
-                ' Only this branch adds a unit, e.g. 512 gives "512 Bytes"; the zero fallbacks
-                ' spell "bytes" in lowercase.
+                ' Each branch scales to its unit, e.g. 512 gives "512 Bytes" and 1536 "1.50 KB";
+                ' the zero fallbacks spell "bytes" in lowercase.
                 Case 0 To 1023
                     GetFileSize = len & " Bytes"
 
                 Case 1024 To 1048575
-                    GetFileSize = Format(len, "")
+                    GetFileSize = Format(len / 1024, "0.00") & " KB"
 
-                Case 1048576 To 1043741823
-                    GetFileSize = Format(len, "")
+                Case 1048576 To 1073741823
+                    GetFileSize = Format(len / 1048576, "0.00") & " MB"
 
-                Case Is > 1043741823
-                    GetFileSize = Format(len, "")
+                Case Is > 1073741823
+                    GetFileSize = Format(len / 1073741824, "0.00") & " GB"
 
                 Case Else
                     GetFileSize = "0 bytes"

@@ -181,6 +181,15 @@ Public Class ProgramTests
         Assert.Equal(7, CInt(Unzlib(IO.File.ReadAllBytes(teams))(1214 + 2 * 1140)))
     End Sub
 
+    <Fact>
+    Public Sub FileSizeIsShownInItsUnit()
+        Dim file = Path.GetTempFileName()
+        IO.File.WriteAllBytes(file, New Byte(1535) {})
+        Assert.Equal(Format(1.5, "0.00") & " KB", WindowsApplication18.Size.GetFileSize(file))
+        IO.File.WriteAllBytes(file, New Byte(3 * 1048576 - 1) {})
+        Assert.Equal(Format(3, "0.00") & " MB", WindowsApplication18.Size.GetFileSize(file))
+    End Sub
+
     ''' <summary>zlib data: 2-byte header, deflate, big-endian Adler-32.</summary>
     Private Shared Function Zlib(data As Byte()) As Byte()
         Dim packed As New MemoryStream()
