@@ -86,7 +86,7 @@ Partial Public Class Form1
     ''' Blocks the calling thread for the given time. Called on the UI thread, the form neither
     ''' repaints nor responds to input until it returns.
     ''' </summary>
-    Private Declare Sub Sleep Lib "kernel32" (ByVal dwMilliseconds As Long)
+    Private Declare Sub Sleep Lib "kernel32" (ByVal dwMilliseconds As Integer)
 #End Region
 
 End Class

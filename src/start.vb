@@ -19,11 +19,14 @@ Public Class start
     ''' These strings must match the combo items exactly, case included.
     ''' </summary>
     Private Sub comboBoxLanguage_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles comboBoxLanguage.SelectedIndexChanged
+        For Each box As CheckBox In {Form1.CheckBoxFra, Form1.CheckBoxGer, Form1.CheckBoxIta, Form1.CheckBoxSpa, Form1.CheckBoxPor}
+            box.Checked = False
+        Next
         If comboBoxLanguage.Text = "English" Then
             Form1.CheckBoxEng.Checked = True
         End If
-        ' Each choice only ticks its own box and clears English. A box ticked by an earlier choice
-        ' stays ticked after switching, so several languages can end up ticked.
+        ' Each choice ticks its own box and clears English. A box ticked by an earlier choice is
+        ' cleared above, so only one language ends up ticked.
         If comboBoxLanguage.Text = "France" Then
             Form1.CheckBoxFra.Checked = True
             Form1.CheckBoxEng.Checked = False
