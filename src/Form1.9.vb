@@ -342,9 +342,9 @@ Partial Public Class Form1
                 'habe nur die standart vorhandenen Möglichkeiten im 2011er OF belasse
                 If comboBoxBoots.Text = "Adidas Predator" Then
                     For i = listBoxPlayerList.SelectedIndex To listBoxPlayerList.SelectedIndex
-                        ' Boot data sits 456 bytes into each 220-byte block. For player 2 that is 456
-                        ' + 440 = 896.
-                        aFileStream.BaseStream.Position = 456 + i * 220
+                        ' Boot data sits 158 bytes into each 220-byte record from 682, 14 bytes before
+                        ' the age. For player 2 that is 840 + 440 = 1280.
+                        aFileStream.BaseStream.Position = 840 + i * 220
                         Dim Dez As Short = "8192"
                         aFileStream.Write(Dez)
                         ' Closing here ends the writer, so no later branch can write. The Close at the
@@ -354,7 +354,7 @@ Partial Public Class Form1
                     Next
                 ElseIf comboBoxBoots.Text = "Adidas Adipur" Then
                     For i = listBoxPlayerList.SelectedIndex To listBoxPlayerList.SelectedIndex
-                        aFileStream.BaseStream.Position = 456 + i * 220
+                        aFileStream.BaseStream.Position = 840 + i * 220
                         ' Values above 32767 are declared UShort because they do not fit in a Short.
                         ' Both types write two bytes, low byte first.
                         Dim Dez As UShort = "33552"
@@ -364,7 +364,7 @@ Partial Public Class Form1
 
                 ElseIf comboBoxBoots.Text = "Adidas F50" Then
                     For i = listBoxPlayerList.SelectedIndex To listBoxPlayerList.SelectedIndex
-                        aFileStream.BaseStream.Position = 456 + i * 220
+                        aFileStream.BaseStream.Position = 840 + i * 220
                         Dim Dez As Short = "25376"
                         aFileStream.Write(Dez)
                         aFileStream.Close()
@@ -375,7 +375,7 @@ Partial Public Class Form1
                 ' leaves the boot bytes unchanged.
                 If comboBoxBoots.Text = "Nike Mercurial Vapor" Then
                     For i = listBoxPlayerList.SelectedIndex To listBoxPlayerList.SelectedIndex
-                        aFileStream.BaseStream.Position = 456 + i * 220
+                        aFileStream.BaseStream.Position = 840 + i * 220
                         Dim Dez As UShort = "49152"
                         aFileStream.Write(Dez)
                         aFileStream.Close()
@@ -384,7 +384,7 @@ Partial Public Class Form1
 
                 If comboBoxBoots.Text = "Nike 2" Then
                     For i = listBoxPlayerList.SelectedIndex To listBoxPlayerList.SelectedIndex
-                        aFileStream.BaseStream.Position = 456 + i * 220
+                        aFileStream.BaseStream.Position = 840 + i * 220
                         Dim Dez As UShort = "57360"
                         aFileStream.Write(Dez)
                         aFileStream.Close()
@@ -393,7 +393,7 @@ Partial Public Class Form1
 
                 If comboBoxBoots.Text = "Nike 3" Then
                     For i = listBoxPlayerList.SelectedIndex To listBoxPlayerList.SelectedIndex
-                        aFileStream.BaseStream.Position = 456 + i * 220
+                        aFileStream.BaseStream.Position = 840 + i * 220
                         Dim Dez As Short = "785"
                         aFileStream.Write(Dez)
                         aFileStream.Close()
@@ -402,7 +402,7 @@ Partial Public Class Form1
 
                 If comboBoxBoots.Text = "Nike 4" Then
                     For i = listBoxPlayerList.SelectedIndex To listBoxPlayerList.SelectedIndex
-                        aFileStream.BaseStream.Position = 456 + i * 220
+                        aFileStream.BaseStream.Position = 840 + i * 220
                         Dim Dez As UShort = "41136"
                         aFileStream.Write(Dez)
                         aFileStream.Close()
@@ -411,7 +411,7 @@ Partial Public Class Form1
 
                 If comboBoxBoots.Text = "Black Standard" Then
                     For i = listBoxPlayerList.SelectedIndex To listBoxPlayerList.SelectedIndex
-                        aFileStream.BaseStream.Position = 456 + i * 220
+                        aFileStream.BaseStream.Position = 840 + i * 220
                         Dim Dez As UShort = "33329"
                         aFileStream.Write(Dez)
                         aFileStream.Close()
@@ -421,7 +421,7 @@ Partial Public Class Form1
 
                 If comboBoxBoots.Text = "White Standard" Then
                     For i = listBoxPlayerList.SelectedIndex To listBoxPlayerList.SelectedIndex
-                        aFileStream.BaseStream.Position = 456 + i * 220
+                        aFileStream.BaseStream.Position = 840 + i * 220
                         Dim Dez As UShort = "41489"
                         aFileStream.Write(Dez)
                         aFileStream.Close()
@@ -430,7 +430,7 @@ Partial Public Class Form1
 
                 If comboBoxBoots.Text = "Red Standard" Then
                     For i = listBoxPlayerList.SelectedIndex To listBoxPlayerList.SelectedIndex
-                        aFileStream.BaseStream.Position = 456 + i * 220
+                        aFileStream.BaseStream.Position = 840 + i * 220
                         Dim Dez As UShort = "65041"
                         aFileStream.Write(Dez)
                         aFileStream.Close()
@@ -439,7 +439,7 @@ Partial Public Class Form1
 
                 If comboBoxBoots.Text = "Yellow/Gold Standard" Then
                     For i = listBoxPlayerList.SelectedIndex To listBoxPlayerList.SelectedIndex
-                        aFileStream.BaseStream.Position = 456 + i * 220
+                        aFileStream.BaseStream.Position = 840 + i * 220
                         Dim Dez As Short = "8210"
                         aFileStream.Write(Dez)
                         aFileStream.Close()
@@ -447,7 +447,7 @@ Partial Public Class Form1
                 End If
                 If comboBoxBoots.Text = "Black-Red Adidas Predator" Then
                     For i = listBoxPlayerList.SelectedIndex To listBoxPlayerList.SelectedIndex
-                        aFileStream.BaseStream.Position = 456 + i * 220
+                        aFileStream.BaseStream.Position = 840 + i * 220
                         Dim Dez As Short = "16912"
                         aFileStream.Write(Dez)
                         aFileStream.Close()
@@ -455,7 +455,7 @@ Partial Public Class Form1
                 End If
                 If comboBoxBoots.Text = "Puma 1" Then
                     For i = listBoxPlayerList.SelectedIndex To listBoxPlayerList.SelectedIndex
-                        aFileStream.BaseStream.Position = 456 + i * 220
+                        aFileStream.BaseStream.Position = 840 + i * 220
                         Dim Dez As Short = "16641"
                         aFileStream.Write(Dez)
                         aFileStream.Close()
@@ -464,7 +464,7 @@ Partial Public Class Form1
 
                 If comboBoxBoots.Text = "Puma 2" Then
                     For i = listBoxPlayerList.SelectedIndex To listBoxPlayerList.SelectedIndex
-                        aFileStream.BaseStream.Position = 456 + i * 220
+                        aFileStream.BaseStream.Position = 840 + i * 220
                         Dim Dez As Short = "8721"
                         aFileStream.Write(Dez)
                         aFileStream.Close()

@@ -150,10 +150,11 @@ Public Class OptionFileTests
     End Sub
 
     <Fact>
-    Public Sub OldPlayerSaveWritesTheAgeAsOneByte()
+    Public Sub OldPlayerSaveWritesTheAgeAsOneByteAndTheBootsInTheRecord()
         Dim file = MakeEditBin()
         Dim data = IO.File.ReadAllBytes(file)
-        ' The old save ("Save Player Data ( OF ) alt") keeps player k's age at 854 + k * 220.
+        ' The old save ("Save Player Data ( OF ) alt") keeps player k's boots at 840 + k * 220
+        ' and age at 854 + k * 220.
         For b = 1515 To 1517
             data(b) = 99
         Next
@@ -163,9 +164,12 @@ Public Class OptionFileTests
                 OpenOF(main, file)
                 ClickRow(main.listBoxPlayerList, 3)
                 Ctl(Of TextBox)(main, "textBoxAge").Text = "31"
+                Ctl(Of ComboBox)(main, "comboBoxBoots").Text = "Adidas Predator"
                 Raise(main, "Button4_Click_2")
             End Sub)
-        Assert.Equal({16, 99, 99, 99}, IO.File.ReadAllBytes(file).Skip(854 + 3 * 220).Take(4).Select(Function(b) CInt(b)))
+        Dim after = IO.File.ReadAllBytes(file)
+        Assert.Equal(8192, CInt(BitConverter.ToInt16(after, 840 + 3 * 220)))
+        Assert.Equal({16, 99, 99, 99}, after.Skip(854 + 3 * 220).Take(4).Select(Function(b) CInt(b)))
     End Sub
 
     <Fact>
