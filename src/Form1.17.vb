@@ -173,9 +173,8 @@ Partial Public Class Form1
                     ' The combo text is converted to Byte. Text that is not a whole number from 0 to
                     ' 255 throws here, before anything is written.
                     aa = ComboBoxBannerRelink.Text.ToString
-                    ' Byte minus the Integer literal 18 is an Integer, so four little-endian bytes are
-                    ' written at the record start. For example, banner 25 is written as 07 00 00 00.
-                    Schreibfunktion.Write(aa - 18)
+                    ' One byte is written at the record start. For example, banner 25 is written as 07.
+                    Schreibfunktion.Write(CByte(aa - 18))
 
                 Next
             Finally
@@ -194,9 +193,8 @@ Partial Public Class Form1
                     Schreibfunktion.BaseStream.Position = (394288 + ib * 12)
 
                     bb = ComboBoxBannerRelink.Text.ToString
-                    ' The offset is 4 here instead of 18. For example, banner 25 is written as 15 00
-                    ' 00 00.
-                    Schreibfunktion.Write(bb - 4)
+                    ' The offset is 4 here instead of 18. For example, banner 25 is written as 15.
+                    Schreibfunktion.Write(CByte(bb - 4))
 
                 Next
             Finally
@@ -302,9 +300,8 @@ Partial Public Class Form1
                     ' Text outside 0 to 255, or text that is not a number, throws on conversion to
                     ' Byte.
                     aa = ComboBoxBannerRelink.Text.ToString
-                    ' This writes an Integer (four bytes), not a single byte. For example, banner 20
-                    ' is written as 02 00 00 00.
-                    Schreibfunktion.Write(aa - 18)
+                    ' This writes a single byte. For example, banner 20 is written as 02.
+                    Schreibfunktion.Write(CByte(aa - 18))
 
                 Next
             Finally
@@ -320,8 +317,8 @@ Partial Public Class Form1
                     Schreibfunktion.BaseStream.Position = (394288 + ib * 12)
 
                     bb = ComboBoxBannerRelink.Text.ToString
-                    ' For example, banner 10 is written as 06 00 00 00.
-                    Schreibfunktion.Write(bb - 4)
+                    ' For example, banner 10 is written as 06.
+                    Schreibfunktion.Write(CByte(bb - 4))
 
                 Next
             Finally

@@ -238,6 +238,8 @@ Partial Public Class Form1
 
 
     Private Sub listBoxPlayerList_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles listBoxPlayerList.SelectedIndexChanged
+        ' Ctrl+clicking the only selected row off leaves no player to show.
+        If listBoxPlayerList.SelectedIndex < 0 Then Exit Sub
 
         comboBoxBoots.Text = "Boots..."
         ' Cleared on every selection so a face or hair choice made for the previous player does
@@ -253,8 +255,7 @@ Partial Public Class Form1
         comboBoxHair.Text = listBoxHair.Text.ToString
 
 
-        ' _ListOfPlayers must stay in the same order as listBoxPlayerList. With no selection the
-        ' index is -1 and this indexer throws.
+        ' _ListOfPlayers must stay in the same order as listBoxPlayerList.
         Dim loplayers As ListOfPlayers = _ListOfPlayers(listBoxPlayerList.SelectedIndex)
 
         textBoxPlayerName.Text = loplayers.name

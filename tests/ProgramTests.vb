@@ -341,19 +341,26 @@ Public Class ProgramTests
     <Fact>
     Public Sub BannerBoxesFollowTheSelectedTeam()
         Dim file = MakeEditBin()
-        Run(Sub()
-                Dim main = NewForm1()
-                main.CheckBoxEng.Checked = True
-                OpenOF(main, file)
-                Dim teams = Ctl(Of ListBox)(main, "listBoxTeams2")
-                Dim four = Ctl(Of CheckBox)(main, "CheckBoxBannerRelink4")
-                Dim eighteen = Ctl(Of CheckBox)(main, "CheckBoxBannerRelink18")
-                teams.SelectedIndex = 293
-                Assert.True(eighteen.Checked)
-                teams.SelectedIndex = 294
-                Assert.True(four.Checked)
-                Assert.False(eighteen.Checked)
-            End Sub)
+        Dim banners = Path.Combine(Path.GetDirectoryName(file), "unnamed_11.bin")
+        IO.File.WriteAllBytes(banners, Zlib(Enumerable.Repeat(CByte(7), 400000).ToArray()))
+        InTemp(Sub()
+                   Dim main = NewForm1()
+                   main.CheckBoxEng.Checked = True
+                   OpenOF(main, file)
+                   Dim teams = Ctl(Of ListBox)(main, "listBoxTeams2")
+                   Dim four = Ctl(Of CheckBox)(main, "CheckBoxBannerRelink4")
+                   Dim eighteen = Ctl(Of CheckBox)(main, "CheckBoxBannerRelink18")
+                   teams.SelectedIndex = 293
+                   Assert.True(eighteen.Checked)
+                   teams.SelectedIndex = 294
+                   Assert.True(four.Checked)
+                   Assert.False(eighteen.Checked)
+                   Ctl(Of ComboBox)(main, "ComboBoxBannerRelink").Text = "100"
+                   Answers.Enqueue(banners)
+                   Raise(main, "ButtonSaveBanner_11_Click_1")
+               End Sub)
+        ' banner 100 less 4, in one byte; the rest of the 12-byte slot keeps its bytes
+        Assert.Equal({96, 7, 7, 7}, Unzlib(IO.File.ReadAllBytes(banners)).Skip(394288 + 294 * 12).Take(4).Select(Function(b) CInt(b)))
     End Sub
 
     <Fact>
@@ -451,11 +458,7 @@ Public Class ProgramTests
                 Ctl(Of TextBox)(main, "TextBox3").Text = db
                 Ctl(Of TextBox)(main, "textBoxAge").Text = "25"
                 Raise(main, "Button1_Click")
-                ' Letting go of the row also runs the list's own handler, which fails with no row.
-                Try
-                    main.listBoxPlayerList.ClearSelected()
-                Catch ex As ArgumentOutOfRangeException
-                End Try
+                main.listBoxPlayerList.ClearSelected()
                 Ctl(Of TextBox)(main, "textBoxAge").Text = "25"
                 Raise(main, "Button1_Click")
             End Sub)
