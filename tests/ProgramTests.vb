@@ -122,20 +122,13 @@ Public Class ProgramTests
         Next
         Dim kits = Path.Combine(Path.GetDirectoryName(file), "unnamed_13.bin")
         IO.File.WriteAllBytes(kits, Zlib(original))
-        ' The program runs zlibtool.exe by its bare name, found in the current folder.
-        Dim folder = Environment.CurrentDirectory
-        Environment.CurrentDirectory = Path.Combine(Application.StartupPath, "Temp")
-        Try
-            Run(Sub()
-                    Dim main = NewForm1()
-                    OpenOF(main, file)
-                    Answers.Enqueue(kits)
-                    Raise(main, "Button4_Click_3")
-                    Assert.Contains("Done...: Kit´s relinked !!", Messages)
-                End Sub)
-        Finally
-            Environment.CurrentDirectory = folder
-        End Try
+        InTemp(Sub()
+                   Dim main = NewForm1()
+                   OpenOF(main, file)
+                   Answers.Enqueue(kits)
+                   Raise(main, "Button4_Click_3")
+                   Assert.Contains("Done...: Kit´s relinked !!", Messages)
+               End Sub)
         Dim expected = original.ToArray()
         Array.Copy(edit, 1861216, expected, 32, 127265)
         Assert.Equal(expected, Unzlib(IO.File.ReadAllBytes(kits)))
@@ -230,33 +223,27 @@ Public Class ProgramTests
         Next
         Dim teams = Path.Combine(Path.GetDirectoryName(file), "unnamed_11.bin")
         IO.File.WriteAllBytes(teams, Zlib(original))
-        Dim folder = Environment.CurrentDirectory
-        Environment.CurrentDirectory = Path.Combine(Application.StartupPath, "Temp")
-        Try
-            Run(Sub()
-                    Dim main = NewForm1()
-                    ' No team list yet, so no team is selected: nothing is asked for.
-                    Answers.Enqueue(teams)
-                    Raise(main, "ButtonSaveTeamDB_Click")
-                    Assert.Equal(teams, Answers.Dequeue())
-                    main.CheckBoxEng.Checked = True
-                    OpenOF(main, file)
-                    main.listBoxTeamList.SelectedIndex = 2
-                    Dim players = CType(Member(main, "_ListOfPlayers"), IList)
-                    Dim count = players.Count
-                    Dim rename = Ctl(Of TextBox)(main, "textBoxTeamsRename")
-                    For Each c In "Club"
-                        rename.Text &= c
-                    Next
-                    Assert.Equal(count, players.Count)
-                    Ctl(Of TextBox)(main, "TextBoxHomeStadium").Text = "7"
-                    Answers.Enqueue(teams)
-                    Raise(main, "ButtonSaveTeamDB_Click")
-                    Assert.Contains("Done...: Team´s relinked !!", Messages)
-                End Sub)
-        Finally
-            Environment.CurrentDirectory = folder
-        End Try
+        InTemp(Sub()
+                   Dim main = NewForm1()
+                   ' No team list yet, so no team is selected: nothing is asked for.
+                   Answers.Enqueue(teams)
+                   Raise(main, "ButtonSaveTeamDB_Click")
+                   Assert.Equal(teams, Answers.Dequeue())
+                   main.CheckBoxEng.Checked = True
+                   OpenOF(main, file)
+                   main.listBoxTeamList.SelectedIndex = 2
+                   Dim players = CType(Member(main, "_ListOfPlayers"), IList)
+                   Dim count = players.Count
+                   Dim rename = Ctl(Of TextBox)(main, "textBoxTeamsRename")
+                   For Each c In "Club"
+                       rename.Text &= c
+                   Next
+                   Assert.Equal(count, players.Count)
+                   Ctl(Of TextBox)(main, "TextBoxHomeStadium").Text = "7"
+                   Answers.Enqueue(teams)
+                   Raise(main, "ButtonSaveTeamDB_Click")
+                   Assert.Contains("Done...: Team´s relinked !!", Messages)
+               End Sub)
         Assert.Equal(7, CInt(Unzlib(IO.File.ReadAllBytes(teams))(1214 + 2 * 1140)))
     End Sub
 
@@ -387,29 +374,23 @@ Public Class ProgramTests
         Dim balls = Path.Combine(folder, "unnamed_1964.bin")
         IO.File.WriteAllBytes(boots, Zlib(New Byte(28 + 3 * 76 - 1) {}))
         IO.File.WriteAllBytes(balls, Zlib(New Byte(28 + 3 * 72 - 1) {}))
-        Dim current = Environment.CurrentDirectory
-        Environment.CurrentDirectory = Path.Combine(Application.StartupPath, "Temp")
-        Try
-            Run(Sub()
-                    Dim main = NewForm1()
-                    OpenOF(main, file)
-                    Dim bootList = Ctl(Of ListBox)(main, "listBoxBoot")
-                    bootList.Items.AddRange({"Boot 0", "Boot 1", "Boot 2"})
-                    bootList.SelectedIndex = 1
-                    Ctl(Of TextBox)(main, "textBoxBoots").Text = "New Boot"
-                    Answers.Enqueue(boots)
-                    Raise(main, "ButtonSaveBoots1971_Click")
-                    Dim ballList = Ctl(Of ListBox)(main, "listBoxBalls")
-                    ballList.Items.AddRange({"Ball 0", "Ball 1", "Ball 2"})
-                    ballList.SelectedIndex = 2
-                    Ctl(Of TextBox)(main, "textBoxBalls").Text = "New Ball"
-                    Answers.Enqueue(balls)
-                    Raise(main, "ButtonSaveBalls1964_Click")
-                    Assert.Equal({"Done...: Boot´s Saved... !!", "Done...: Ball´s Saved... !!"}, Messages)
-                End Sub)
-        Finally
-            Environment.CurrentDirectory = current
-        End Try
+        InTemp(Sub()
+                   Dim main = NewForm1()
+                   OpenOF(main, file)
+                   Dim bootList = Ctl(Of ListBox)(main, "listBoxBoot")
+                   bootList.Items.AddRange({"Boot 0", "Boot 1", "Boot 2"})
+                   bootList.SelectedIndex = 1
+                   Ctl(Of TextBox)(main, "textBoxBoots").Text = "New Boot"
+                   Answers.Enqueue(boots)
+                   Raise(main, "ButtonSaveBoots1971_Click")
+                   Dim ballList = Ctl(Of ListBox)(main, "listBoxBalls")
+                   ballList.Items.AddRange({"Ball 0", "Ball 1", "Ball 2"})
+                   ballList.SelectedIndex = 2
+                   Ctl(Of TextBox)(main, "textBoxBalls").Text = "New Ball"
+                   Answers.Enqueue(balls)
+                   Raise(main, "ButtonSaveBalls1964_Click")
+                   Assert.Equal({"Done...: Boot´s Saved... !!", "Done...: Ball´s Saved... !!"}, Messages)
+               End Sub)
         Assert.Equal("New Boot", Text.Encoding.UTF8.GetString(Unzlib(IO.File.ReadAllBytes(boots)), 28 + 76, 8))
         Assert.Equal("New Ball", Text.Encoding.UTF8.GetString(Unzlib(IO.File.ReadAllBytes(balls)), 28 + 2 * 72, 8))
     End Sub
