@@ -117,7 +117,7 @@ Partial Public Class Form1
                     ' overlapping windows is rewritten.
                     System.Buffer.BlockCopy(newPlayerData1, 0, allZlibBytes, allZlibBytesPlayer1, 148)
                     ' Go to next player and restart the loop
-                    System.Math.Max(System.Threading.Interlocked.Increment(i1), i1 - 1)
+                    i1 += 1
                 Next
                 ' Overwrite file
                 IO.File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_11.bin.unzlib", allZlibBytes)
@@ -149,7 +149,7 @@ Partial Public Class Form1
                     ' of this range are also the first 4 bytes of the injury window.
                     System.Buffer.BlockCopy(newPlayerData2, 0, allZlibBytes2, allZlibBytesPlayer2, 8)
                     ' Go to next player and restart the loop
-                    System.Math.Max(System.Threading.Interlocked.Increment(i2), i2 - 1)
+                    i2 += 1
                 Next
                 ' Overwrite file
                 IO.File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_11.bin.unzlib", allZlibBytes2)
@@ -178,7 +178,7 @@ Partial Public Class Form1
                     System.Buffer.BlockCopy(newPlayerData3, 0, allZlibBytes3, allZlibBytesPlayer3, _
                     148)
                     ' Go to next player and restart the loop
-                    System.Math.Max(System.Threading.Interlocked.Increment(i3), i3 - 1)
+                    i3 += 1
                 Next
                 ' Overwrite file
                 IO.File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_11.bin.unzlib", allZlibBytes3)
@@ -212,7 +212,7 @@ Partial Public Class Form1
                     ' bytes that the next section writes again.
                     System.Buffer.BlockCopy(newPlayerData4, 0, allZlibBytes4, allZlibBytesPlayer4, 1140)
                     ' Go to next player and restart the loop
-                    System.Math.Max(System.Threading.Interlocked.Increment(i4), i4 - 1)
+                    i4 += 1
                 Next
                 ' Overwrite file
                 IO.File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_11.bin.unzlib", allZlibBytes4)
@@ -245,7 +245,7 @@ Partial Public Class Form1
                     System.Buffer.BlockCopy(newPlayerData5, 0, allZlibBytes5, allZlibBytesPlayer5, 8)
 
                     ' Go to next player and restart the loop
-                    System.Math.Max(System.Threading.Interlocked.Increment(i5), i5 - 1)
+                    i5 += 1
                 Next
                 ' Overwrite file
                 IO.File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_11.bin.unzlib", allZlibBytes5)
@@ -281,7 +281,7 @@ Partial Public Class Form1
                     148)
 
                     ' Go to next player and restart the loop
-                    System.Math.Max(System.Threading.Interlocked.Increment(i6), i6 - 1)
+                    i6 += 1
                 Next
                 ' Overwrite file
                 IO.File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_11.bin.unzlib", allZlibBytes6)
@@ -312,7 +312,7 @@ Partial Public Class Form1
                     8)
 
                     ' Go to next player and restart the loop
-                    System.Math.Max(System.Threading.Interlocked.Increment(i7), i7 - 1)
+                    i7 += 1
                 Next
                 ' Overwrite file
                 IO.File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_11.bin.unzlib", allZlibBytes7)
@@ -342,7 +342,7 @@ Partial Public Class Form1
                     148)
 
                     ' Go to next player and restart the loop
-                    System.Math.Max(System.Threading.Interlocked.Increment(i8), i8 - 1)
+                    i8 += 1
                 Next
                 ' Overwrite file
                 IO.File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_11.bin.unzlib", allZlibBytes8)
@@ -372,7 +372,7 @@ Partial Public Class Form1
                     ' following index's window.
                     System.Buffer.BlockCopy(newPlayerData9, 0, allZlibBytes9, allZlibBytesPlayer9, 1140)
                     ' Go to next player and restart the loop
-                    System.Math.Max(System.Threading.Interlocked.Increment(i9), i9 - 1)
+                    i9 += 1
                 Next
                 ' Overwrite file
                 IO.File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_11.bin.unzlib", allZlibBytes9)
@@ -403,7 +403,7 @@ Partial Public Class Form1
                                                                                                     8)
 
                     ' Go to next player and restart the loop
-                    System.Math.Max(System.Threading.Interlocked.Increment(i10), i10 - 1)
+                    i10 += 1
                 Next
                 ' Overwrite file
                 IO.File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_11.bin.unzlib", allZlibBytes10)
@@ -433,7 +433,7 @@ Partial Public Class Form1
                     148)
 
                     ' Go to next player and restart the loop
-                    System.Math.Max(System.Threading.Interlocked.Increment(i41), i41 - 1)
+                    i41 += 1
                 Next
                 ' Overwrite file
                 IO.File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_11.bin.unzlib", allZlibBytes41)
@@ -463,7 +463,7 @@ Partial Public Class Form1
                     8)
 
                     ' Go to next player and restart the loop
-                    System.Math.Max(System.Threading.Interlocked.Increment(i42), i42 - 1)
+                    i42 += 1
                 Next
                 ' Overwrite file
                 IO.File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_11.bin.unzlib", allZlibBytes42)
@@ -493,7 +493,7 @@ Partial Public Class Form1
                     148)
 
                     ' Go to next player and restart the loop
-                    System.Math.Max(System.Threading.Interlocked.Increment(i43), i43 - 1)
+                    i43 += 1
                 Next
                 ' Overwrite file
                 IO.File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_11.bin.unzlib", allZlibBytes43)
@@ -520,7 +520,7 @@ Partial Public Class Form1
                     pl44Offsetname44.Name = pl44.name
                     System.Buffer.BlockCopy(newPlayerData44, 0, allZlibBytes44, allZlibBytesPlayer44, 1140)
                     ' Go to next player and restart the loop
-                    System.Math.Max(System.Threading.Interlocked.Increment(i44), i44 - 1)
+                    i44 += 1
                 Next
                 ' Overwrite file
                 IO.File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_11.bin.unzlib", allZlibBytes44)
@@ -551,7 +551,7 @@ Partial Public Class Form1
                     8)
 
                     ' Go to next player and restart the loop
-                    System.Math.Max(System.Threading.Interlocked.Increment(i45), i45 - 1)
+                    i45 += 1
                 Next
                 ' Overwrite file
                 IO.File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_11.bin.unzlib", allZlibBytes45)
@@ -581,7 +581,7 @@ Partial Public Class Form1
                     148)
 
                     ' Go to next player and restart the loop
-                    System.Math.Max(System.Threading.Interlocked.Increment(i46), i46 - 1)
+                    i46 += 1
                 Next
                 ' Overwrite file
                 IO.File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_11.bin.unzlib", allZlibBytes46)
@@ -612,7 +612,7 @@ Partial Public Class Form1
                     8)
 
                     ' Go to next player and restart the loop
-                    System.Math.Max(System.Threading.Interlocked.Increment(i47), i47 - 1)
+                    i47 += 1
                 Next
                 ' Overwrite file
                 IO.File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_11.bin.unzlib", allZlibBytes47)
@@ -642,7 +642,7 @@ Partial Public Class Form1
                     148)
 
                     ' Go to next player and restart the loop
-                    System.Math.Max(System.Threading.Interlocked.Increment(i48), i48 - 1)
+                    i48 += 1
                 Next
                 ' Overwrite file
                 IO.File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_11.bin.unzlib", allZlibBytes48)
@@ -668,7 +668,7 @@ Partial Public Class Form1
                     pl49Offsetname49.Name = pl49.name
                     System.Buffer.BlockCopy(newPlayerData49, 0, allZlibBytes49, allZlibBytesPlayer49, 1140)
                     ' Go to next player and restart the loop
-                    System.Math.Max(System.Threading.Interlocked.Increment(i49), i49 - 1)
+                    i49 += 1
                 Next
                 ' Overwrite file
                 IO.File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_11.bin.unzlib", allZlibBytes49)
@@ -699,7 +699,7 @@ Partial Public Class Form1
                     8)
 
                     ' Go to next player and restart the loop
-                    System.Math.Max(System.Threading.Interlocked.Increment(i50), i50 - 1)
+                    i50 += 1
                 Next
                 ' Overwrite file
                 IO.File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_11.bin.unzlib", allZlibBytes50)
@@ -729,7 +729,7 @@ Partial Public Class Form1
                     148)
 
                     ' Go to next player and restart the loop
-                    System.Math.Max(System.Threading.Interlocked.Increment(i51), i51 - 1)
+                    i51 += 1
                 Next
                 ' Overwrite file
                 IO.File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_11.bin.unzlib", allZlibBytes51)
@@ -759,7 +759,7 @@ Partial Public Class Form1
                     8)
 
                     ' Go to next player and restart the loop
-                    System.Math.Max(System.Threading.Interlocked.Increment(i52), i52 - 1)
+                    i52 += 1
                 Next
                 ' Overwrite file
                 IO.File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_11.bin.unzlib", allZlibBytes52)
@@ -789,7 +789,7 @@ Partial Public Class Form1
                     148)
 
                     ' Go to next player and restart the loop
-                    System.Math.Max(System.Threading.Interlocked.Increment(i53), i53 - 1)
+                    i53 += 1
                 Next
                 ' Overwrite file
                 IO.File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_11.bin.unzlib", allZlibBytes53)
@@ -817,7 +817,7 @@ Partial Public Class Form1
                     pl54Offsetname54.Name = pl54.name
                     System.Buffer.BlockCopy(newPlayerData54, 0, allZlibBytes54, allZlibBytesPlayer54, 1140)
                     ' Go to next player and restart the loop
-                    System.Math.Max(System.Threading.Interlocked.Increment(i54), i54 - 1)
+                    i54 += 1
                 Next
                 ' Overwrite file
                 IO.File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_11.bin.unzlib", allZlibBytes54)
@@ -848,7 +848,7 @@ Partial Public Class Form1
                     8)
 
                     ' Go to next player and restart the loop
-                    System.Math.Max(System.Threading.Interlocked.Increment(i55), i55 - 1)
+                    i55 += 1
                 Next
                 ' Overwrite file
                 IO.File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_11.bin.unzlib", allZlibBytes55)
@@ -881,7 +881,7 @@ Partial Public Class Form1
                     System.Buffer.BlockCopy(newPlayerData11, 0, _
                                              allZlibBytes11, allZlibBytesPlayer11, 148)
                     ' Go to next player and restart the loop
-                    System.Math.Max(System.Threading.Interlocked.Increment(i11), i11 - 1)
+                    i11 += 1
                 Next
                 ' Overwrite file
                 IO.File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_11.bin.unzlib", allZlibBytes11)
@@ -911,7 +911,7 @@ Partial Public Class Form1
                     System.Buffer.BlockCopy(newPlayerData12, 0, allZlibBytes12, allZlibBytesPlayer12, _
                     8)
                     ' Go to next player and restart the loop
-                    System.Math.Max(System.Threading.Interlocked.Increment(i12), i12 - 1)
+                    i12 += 1
                 Next
                 ' Overwrite file
                 IO.File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_11.bin.unzlib", allZlibBytes12)
@@ -942,7 +942,7 @@ Partial Public Class Form1
                     148)
 
                     ' Go to next player and restart the loop
-                    System.Math.Max(System.Threading.Interlocked.Increment(i13), i13 - 1)
+                    i13 += 1
                 Next
                 ' Overwrite file
                 IO.File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_11.bin.unzlib", allZlibBytes13)
@@ -971,7 +971,7 @@ Partial Public Class Form1
                     ' To Restore Text (Write to File)
                     System.Buffer.BlockCopy(newPlayerData14, 0, allZlibBytes14, allZlibBytesPlayer14, 1140)
                     ' Go to next player and restart the loop
-                    System.Math.Max(System.Threading.Interlocked.Increment(i14), i14 - 1)
+                    i14 += 1
                 Next
                 ' Overwrite file
                 IO.File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_11.bin.unzlib", allZlibBytes14)
@@ -1002,7 +1002,7 @@ Partial Public Class Form1
                     8)
 
                     ' Go to next player and restart the loop
-                    System.Math.Max(System.Threading.Interlocked.Increment(i15), i15 - 1)
+                    i15 += 1
                 Next
                 ' Overwrite file
                 IO.File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_11.bin.unzlib", allZlibBytes15)
@@ -1031,7 +1031,7 @@ Partial Public Class Form1
                     System.Buffer.BlockCopy(newPlayerData16, 0, _
                                              allZlibBytes16, allZlibBytesPlayer16, 148)
                     ' Go to next player and restart the loop
-                    System.Math.Max(System.Threading.Interlocked.Increment(i16), i16 - 1)
+                    i16 += 1
                 Next
                 ' Overwrite file
                 IO.File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_11.bin.unzlib", allZlibBytes16)
@@ -1060,7 +1060,7 @@ Partial Public Class Form1
                     System.Buffer.BlockCopy(newPlayerData17, 0, allZlibBytes17, allZlibBytesPlayer17, _
                     8)
                     ' Go to next player and restart the loop
-                    System.Math.Max(System.Threading.Interlocked.Increment(i17), i17 - 1)
+                    i17 += 1
                 Next
                 ' Overwrite file
                 IO.File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_11.bin.unzlib", allZlibBytes17)
@@ -1090,7 +1090,7 @@ Partial Public Class Form1
                     148)
 
                     ' Go to next player and restart the loop
-                    System.Math.Max(System.Threading.Interlocked.Increment(i18), i18 - 1)
+                    i18 += 1
                 Next
                 ' Overwrite file
                 IO.File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_11.bin.unzlib", allZlibBytes18)
@@ -1118,7 +1118,7 @@ Partial Public Class Form1
                     ' To Restore Text (Write to File)
                     System.Buffer.BlockCopy(newPlayerData19, 0, allZlibBytes19, allZlibBytesPlayer19, 1140)
                     ' Go to next player and restart the loop
-                    System.Math.Max(System.Threading.Interlocked.Increment(i19), i19 - 1)
+                    i19 += 1
                 Next
                 ' Overwrite file
                 IO.File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_11.bin.unzlib", allZlibBytes19)
@@ -1149,7 +1149,7 @@ Partial Public Class Form1
                     8)
 
                     ' Go to next player and restart the loop
-                    System.Math.Max(System.Threading.Interlocked.Increment(i20), i20 - 1)
+                    i20 += 1
                 Next
                 ' Overwrite file
                 IO.File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_11.bin.unzlib", allZlibBytes20)
@@ -1178,7 +1178,7 @@ Partial Public Class Form1
                     System.Buffer.BlockCopy(newPlayerData21, 0, _
                                              allZlibBytes21, allZlibBytesPlayer21, 148)
                     ' Go to next player and restart the loop
-                    System.Math.Max(System.Threading.Interlocked.Increment(i21), i21 - 1)
+                    i21 += 1
                 Next
                 ' Overwrite file
                 IO.File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_11.bin.unzlib", allZlibBytes21)
@@ -1207,7 +1207,7 @@ Partial Public Class Form1
                     System.Buffer.BlockCopy(newPlayerData22, 0, allZlibBytes22, allZlibBytesPlayer22, _
                     8)
                     ' Go to next player and restart the loop
-                    System.Math.Max(System.Threading.Interlocked.Increment(i22), i22 - 1)
+                    i22 += 1
                 Next
                 ' Overwrite file
                 IO.File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_11.bin.unzlib", allZlibBytes22)
@@ -1237,7 +1237,7 @@ Partial Public Class Form1
                     148)
 
                     ' Go to next player and restart the loop
-                    System.Math.Max(System.Threading.Interlocked.Increment(i23), i23 - 1)
+                    i23 += 1
                 Next
                 ' Overwrite file
                 IO.File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_11.bin.unzlib", allZlibBytes23)
@@ -1266,7 +1266,7 @@ Partial Public Class Form1
                     ' To Restore Text (Write to File) (OK)
                     System.Buffer.BlockCopy(newPlayerData24, 0, allZlibBytes24, allZlibBytesPlayer24, 1140)
                     ' Go to next player and restart the loop
-                    System.Math.Max(System.Threading.Interlocked.Increment(i24), i24 - 1)
+                    i24 += 1
                 Next
                 ' Overwrite file
                 IO.File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_11.bin.unzlib", allZlibBytes24)
@@ -1297,7 +1297,7 @@ Partial Public Class Form1
                                                                                                     8)
 
                     ' Go to next player and restart the loop
-                    System.Math.Max(System.Threading.Interlocked.Increment(i25), i25 - 1)
+                    i25 += 1
                 Next
                 ' Overwrite file
                 IO.File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_11.bin.unzlib", allZlibBytes25)
@@ -1326,7 +1326,7 @@ Partial Public Class Form1
                     System.Buffer.BlockCopy(newPlayerData26, 0, _
                                              allZlibBytes26, allZlibBytesPlayer26, 148)
                     ' Go to next player and restart the loop
-                    System.Math.Max(System.Threading.Interlocked.Increment(i26), i26 - 1)
+                    i26 += 1
                 Next
                 ' Overwrite file
                 IO.File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_11.bin.unzlib", allZlibBytes26)
@@ -1355,7 +1355,7 @@ Partial Public Class Form1
                     System.Buffer.BlockCopy(newPlayerData27, 0, allZlibBytes27, allZlibBytesPlayer27, _
                     8)
                     ' Go to next player and restart the loop
-                    System.Math.Max(System.Threading.Interlocked.Increment(i27), i27 - 1)
+                    i27 += 1
                 Next
                 ' Overwrite file
                 IO.File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_11.bin.unzlib", allZlibBytes27)
@@ -1385,7 +1385,7 @@ Partial Public Class Form1
                     148)
 
                     ' Go to next player and restart the loop
-                    System.Math.Max(System.Threading.Interlocked.Increment(i28), i28 - 1)
+                    i28 += 1
                 Next
                 ' Overwrite file
                 IO.File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_11.bin.unzlib", allZlibBytes28)
@@ -1413,7 +1413,7 @@ Partial Public Class Form1
                     ' To Restore Text (Write to File)
                     System.Buffer.BlockCopy(newPlayerData29, 0, allZlibBytes29, allZlibBytesPlayer29, 1140)
                     ' Go to next player and restart the loop
-                    System.Math.Max(System.Threading.Interlocked.Increment(i29), i29 - 1)
+                    i29 += 1
                 Next
                 ' Overwrite file
                 IO.File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_11.bin.unzlib", allZlibBytes29)
@@ -1444,7 +1444,7 @@ Partial Public Class Form1
                     8)
 
                     ' Go to next player and restart the loop
-                    System.Math.Max(System.Threading.Interlocked.Increment(i30), i30 - 1)
+                    i30 += 1
                 Next
                 ' Overwrite file
                 IO.File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_11.bin.unzlib", allZlibBytes30)
@@ -1473,7 +1473,7 @@ Partial Public Class Form1
                     System.Buffer.BlockCopy(newPlayerData31, 0, _
                                              allZlibBytes31, allZlibBytesPlayer31, 148)
                     ' Go to next player and restart the loop
-                    System.Math.Max(System.Threading.Interlocked.Increment(i31), i31 - 1)
+                    i31 += 1
                 Next
                 ' Overwrite file
                 IO.File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_11.bin.unzlib", allZlibBytes31)
@@ -1502,7 +1502,7 @@ Partial Public Class Form1
                     System.Buffer.BlockCopy(newPlayerData32, 0, allZlibBytes32, allZlibBytesPlayer32, _
                     8)
                     ' Go to next player and restart the loop
-                    System.Math.Max(System.Threading.Interlocked.Increment(i32), i32 - 1)
+                    i32 += 1
                 Next
                 ' Overwrite file
                 IO.File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_11.bin.unzlib", allZlibBytes32)
@@ -1532,7 +1532,7 @@ Partial Public Class Form1
                     148)
 
                     ' Go to next player and restart the loop
-                    System.Math.Max(System.Threading.Interlocked.Increment(i33), i33 - 1)
+                    i33 += 1
                 Next
                 ' Overwrite file
                 IO.File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_11.bin.unzlib", allZlibBytes33)
@@ -1558,7 +1558,7 @@ Partial Public Class Form1
                     pl34Offsetname34.Name = pl34.name
                     System.Buffer.BlockCopy(newPlayerData34, 0, allZlibBytes34, allZlibBytesPlayer34, 1140)
                     ' Go to next player and restart the loop
-                    System.Math.Max(System.Threading.Interlocked.Increment(i34), i34 - 1)
+                    i34 += 1
                 Next
                 ' Overwrite file
                 IO.File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_11.bin.unzlib", allZlibBytes34)
@@ -1589,7 +1589,7 @@ Partial Public Class Form1
                     8)
 
                     ' Go to next player and restart the loop
-                    System.Math.Max(System.Threading.Interlocked.Increment(i35), i35 - 1)
+                    i35 += 1
                 Next
                 ' Overwrite file
                 IO.File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_11.bin.unzlib", allZlibBytes35)
@@ -1618,7 +1618,7 @@ Partial Public Class Form1
                     System.Buffer.BlockCopy(newPlayerData36, 0, _
                                              allZlibBytes36, allZlibBytesPlayer36, 148)
                     ' Go to next player and restart the loop
-                    System.Math.Max(System.Threading.Interlocked.Increment(i36), i36 - 1)
+                    i36 += 1
                 Next
                 ' Overwrite file
                 IO.File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_11.bin.unzlib", allZlibBytes36)
@@ -1647,7 +1647,7 @@ Partial Public Class Form1
                     System.Buffer.BlockCopy(newPlayerData37, 0, allZlibBytes37, allZlibBytesPlayer37, _
                     8)
                     ' Go to next player and restart the loop
-                    System.Math.Max(System.Threading.Interlocked.Increment(i37), i37 - 1)
+                    i37 += 1
                 Next
                 ' Overwrite file
                 IO.File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_11.bin.unzlib", allZlibBytes37)
@@ -1677,7 +1677,7 @@ Partial Public Class Form1
                     148)
 
                     ' Go to next player and restart the loop
-                    System.Math.Max(System.Threading.Interlocked.Increment(i38), i38 - 1)
+                    i38 += 1
                 Next
                 ' Overwrite file
                 IO.File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_11.bin.unzlib", allZlibBytes38)
@@ -1706,7 +1706,7 @@ Partial Public Class Form1
                     ' To Restore Text (Write to File)
                     System.Buffer.BlockCopy(newPlayerData39, 0, allZlibBytes39, allZlibBytesPlayer39, 1140)
                     ' Go to next player and restart the loop
-                    System.Math.Max(System.Threading.Interlocked.Increment(i39), i39 - 1)
+                    i39 += 1
                 Next
                 ' Overwrite file
                 IO.File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_11.bin.unzlib", allZlibBytes39)
@@ -1737,7 +1737,7 @@ Partial Public Class Form1
                     8)
 
                     ' Go to next player and restart the loop
-                    System.Math.Max(System.Threading.Interlocked.Increment(i40), i40 - 1)
+                    i40 += 1
                 Next
                 ' Overwrite file
                 IO.File.WriteAllBytes(Application.StartupPath & "\Temp\unnamed_11.bin.unzlib", allZlibBytes40)
