@@ -51,7 +51,7 @@ Partial Public Class Form1
             ''''''''''''
             'COPY TO TEMP
             ''''''''''''
-            My.Computer.FileSystem.CopyFile(textBoxPfadunnamed_11.Text.ToString(), Application.StartupPath & "/Temp/unnamed_11.bin")
+            My.Computer.FileSystem.CopyFile(textBoxPfadunnamed_11.Text, Application.StartupPath & "/Temp/unnamed_11.bin")
 
             ''''''''''''''''''''
             'Start zlibtool.exe'
@@ -1802,11 +1802,11 @@ Partial Public Class Form1
             My.Computer.FileSystem.RenameFile(Application.StartupPath & "./Temp/unnamed_11.bin.unzlib.zlib", "unnamed_11.bin")
 
             'Delete Originaldatei
-            My.Computer.FileSystem.DeleteFile(textBoxPfadunnamed_11.Text.ToString())
+            My.Computer.FileSystem.DeleteFile(textBoxPfadunnamed_11.Text)
 
             ' Replace new File with orig File Path
             My.Computer.FileSystem.MoveFile(Application.StartupPath & "./Temp/unnamed_11.bin", _
-                                             textBoxPfadunnamed_11.Text.ToString())
+                                             textBoxPfadunnamed_11.Text)
 
             ' Tell the user that the changes were made and saved
             MessageBox.Show("Team´s relinked !!", "Done...", MessageBoxButtons.OK)
