@@ -27,11 +27,9 @@ Partial Public Class Form1
 
         If win32.ShowDialog() = Windows.Forms.DialogResult.OK Then
 
-            Dim filename As String = win32.FileName
-
             ' The later delete, move and stadium write read the path back from this text box
-            ' rather than from the local variable above.
-            textBoxPfadunnamed_11.Text = filename
+            ' rather than from the dialog.
+            textBoxPfadunnamed_11.Text = win32.FileName
 
             ''''''''''''''''''
             'Delete Temp File
