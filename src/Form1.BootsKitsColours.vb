@@ -30,7 +30,7 @@ Partial Public Class Form1
             ' records keep their bytes.
             Buffer.BlockCopy(playerdata, 0, originalData, &H1C + (index * &H4C), &H4C)
 
-            Math.Max(System.Threading.Interlocked.Increment(index), index - 1)
+            index = index + 1
 
         Next
 

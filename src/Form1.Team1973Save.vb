@@ -101,7 +101,7 @@ Partial Public Class Form1
 
 					' The whole 148-byte slot is written back at the same offset it was read from.
 					System.Buffer.BlockCopy(TheData, 0, filePath, 401206 + i * 148, 148)
-					Math.Max(Threading.Interlocked.Increment(i), i - 1)
+					i = i + 1
 				Next i
 				' Each block reads the file fresh and writes it back in full, so every block sees
 				' what the blocks before it wrote. The order of the blocks therefore decides which
@@ -129,7 +129,7 @@ Partial Public Class Form1
 					' Only the first 8 bytes of the slot go back into the file. The remaining
 					' bytes of the range keep what the previous block left there.
 					System.Buffer.BlockCopy(TheData, 0, filePath, 401202 + i * 148, 8)
-					Math.Max(Threading.Interlocked.Increment(i), i - 1)
+					i = i + 1
 				Next i
 				'////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////
 				'////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////
@@ -156,7 +156,7 @@ Partial Public Class Form1
 					' they wrote it. Running this block earlier would change which bytes end up in
 					' the file.
 					System.Buffer.BlockCopy(TheData, 0, filePath, 401132 + i * 148, 148)
-					Math.Max(Threading.Interlocked.Increment(i), i - 1)
+					i = i + 1
 				Next i
 				' The three blocks above run in the order 401206, then 401202, then 401132. Every
 				' later group repeats that order.
@@ -182,7 +182,7 @@ Partial Public Class Form1
 					pn.Name = curPlayer.name
 					' The whole 1140-byte slot is written back unchanged in length.
 					System.Buffer.BlockCopy(TheData, 0, filePath, 76 + i * 1140, 1140)
-					Math.Max(Threading.Interlocked.Increment(i), i - 1)
+					i = i + 1
 				Next i
 				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", filePath)
 			End If
@@ -204,7 +204,7 @@ Partial Public Class Form1
 					' Only 8 bytes are written back at the slot start. The other 1132 bytes that
 					' were read are left as they are in the file.
 					System.Buffer.BlockCopy(TheData, 0, filePath, 1196 + i * 1140, 8)
-					Math.Max(Threading.Interlocked.Increment(i), i - 1)
+					i = i + 1
 				Next i
 
 				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", filePath)
@@ -226,7 +226,7 @@ Partial Public Class Form1
 
 					pn.Name = curPlayer.injury
 					System.Buffer.BlockCopy(TheData, 0, filePath, 401206 + i * 148, 148)
-					Math.Max(Threading.Interlocked.Increment(i), i - 1)
+					i = i + 1
 				Next i
 
 				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", filePath)
@@ -245,7 +245,7 @@ Partial Public Class Form1
 
 					pn.Name = curPlayer.shirtname
 					System.Buffer.BlockCopy(TheData, 0, filePath, 401202 + i * 148, 8)
-					Math.Max(Threading.Interlocked.Increment(i), i - 1)
+					i = i + 1
 				Next i
 
 				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", filePath)
@@ -264,7 +264,7 @@ Partial Public Class Form1
 
 					pn.Name = curPlayer.name
 					System.Buffer.BlockCopy(TheData, 0, filePath, 401132 + i * 148, 148)
-					Math.Max(Threading.Interlocked.Increment(i), i - 1)
+					i = i + 1
 				Next i
 				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", filePath)
 			End If
@@ -286,7 +286,7 @@ Partial Public Class Form1
 
 					pn.Name = curPlayer.name
 					System.Buffer.BlockCopy(TheData, 0, filePath, 146 + i * 1140, 1140)
-					Math.Max(Threading.Interlocked.Increment(i), i - 1)
+					i = i + 1
 				Next i
 				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", filePath)
 			End If
@@ -302,7 +302,7 @@ Partial Public Class Form1
 
 					pn.Name = curPlayer.shirtname
 					System.Buffer.BlockCopy(TheData, 0, filePath, 1196 + i * 1140, 8)
-					Math.Max(Threading.Interlocked.Increment(i), i - 1)
+					i = i + 1
 				Next i
 				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", filePath)
 			End If
@@ -321,7 +321,7 @@ Partial Public Class Form1
 
 					pn.Name = curPlayer.injury
 					System.Buffer.BlockCopy(TheData, 0, filePath, 401206 + i * 148, 148)
-					Math.Max(Threading.Interlocked.Increment(i), i - 1)
+					i = i + 1
 				Next i
 
 				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", filePath)
@@ -340,7 +340,7 @@ Partial Public Class Form1
 
 					pn.Name = curPlayer.shirtname
 					System.Buffer.BlockCopy(TheData, 0, filePath, 401202 + i * 148, 8)
-					Math.Max(Threading.Interlocked.Increment(i), i - 1)
+					i = i + 1
 				Next i
 
 				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", filePath)
@@ -359,7 +359,7 @@ Partial Public Class Form1
 
 					pn.Name = curPlayer.name
 					System.Buffer.BlockCopy(TheData, 0, filePath, 401132 + i * 148, 148)
-					Math.Max(Threading.Interlocked.Increment(i), i - 1)
+					i = i + 1
 				Next i
 				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", filePath)
 			End If
@@ -380,7 +380,7 @@ Partial Public Class Form1
 
 					pn.Name = curPlayer.name
 					System.Buffer.BlockCopy(TheData, 0, filePath, 216 + i * 1140, 1140)
-					Math.Max(Threading.Interlocked.Increment(i), i - 1)
+					i = i + 1
 				Next i
 				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", filePath)
 			End If
@@ -396,7 +396,7 @@ Partial Public Class Form1
 
 					pn.Name = curPlayer.shirtname
 					System.Buffer.BlockCopy(TheData, 0, filePath, 1196 + i * 1140, 8)
-					Math.Max(Threading.Interlocked.Increment(i), i - 1)
+					i = i + 1
 				Next i
 				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", filePath)
 			End If
@@ -415,7 +415,7 @@ Partial Public Class Form1
 
 					pn.Name = curPlayer.injury
 					System.Buffer.BlockCopy(TheData, 0, filePath, 401206 + i * 148, 148)
-					Math.Max(Threading.Interlocked.Increment(i), i - 1)
+					i = i + 1
 				Next i
 
 				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", filePath)
@@ -434,7 +434,7 @@ Partial Public Class Form1
 
 					pn.Name = curPlayer.shirtname
 					System.Buffer.BlockCopy(TheData, 0, filePath, 401202 + i * 148, 8)
-					Math.Max(Threading.Interlocked.Increment(i), i - 1)
+					i = i + 1
 				Next i
 
 				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", filePath)
@@ -453,7 +453,7 @@ Partial Public Class Form1
 
 					pn.Name = curPlayer.name
 					System.Buffer.BlockCopy(TheData, 0, filePath, 401132 + i * 148, 148)
-					Math.Max(Threading.Interlocked.Increment(i), i - 1)
+					i = i + 1
 				Next i
 				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", filePath)
 			End If
@@ -474,7 +474,7 @@ Partial Public Class Form1
 
 					pn.Name = curPlayer.name
 					System.Buffer.BlockCopy(TheData, 0, filePath, 286 + i * 1140, 1140)
-					Math.Max(Threading.Interlocked.Increment(i), i - 1)
+					i = i + 1
 				Next i
 				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", filePath)
 			End If
@@ -490,7 +490,7 @@ Partial Public Class Form1
 
 					pn.Name = curPlayer.shirtname
 					System.Buffer.BlockCopy(TheData, 0, filePath, 1196 + i * 1140, 8)
-					Math.Max(Threading.Interlocked.Increment(i), i - 1)
+					i = i + 1
 				Next i
 				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", filePath)
 			End If
@@ -509,7 +509,7 @@ Partial Public Class Form1
 
 					pn.Name = curPlayer.injury
 					System.Buffer.BlockCopy(TheData, 0, filePath, 401206 + i * 148, 148)
-					Math.Max(Threading.Interlocked.Increment(i), i - 1)
+					i = i + 1
 				Next i
 
 				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", filePath)
@@ -528,7 +528,7 @@ Partial Public Class Form1
 
 					pn.Name = curPlayer.shirtname
 					System.Buffer.BlockCopy(TheData, 0, filePath, 401202 + i * 148, 8)
-					Math.Max(Threading.Interlocked.Increment(i), i - 1)
+					i = i + 1
 				Next i
 
 				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", filePath)
@@ -547,7 +547,7 @@ Partial Public Class Form1
 
 					pn.Name = curPlayer.name
 					System.Buffer.BlockCopy(TheData, 0, filePath, 401132 + i * 148, 148)
-					Math.Max(Threading.Interlocked.Increment(i), i - 1)
+					i = i + 1
 				Next i
 				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", filePath)
 			End If
@@ -568,7 +568,7 @@ Partial Public Class Form1
 
 					pn.Name = curPlayer.name
 					System.Buffer.BlockCopy(TheData, 0, filePath, 356 + i * 1140, 1140)
-					Math.Max(Threading.Interlocked.Increment(i), i - 1)
+					i = i + 1
 				Next i
 				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", filePath)
 			End If
@@ -584,7 +584,7 @@ Partial Public Class Form1
 
 					pn.Name = curPlayer.shirtname
 					System.Buffer.BlockCopy(TheData, 0, filePath, 1196 + i * 1140, 8)
-					Math.Max(Threading.Interlocked.Increment(i), i - 1)
+					i = i + 1
 				Next i
 				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", filePath)
 			End If
@@ -607,7 +607,7 @@ Partial Public Class Form1
 
 					pn.Name = curPlayer.injury
 					System.Buffer.BlockCopy(TheData, 0, filePath, 401206 + i * 148, 148)
-					Math.Max(Threading.Interlocked.Increment(i), i - 1)
+					i = i + 1
 				Next i
 
 				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", filePath)
@@ -626,7 +626,7 @@ Partial Public Class Form1
 
 					pn.Name = curPlayer.shirtname
 					System.Buffer.BlockCopy(TheData, 0, filePath, 401202 + i * 148, 8)
-					Math.Max(Threading.Interlocked.Increment(i), i - 1)
+					i = i + 1
 				Next i
 
 				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", filePath)
@@ -645,7 +645,7 @@ Partial Public Class Form1
 
 					pn.Name = curPlayer.name
 					System.Buffer.BlockCopy(TheData, 0, filePath, 401132 + i * 148, 148)
-					Math.Max(Threading.Interlocked.Increment(i), i - 1)
+					i = i + 1
 				Next i
 				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", filePath)
 			End If
@@ -667,7 +667,7 @@ Partial Public Class Form1
 
 					pn.Name = curPlayer.name
 					System.Buffer.BlockCopy(TheData, 0, filePath, 76 + i * 1140, 1140)
-					Math.Max(Threading.Interlocked.Increment(i), i - 1)
+					i = i + 1
 				Next i
 				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", filePath)
 			End If
@@ -683,7 +683,7 @@ Partial Public Class Form1
 
 					pn.Name = curPlayer.shirtname
 					System.Buffer.BlockCopy(TheData, 0, filePath, 1196 + i * 1140, 8)
-					Math.Max(Threading.Interlocked.Increment(i), i - 1)
+					i = i + 1
 				Next i
 				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", filePath)
 			End If
@@ -703,7 +703,7 @@ Partial Public Class Form1
 
 					pn.Name = curPlayer.injury
 					System.Buffer.BlockCopy(TheData, 0, filePath, 401206 + i * 148, 148)
-					Math.Max(Threading.Interlocked.Increment(i), i - 1)
+					i = i + 1
 				Next i
 
 				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", filePath)
@@ -722,7 +722,7 @@ Partial Public Class Form1
 
 					pn.Name = curPlayer.shirtname
 					System.Buffer.BlockCopy(TheData, 0, filePath, 401202 + i * 148, 8)
-					Math.Max(Threading.Interlocked.Increment(i), i - 1)
+					i = i + 1
 				Next i
 
 				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", filePath)
@@ -741,7 +741,7 @@ Partial Public Class Form1
 
 					pn.Name = curPlayer.name
 					System.Buffer.BlockCopy(TheData, 0, filePath, 401132 + i * 148, 148)
-					Math.Max(Threading.Interlocked.Increment(i), i - 1)
+					i = i + 1
 				Next i
 				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", filePath)
 			End If
@@ -761,7 +761,7 @@ Partial Public Class Form1
 
 					pn.Name = curPlayer.name
 					System.Buffer.BlockCopy(TheData, 0, filePath, 146 + i * 1140, 1140)
-					Math.Max(Threading.Interlocked.Increment(i), i - 1)
+					i = i + 1
 				Next i
 				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", filePath)
 			End If
@@ -777,7 +777,7 @@ Partial Public Class Form1
 
 					pn.Name = curPlayer.shirtname
 					System.Buffer.BlockCopy(TheData, 0, filePath, 1196 + i * 1140, 8)
-					Math.Max(Threading.Interlocked.Increment(i), i - 1)
+					i = i + 1
 				Next i
 				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", filePath)
 			End If
@@ -796,7 +796,7 @@ Partial Public Class Form1
 
 					pn.Name = curPlayer.injury
 					System.Buffer.BlockCopy(TheData, 0, filePath, 401206 + i * 148, 148)
-					Math.Max(Threading.Interlocked.Increment(i), i - 1)
+					i = i + 1
 				Next i
 
 				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", filePath)
@@ -815,7 +815,7 @@ Partial Public Class Form1
 
 					pn.Name = curPlayer.shirtname
 					System.Buffer.BlockCopy(TheData, 0, filePath, 401202 + i * 148, 8)
-					Math.Max(Threading.Interlocked.Increment(i), i - 1)
+					i = i + 1
 				Next i
 
 				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", filePath)
@@ -834,7 +834,7 @@ Partial Public Class Form1
 
 					pn.Name = curPlayer.name
 					System.Buffer.BlockCopy(TheData, 0, filePath, 401132 + i * 148, 148)
-					Math.Max(Threading.Interlocked.Increment(i), i - 1)
+					i = i + 1
 				Next i
 				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", filePath)
 			End If
@@ -854,7 +854,7 @@ Partial Public Class Form1
 
 					pn.Name = curPlayer.name
 					System.Buffer.BlockCopy(TheData, 0, filePath, 216 + i * 1140, 1140)
-					Math.Max(Threading.Interlocked.Increment(i), i - 1)
+					i = i + 1
 				Next i
 				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", filePath)
 			End If
@@ -870,7 +870,7 @@ Partial Public Class Form1
 
 					pn.Name = curPlayer.shirtname
 					System.Buffer.BlockCopy(TheData, 0, filePath, 1196 + i * 1140, 8)
-					Math.Max(Threading.Interlocked.Increment(i), i - 1)
+					i = i + 1
 				Next i
 				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", filePath)
 			End If
@@ -888,7 +888,7 @@ Partial Public Class Form1
 
 					pn.Name = curPlayer.injury
 					System.Buffer.BlockCopy(TheData, 0, filePath, 401206 + i * 148, 148)
-					Math.Max(Threading.Interlocked.Increment(i), i - 1)
+					i = i + 1
 				Next i
 
 				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", filePath)
@@ -907,7 +907,7 @@ Partial Public Class Form1
 
 					pn.Name = curPlayer.shirtname
 					System.Buffer.BlockCopy(TheData, 0, filePath, 401202 + i * 148, 8)
-					Math.Max(Threading.Interlocked.Increment(i), i - 1)
+					i = i + 1
 				Next i
 
 				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", filePath)
@@ -926,7 +926,7 @@ Partial Public Class Form1
 
 					pn.Name = curPlayer.name
 					System.Buffer.BlockCopy(TheData, 0, filePath, 401132 + i * 148, 148)
-					Math.Max(Threading.Interlocked.Increment(i), i - 1)
+					i = i + 1
 				Next i
 
 				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", filePath)
@@ -948,7 +948,7 @@ Partial Public Class Form1
 
 					pn.Name = curPlayer.name
 					System.Buffer.BlockCopy(TheData, 0, filePath, 286 + i * 1140, 1140)
-					Math.Max(Threading.Interlocked.Increment(i), i - 1)
+					i = i + 1
 				Next i
 				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", filePath)
 			End If
@@ -964,7 +964,7 @@ Partial Public Class Form1
 
 					pn.Name = curPlayer.shirtname
 					System.Buffer.BlockCopy(TheData, 0, filePath, 1196 + i * 1140, 8)
-					Math.Max(Threading.Interlocked.Increment(i), i - 1)
+					i = i + 1
 				Next i
 				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", filePath)
 			End If
@@ -982,7 +982,7 @@ Partial Public Class Form1
 
 					pn.Name = curPlayer.injury
 					System.Buffer.BlockCopy(TheData, 0, filePath, 401206 + i * 148, 148)
-					Math.Max(Threading.Interlocked.Increment(i), i - 1)
+					i = i + 1
 				Next i
 
 				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", filePath)
@@ -1001,7 +1001,7 @@ Partial Public Class Form1
 
 					pn.Name = curPlayer.shirtname
 					System.Buffer.BlockCopy(TheData, 0, filePath, 401202 + i * 148, 8)
-					Math.Max(Threading.Interlocked.Increment(i), i - 1)
+					i = i + 1
 				Next i
 
 				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", filePath)
@@ -1020,7 +1020,7 @@ Partial Public Class Form1
 
 					pn.Name = curPlayer.name
 					System.Buffer.BlockCopy(TheData, 0, filePath, 401132 + i * 148, 148)
-					Math.Max(Threading.Interlocked.Increment(i), i - 1)
+					i = i + 1
 				Next i
 				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", filePath)
 			End If
@@ -1040,7 +1040,7 @@ Partial Public Class Form1
 
 					pn.Name = curPlayer.name
 					System.Buffer.BlockCopy(TheData, 0, filePath, 356 + i * 1140, 1140)
-					Math.Max(Threading.Interlocked.Increment(i), i - 1)
+					i = i + 1
 				Next i
 				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", filePath)
 			End If
@@ -1056,7 +1056,7 @@ Partial Public Class Form1
 
 					pn.Name = curPlayer.shirtname
 					System.Buffer.BlockCopy(TheData, 0, filePath, 1196 + i * 1140, 8)
-					Math.Max(Threading.Interlocked.Increment(i), i - 1)
+					i = i + 1
 				Next i
 				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", filePath)
 			End If
@@ -1074,7 +1074,7 @@ Partial Public Class Form1
 
 					pn.Name = curPlayer.injury
 					System.Buffer.BlockCopy(TheData, 0, filePath, 401206 + i * 148, 148)
-					Math.Max(Threading.Interlocked.Increment(i), i - 1)
+					i = i + 1
 				Next i
 
 				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", filePath)
@@ -1093,7 +1093,7 @@ Partial Public Class Form1
 
 					pn.Name = curPlayer.shirtname
 					System.Buffer.BlockCopy(TheData, 0, filePath, 401202 + i * 148, 8)
-					Math.Max(Threading.Interlocked.Increment(i), i - 1)
+					i = i + 1
 				Next i
 
 				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", filePath)
@@ -1112,7 +1112,7 @@ Partial Public Class Form1
 
 					pn.Name = curPlayer.name
 					System.Buffer.BlockCopy(TheData, 0, filePath, 401132 + i * 148, 148)
-					Math.Max(Threading.Interlocked.Increment(i), i - 1)
+					i = i + 1
 				Next i
 				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", filePath)
 			End If
@@ -1134,7 +1134,7 @@ Partial Public Class Form1
 
 					pn.Name = curPlayer.name
 					System.Buffer.BlockCopy(TheData, 0, filePath, 776 + i * 1140, 1140)
-					Math.Max(Threading.Interlocked.Increment(i), i - 1)
+					i = i + 1
 				Next i
 				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", filePath)
 			End If
@@ -1150,7 +1150,7 @@ Partial Public Class Form1
 
 					pn.Name = curPlayer.shirtname
 					System.Buffer.BlockCopy(TheData, 0, filePath, 1196 + i * 1140, 8)
-					Math.Max(Threading.Interlocked.Increment(i), i - 1)
+					i = i + 1
 				Next i
 				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", filePath)
 			End If
