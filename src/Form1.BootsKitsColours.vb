@@ -60,9 +60,9 @@ Partial Public Class Form1
         My.Computer.FileSystem.RenameFile(Application.StartupPath & "./Temp/unnamed_9.bin.unzlib.zlib", "unnamed_9.bin")
 
         ' MoveFile does not overwrite by default, so the target has to be removed first.
-        My.Computer.FileSystem.DeleteFile(textBoxPfadunnamed_9.Text.ToString)
+        My.Computer.FileSystem.DeleteFile(textBoxPfadunnamed_9.Text)
 
-        My.Computer.FileSystem.MoveFile(Application.StartupPath & "./Temp/unnamed_9.bin", textBoxPfadunnamed_9.Text.ToString)
+        My.Computer.FileSystem.MoveFile(Application.StartupPath & "./Temp/unnamed_9.bin", textBoxPfadunnamed_9.Text)
 
         MessageBox.Show("Boot´s Saved... !!", "Done...", MessageBoxButtons.OK)
 
@@ -89,7 +89,7 @@ Partial Public Class Form1
                     My.Computer.FileSystem.DeleteFile(Application.StartupPath & "/Temp/unnamed_1975.bin.unzlib")
                 End If
             End If
-            My.Computer.FileSystem.CopyFile(textBoxPfadunnamed_1975.Text.ToString(), Application.StartupPath & "/Temp/unnamed_1975.bin")
+            My.Computer.FileSystem.CopyFile(textBoxPfadunnamed_1975.Text, Application.StartupPath & "/Temp/unnamed_1975.bin")
 
             Dim zcomp As New Process
             zcomp.StartInfo.WorkingDirectory = Application.StartupPath & ".\Temp\"
@@ -131,9 +131,9 @@ Partial Public Class Form1
 
             My.Computer.FileSystem.RenameFile(Application.StartupPath & "./Temp/unnamed_1975.bin.unzlib.zlib", "unnamed_1975.bin")
 
-            My.Computer.FileSystem.DeleteFile(textBoxPfadunnamed_1975.Text.ToString)
+            My.Computer.FileSystem.DeleteFile(textBoxPfadunnamed_1975.Text)
 
-            My.Computer.FileSystem.MoveFile(Application.StartupPath & "./Temp/unnamed_1975.bin", textBoxPfadunnamed_1975.Text.ToString)
+            My.Computer.FileSystem.MoveFile(Application.StartupPath & "./Temp/unnamed_1975.bin", textBoxPfadunnamed_1975.Text)
 
             MessageBox.Show("Kit´s relinked !!", "Done...", MessageBoxButtons.OK)
 
@@ -162,7 +162,7 @@ Partial Public Class Form1
                     My.Computer.FileSystem.DeleteFile(Application.StartupPath & "/Temp/unnamed_1975.bin.unzlib")
                 End If
             End If
-            My.Computer.FileSystem.CopyFile(textBoxPfadunnamed_1975.Text.ToString(), Application.StartupPath & "/Temp/unnamed_1975.bin")
+            My.Computer.FileSystem.CopyFile(textBoxPfadunnamed_1975.Text, Application.StartupPath & "/Temp/unnamed_1975.bin")
 
             Dim zcomp As New Process
             zcomp.StartInfo.WorkingDirectory = Application.StartupPath & ".\Temp\"
@@ -344,9 +344,9 @@ Partial Public Class Form1
 
             ' MoveFile does not overwrite by default, so the original is deleted before the
             ' packed file is moved over it.
-            My.Computer.FileSystem.DeleteFile(textBoxPfadunnamed_1975.Text.ToString)
+            My.Computer.FileSystem.DeleteFile(textBoxPfadunnamed_1975.Text)
 
-            My.Computer.FileSystem.MoveFile(Application.StartupPath & "./Temp/unnamed_1975.bin", textBoxPfadunnamed_1975.Text.ToString)
+            My.Computer.FileSystem.MoveFile(Application.StartupPath & "./Temp/unnamed_1975.bin", textBoxPfadunnamed_1975.Text)
 
             MessageBox.Show("Radar Color´s relinked !!", "Done...", MessageBoxButtons.OK)
 

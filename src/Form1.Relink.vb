@@ -31,7 +31,7 @@ Partial Public Class Form1
 
             ' Only the Temp copy is unpacked and patched. The chosen file stays as it is until the
             ' repacked result replaces it.
-            My.Computer.FileSystem.CopyFile(Me.textBoxPfadunnamed_1973.Text.ToString, Application.StartupPath + "/Temp/unnamed_1973.bin")
+            My.Computer.FileSystem.CopyFile(Me.textBoxPfadunnamed_1973.Text, Application.StartupPath + "/Temp/unnamed_1973.bin")
 
             Dim File1 As New Process
             File1.StartInfo.WorkingDirectory = Application.StartupPath + ".\Temp\"
@@ -91,8 +91,8 @@ Partial Public Class Form1
 
             ' MoveFile does not overwrite, so the chosen original is deleted first. Between these
             ' two calls the only copy is the one in Temp.
-            My.Computer.FileSystem.DeleteFile(Me.textBoxPfadunnamed_1973.Text.ToString)
-            My.Computer.FileSystem.MoveFile(Application.StartupPath + "./Temp/unnamed_1973.bin", (Me.textBoxPfadunnamed_1973.Text.ToString))
+            My.Computer.FileSystem.DeleteFile(Me.textBoxPfadunnamed_1973.Text)
+            My.Computer.FileSystem.MoveFile(Application.StartupPath + "./Temp/unnamed_1973.bin", Me.textBoxPfadunnamed_1973.Text)
 
             MessageBox.Show("Chant´s relinked !!", "Done...", MessageBoxButtons.OK)
         End If
@@ -121,7 +121,7 @@ Partial Public Class Form1
                 End If
             End If
 
-            My.Computer.FileSystem.CopyFile(Me.textBoxPfadunnamed_1971.Text.ToString, Application.StartupPath + "/Temp/unnamed_1971.bin")
+            My.Computer.FileSystem.CopyFile(Me.textBoxPfadunnamed_1971.Text, Application.StartupPath + "/Temp/unnamed_1971.bin")
 
             Dim File As New Process
             File.StartInfo.WorkingDirectory = Application.StartupPath + ".\Temp\"
@@ -165,8 +165,8 @@ Partial Public Class Form1
             My.Computer.FileSystem.DeleteFile(Application.StartupPath + "./Temp/unnamed_1971.bin.unzlib")
             My.Computer.FileSystem.RenameFile(Application.StartupPath + "./Temp/unnamed_1971.bin.unzlib.zlib", "unnamed_1971.bin")
 
-            My.Computer.FileSystem.DeleteFile(Me.textBoxPfadunnamed_1971.Text.ToString)
-            My.Computer.FileSystem.MoveFile(Application.StartupPath + "./Temp/unnamed_1971.bin", (Me.textBoxPfadunnamed_1971.Text.ToString))
+            My.Computer.FileSystem.DeleteFile(Me.textBoxPfadunnamed_1971.Text)
+            My.Computer.FileSystem.MoveFile(Application.StartupPath + "./Temp/unnamed_1971.bin", Me.textBoxPfadunnamed_1971.Text)
 
             MessageBox.Show("Boot´s Saved... !!", "Done...", MessageBoxButtons.OK)
         End If
@@ -194,7 +194,7 @@ Partial Public Class Form1
                 End If
             End If
 
-            My.Computer.FileSystem.CopyFile(Me.textBoxPfadunnamed_1964.Text.ToString, Application.StartupPath + "/Temp/unnamed_1964.bin")
+            My.Computer.FileSystem.CopyFile(Me.textBoxPfadunnamed_1964.Text, Application.StartupPath + "/Temp/unnamed_1964.bin")
 
             Dim File As New Process
             File.StartInfo.WorkingDirectory = Application.StartupPath + ".\Temp\"
@@ -235,8 +235,8 @@ Partial Public Class Form1
             My.Computer.FileSystem.DeleteFile(Application.StartupPath + "./Temp/unnamed_1964.bin.unzlib")
             My.Computer.FileSystem.RenameFile(Application.StartupPath + "./Temp/unnamed_1964.bin.unzlib.zlib", "unnamed_1964.bin")
 
-            My.Computer.FileSystem.DeleteFile(Me.textBoxPfadunnamed_1964.Text.ToString)
-            My.Computer.FileSystem.MoveFile(Application.StartupPath + "./Temp/unnamed_1964.bin", (Me.textBoxPfadunnamed_1964.Text.ToString))
+            My.Computer.FileSystem.DeleteFile(Me.textBoxPfadunnamed_1964.Text)
+            My.Computer.FileSystem.MoveFile(Application.StartupPath + "./Temp/unnamed_1964.bin", Me.textBoxPfadunnamed_1964.Text)
 
             MessageBox.Show("Ball´s Saved... !!", "Done...", MessageBoxButtons.OK)
         End If
@@ -264,7 +264,7 @@ Partial Public Class Form1
                 End If
             End If
 
-            My.Computer.FileSystem.CopyFile(Me.textBoxPfadunnamed_13.Text.ToString, Application.StartupPath + "/Temp/unnamed_13.bin")
+            My.Computer.FileSystem.CopyFile(Me.textBoxPfadunnamed_13.Text, Application.StartupPath + "/Temp/unnamed_13.bin")
 
             Dim File1 As New Process
             File1.StartInfo.WorkingDirectory = Application.StartupPath + ".\Temp\"
@@ -302,8 +302,8 @@ Partial Public Class Form1
             My.Computer.FileSystem.DeleteFile(Application.StartupPath + "./Temp/unnamed_13.bin.unzlib")
             My.Computer.FileSystem.RenameFile(Application.StartupPath + "./Temp/unnamed_13.bin.unzlib.zlib", "unnamed_13.bin")
 
-            My.Computer.FileSystem.DeleteFile(Me.textBoxPfadunnamed_13.Text.ToString)
-            My.Computer.FileSystem.MoveFile(Application.StartupPath + "./Temp/unnamed_13.bin", (Me.textBoxPfadunnamed_13.Text.ToString))
+            My.Computer.FileSystem.DeleteFile(Me.textBoxPfadunnamed_13.Text)
+            My.Computer.FileSystem.MoveFile(Application.StartupPath + "./Temp/unnamed_13.bin", Me.textBoxPfadunnamed_13.Text)
 
             MessageBox.Show("Kit´s relinked !!", "Done...", MessageBoxButtons.OK)
         End If
@@ -330,7 +330,7 @@ Partial Public Class Form1
                 End If
             End If
 
-            My.Computer.FileSystem.CopyFile(Me.textBoxPfadunnamed_1975.Text.ToString, Application.StartupPath + "/Temp/unnamed_1975.bin")
+            My.Computer.FileSystem.CopyFile(Me.textBoxPfadunnamed_1975.Text, Application.StartupPath + "/Temp/unnamed_1975.bin")
 
             Dim File1 As New Process
             File1.StartInfo.WorkingDirectory = Application.StartupPath + ".\Temp\"
@@ -366,8 +366,8 @@ Partial Public Class Form1
             My.Computer.FileSystem.DeleteFile(Application.StartupPath + "./Temp/unnamed_1975.bin.unzlib")
             My.Computer.FileSystem.RenameFile(Application.StartupPath + "./Temp/unnamed_1975.bin.unzlib.zlib", "unnamed_1975.bin")
 
-            My.Computer.FileSystem.DeleteFile(Me.textBoxPfadunnamed_1975.Text.ToString)
-            My.Computer.FileSystem.MoveFile(Application.StartupPath + "./Temp/unnamed_1975.bin", (Me.textBoxPfadunnamed_1975.Text.ToString))
+            My.Computer.FileSystem.DeleteFile(Me.textBoxPfadunnamed_1975.Text)
+            My.Computer.FileSystem.MoveFile(Application.StartupPath + "./Temp/unnamed_1975.bin", Me.textBoxPfadunnamed_1975.Text)
 
             MessageBox.Show("Kit´s relinked !!", "Done...", MessageBoxButtons.OK)
         End If
@@ -395,7 +395,7 @@ Partial Public Class Form1
                 End If
             End If
 
-            My.Computer.FileSystem.CopyFile(Me.textBoxPfadunnamed_11.Text.ToString, Application.StartupPath + "/Temp/unnamed_11.bin")
+            My.Computer.FileSystem.CopyFile(Me.textBoxPfadunnamed_11.Text, Application.StartupPath + "/Temp/unnamed_11.bin")
 
             Dim File1 As New Process
             File1.StartInfo.WorkingDirectory = Application.StartupPath + ".\Temp\"
@@ -433,8 +433,8 @@ Partial Public Class Form1
             My.Computer.FileSystem.DeleteFile(Application.StartupPath + "./Temp/unnamed_11.bin")
             My.Computer.FileSystem.DeleteFile(Application.StartupPath + "./Temp/unnamed_11.bin.unzlib")
             My.Computer.FileSystem.RenameFile(Application.StartupPath + "./Temp/unnamed_11.bin.unzlib.zlib", "unnamed_11.bin")
-            My.Computer.FileSystem.DeleteFile(Me.textBoxPfadunnamed_11.Text.ToString)
-            My.Computer.FileSystem.MoveFile(Application.StartupPath + "./Temp/unnamed_11.bin", (Me.textBoxPfadunnamed_11.Text.ToString))
+            My.Computer.FileSystem.DeleteFile(Me.textBoxPfadunnamed_11.Text)
+            My.Computer.FileSystem.MoveFile(Application.StartupPath + "./Temp/unnamed_11.bin", Me.textBoxPfadunnamed_11.Text)
 
             MessageBox.Show("Chant´s relinked !!", "Done...", MessageBoxButtons.OK)
         End If
@@ -461,7 +461,7 @@ Partial Public Class Form1
                 End If
             End If
 
-            My.Computer.FileSystem.CopyFile(Me.textBoxPfadunnamed_1973.Text.ToString, Application.StartupPath + "/Temp/unnamed_1973.bin")
+            My.Computer.FileSystem.CopyFile(Me.textBoxPfadunnamed_1973.Text, Application.StartupPath + "/Temp/unnamed_1973.bin")
 
             Dim File1 As New Process
             File1.StartInfo.WorkingDirectory = Application.StartupPath + ".\Temp\"
@@ -500,8 +500,8 @@ Partial Public Class Form1
             My.Computer.FileSystem.DeleteFile(Application.StartupPath + "./Temp/unnamed_1973.bin.unzlib")
             My.Computer.FileSystem.RenameFile(Application.StartupPath + "./Temp/unnamed_1973.bin.unzlib.zlib", "unnamed_1973.bin")
 
-            My.Computer.FileSystem.DeleteFile(Me.textBoxPfadunnamed_1973.Text.ToString)
-            My.Computer.FileSystem.MoveFile(Application.StartupPath + "./Temp/unnamed_1973.bin", (Me.textBoxPfadunnamed_1973.Text.ToString))
+            My.Computer.FileSystem.DeleteFile(Me.textBoxPfadunnamed_1973.Text)
+            My.Computer.FileSystem.MoveFile(Application.StartupPath + "./Temp/unnamed_1973.bin", Me.textBoxPfadunnamed_1973.Text)
 
             MessageBox.Show("Chant´s relinked !!", "Done...", MessageBoxButtons.OK)
         End If

@@ -47,7 +47,7 @@ Partial Public Class Form1
 
 			' All patching happens on this copy. The file at the chosen path is only replaced near
 			' the end, after recompression.
-			My.Computer.FileSystem.CopyFile(textBoxPfadunnamed_1973.Text.ToString, Application.StartupPath + "/Temp/unnamed_1973.bin")
+			My.Computer.FileSystem.CopyFile(textBoxPfadunnamed_1973.Text, Application.StartupPath + "/Temp/unnamed_1973.bin")
 
 			'-----------------------------------------------------------------------------------------------------------
 
@@ -1198,10 +1198,10 @@ Partial Public Class Form1
 			' The original must be removed before MoveFile, because MoveFile without the overwrite
 			' flag throws when the destination exists. Until this line the file at the chosen path
 			' is untouched, so any earlier exception leaves it as it was.
-			My.Computer.FileSystem.DeleteFile(textBoxPfadunnamed_1973.Text.ToString)
+			My.Computer.FileSystem.DeleteFile(textBoxPfadunnamed_1973.Text)
 			' After this the chosen path holds the recompressed data, and nothing remains in Temp
 			' for the next run to clean up.
-			My.Computer.FileSystem.MoveFile(Application.StartupPath + "./Temp/unnamed_1973.bin", textBoxPfadunnamed_1973.Text.ToString)
+			My.Computer.FileSystem.MoveFile(Application.StartupPath + "./Temp/unnamed_1973.bin", textBoxPfadunnamed_1973.Text)
 
 			' This message is only reached when every step above completed without an exception.
 			MessageBox.Show("Team´s relinked !!", "Done...", MessageBoxButtons.OK)
