@@ -70,14 +70,14 @@ Partial Public Class Form1
 
     Private Sub ButtonRelinkKitsdt0f_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ButtonRelinkKitsdt0f.Click
 
-        Dim form As New OpenFileDialog()
-        form.Filter = ("Bin-File (unnamed_1975.bin)|unnamed_1975.bin")
-        form.FileName = "unnamed_1975.bin"
-        form.Title = "Datei Öffnen"
+        Dim Kits1975 As New OpenFileDialog()
+        Kits1975.Filter = "Bin-File (unnamed_1975.bin)|unnamed_1975.bin"
+        Kits1975.FileName = "unnamed_1975.bin"
+        Kits1975.Title = "Datei Öffnen"
 
-        If form.ShowDialog() = DialogResult.OK Then
+        If Kits1975.ShowDialog() = DialogResult.OK Then
 
-            Dim Dateiname As String = form.FileName
+            Dim Dateiname As String = Kits1975.FileName
 
             Me.textBoxPfadunnamed_1975.Text = Dateiname
 
@@ -145,14 +145,14 @@ Partial Public Class Form1
     ''' values for the selected team.
     ''' </summary>
     Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonSave1975.Click
-        Dim form As New OpenFileDialog()
-        form.Filter = ("Bin-File (unnamed_1975.bin)|unnamed_1975.bin")
-        form.FileName = "unnamed_1975.bin"
-        form.Title = "Datei Öffnen"
+        Dim Colors1975 As New OpenFileDialog()
+        Colors1975.Filter = "Bin-File (unnamed_1975.bin)|unnamed_1975.bin"
+        Colors1975.FileName = "unnamed_1975.bin"
+        Colors1975.Title = "Datei Öffnen"
 
-        If form.ShowDialog() = DialogResult.OK Then
+        If Colors1975.ShowDialog() = DialogResult.OK Then
 
-            Dim Dateiname As String = form.FileName
+            Dim Dateiname As String = Colors1975.FileName
 
             Me.textBoxPfadunnamed_1975.Text = Dateiname
 
