@@ -174,7 +174,7 @@ Partial Public Class Form1
             zcomp.Close()
 
             ' The colours go into the unpacked copy, which is packed again below.
-            Dim br As New BinaryWriter(File.Open(Application.StartupPath & "\Temp\" & "unnamed_1975.bin.unzlib", FileMode.Open))
+            Dim bw As New BinaryWriter(File.Open(Application.StartupPath & "\Temp\" & "unnamed_1975.bin.unzlib", FileMode.Open))
 
             My.Forms.color.TextBox12.Text = My.Forms.color.NumericUpDown7.Text
             ' Dividing by 8.2258… (255 / 31) scales a 0–255 channel to 0–31, so it fits in 5
@@ -292,23 +292,23 @@ Partial Public Class Form1
 
                 ' Team blocks are &H184 (388) bytes apart. For example, team 3 writes at
                 ' &H1C66CA + 3 * &H184 = &H1C6B56.
-                br.BaseStream.Position = &H1C66CA + I * &H184
+                bw.BaseStream.Position = &H1C66CA + I * &H184
                 Dim blackcards As UShort
                 ' The implicit String-to-UShort conversion throws if the text is not numeric
                 ' or falls outside 0–65535.
                 blackcards = My.Forms.color.TextBox17.Text
                 ' BinaryWriter writes the UShort as 2 little-endian bytes.
-                br.Write(blackcards)
+                bw.Write(blackcards)
 
                 ' The second value sits &HC0 (192) bytes after the first within the same team
                 ' block.
-                br.BaseStream.Position = &H1C678A + I * &H184
+                bw.BaseStream.Position = &H1C678A + I * &H184
                 Dim yellowcards As UShort
                 yellowcards = My.Forms.color.TextBox16.Text
-                br.Write(yellowcards)
+                bw.Write(yellowcards)
             Next
 
-            br.Close()
+            bw.Close()
 
             ' Clearing these boxes resets the concatenated strings, so the next save does not
             ' append to this one.
@@ -324,7 +324,7 @@ Partial Public Class Form1
             My.Forms.color.TextBox15.Text = ""
             My.Forms.color.TextBox16.Text = ""
 
-            br.Close()
+            bw.Close()
 
             Dim zcomp2 As New Process
             zcomp2.StartInfo.WorkingDirectory = Application.StartupPath & ".\Temp\"
