@@ -53,10 +53,9 @@ Partial Public Class Form1
             Dim q As Integer = 0
             Do
                 ListBoxLoadChants.SetSelected(q, True)
-                Dim u As Integer = Me.ListBoxLoadChants.SelectedIndex
                 ' Both bounds read the same SelectedIndex with nothing in between, so the body
                 ' runs once per pass.
-                For i As Integer = u To Me.ListBoxLoadChants.SelectedIndex
+                For i As Integer = Me.ListBoxLoadChants.SelectedIndex To Me.ListBoxLoadChants.SelectedIndex
                     ' Chant entries sit 4 bytes apart starting at offset 398384. Entry 2 lands at
                     ' 398392, and the last pass (index 399) lands at 399980. Only one byte of each
                     ' 4-byte slot is written; the other three keep their unpacked values.
@@ -411,8 +410,7 @@ Partial Public Class Form1
             Dim q As Integer = 0
             Do
                 ListBoxLoadChants.SetSelected(q, True)
-                Dim u As Integer = Me.ListBoxLoadChants.SelectedIndex
-                For i As Integer = u To Me.ListBoxLoadChants.SelectedIndex
+                For i As Integer = Me.ListBoxLoadChants.SelectedIndex To Me.ListBoxLoadChants.SelectedIndex
                     binary1.BaseStream.Position = 398384 + (i * 4)
                     Value1 = CByte(Me.ListBoxLoadChants.Text)
                     binary1.Write(Value1)
@@ -477,8 +475,7 @@ Partial Public Class Form1
             Dim q As Integer = 0
             Do
                 ListBoxLoadChants.SetSelected(q, True)
-                Dim u As Integer = Me.ListBoxLoadChants.SelectedIndex
-                For i As Integer = u To Me.ListBoxLoadChants.SelectedIndex
+                For i As Integer = Me.ListBoxLoadChants.SelectedIndex To Me.ListBoxLoadChants.SelectedIndex
                     binary1.BaseStream.Position = 398384 + (i * 4)
                     Value1 = CByte(Me.ListBoxLoadChants.Text)
                     binary1.Write(Value1)
