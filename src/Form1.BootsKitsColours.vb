@@ -141,7 +141,7 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Packs three colour channels into one 16-bit value per card colour, then stores both
+    ''' Packs three colour channels into one 16-bit value per radar colour, then stores both
     ''' values for the selected team.
     ''' </summary>
     Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonSave1975.Click
@@ -293,19 +293,19 @@ Partial Public Class Form1
                 ' Team blocks are &H184 (388) bytes apart. For example, team 3 writes at
                 ' &H1C66CA + 3 * &H184 = &H1C6B56.
                 bw.BaseStream.Position = &H1C66CA + I * &H184
-                Dim blackcards As UShort
+                Dim awayColor As UShort
                 ' The implicit String-to-UShort conversion throws if the text is not numeric
                 ' or falls outside 0–65535.
-                blackcards = My.Forms.color.TextBox17.Text
+                awayColor = My.Forms.color.TextBox17.Text
                 ' BinaryWriter writes the UShort as 2 little-endian bytes.
-                bw.Write(blackcards)
+                bw.Write(awayColor)
 
                 ' The second value sits &HC0 (192) bytes after the first within the same team
                 ' block.
                 bw.BaseStream.Position = &H1C678A + I * &H184
-                Dim yellowcards As UShort
-                yellowcards = My.Forms.color.TextBox16.Text
-                bw.Write(yellowcards)
+                Dim homeColor As UShort
+                homeColor = My.Forms.color.TextBox16.Text
+                bw.Write(homeColor)
             Next
 
             bw.Close()
