@@ -30,7 +30,7 @@ Partial Public Class Form1
             ' records keep their bytes.
             Buffer.BlockCopy(playerdata, 0, originalData, &H1C + (index * &H4C), &H4C)
 
-            Math.Max(System.Threading.Interlocked.Increment(index), index - 1)
+            index = index + 1
 
         Next
 
@@ -60,9 +60,9 @@ Partial Public Class Form1
         My.Computer.FileSystem.RenameFile(Application.StartupPath & "./Temp/unnamed_9.bin.unzlib.zlib", "unnamed_9.bin")
 
         ' MoveFile does not overwrite by default, so the target has to be removed first.
-        My.Computer.FileSystem.DeleteFile(textBoxPfadunnamed_9.Text.ToString)
+        My.Computer.FileSystem.DeleteFile(textBoxPfadunnamed_9.Text)
 
-        My.Computer.FileSystem.MoveFile(Application.StartupPath & "./Temp/unnamed_9.bin", textBoxPfadunnamed_9.Text.ToString)
+        My.Computer.FileSystem.MoveFile(Application.StartupPath & "./Temp/unnamed_9.bin", textBoxPfadunnamed_9.Text)
 
         MessageBox.Show("Boot´s Saved... !!", "Done...", MessageBoxButtons.OK)
 
@@ -70,14 +70,14 @@ Partial Public Class Form1
 
     Private Sub ButtonRelinkKitsdt0f_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ButtonRelinkKitsdt0f.Click
 
-        Dim form As New OpenFileDialog()
-        form.Filter = ("Bin-File (unnamed_1975.bin)|unnamed_1975.bin")
-        form.FileName = "unnamed_1975.bin"
-        form.Title = "Datei Öffnen"
+        Dim Kits1975 As New OpenFileDialog()
+        Kits1975.Filter = "Bin-File (unnamed_1975.bin)|unnamed_1975.bin"
+        Kits1975.FileName = "unnamed_1975.bin"
+        Kits1975.Title = "Datei Öffnen"
 
-        If form.ShowDialog() = DialogResult.OK Then
+        If Kits1975.ShowDialog() = DialogResult.OK Then
 
-            Dim Dateiname As String = form.FileName
+            Dim Dateiname As String = Kits1975.FileName
 
             Me.textBoxPfadunnamed_1975.Text = Dateiname
 
@@ -89,7 +89,7 @@ Partial Public Class Form1
                     My.Computer.FileSystem.DeleteFile(Application.StartupPath & "/Temp/unnamed_1975.bin.unzlib")
                 End If
             End If
-            My.Computer.FileSystem.CopyFile(textBoxPfadunnamed_1975.Text.ToString(), Application.StartupPath & "/Temp/unnamed_1975.bin")
+            My.Computer.FileSystem.CopyFile(textBoxPfadunnamed_1975.Text, Application.StartupPath & "/Temp/unnamed_1975.bin")
 
             Dim zcomp As New Process
             zcomp.StartInfo.WorkingDirectory = Application.StartupPath & ".\Temp\"
@@ -131,9 +131,9 @@ Partial Public Class Form1
 
             My.Computer.FileSystem.RenameFile(Application.StartupPath & "./Temp/unnamed_1975.bin.unzlib.zlib", "unnamed_1975.bin")
 
-            My.Computer.FileSystem.DeleteFile(textBoxPfadunnamed_1975.Text.ToString)
+            My.Computer.FileSystem.DeleteFile(textBoxPfadunnamed_1975.Text)
 
-            My.Computer.FileSystem.MoveFile(Application.StartupPath & "./Temp/unnamed_1975.bin", textBoxPfadunnamed_1975.Text.ToString)
+            My.Computer.FileSystem.MoveFile(Application.StartupPath & "./Temp/unnamed_1975.bin", textBoxPfadunnamed_1975.Text)
 
             MessageBox.Show("Kit´s relinked !!", "Done...", MessageBoxButtons.OK)
 
@@ -141,18 +141,18 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Packs three colour channels into one 16-bit value per card colour, then stores both
+    ''' Packs three colour channels into one 16-bit value per radar colour, then stores both
     ''' values for the selected team.
     ''' </summary>
     Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonSave1975.Click
-        Dim form As New OpenFileDialog()
-        form.Filter = ("Bin-File (unnamed_1975.bin)|unnamed_1975.bin")
-        form.FileName = "unnamed_1975.bin"
-        form.Title = "Datei Öffnen"
+        Dim Colors1975 As New OpenFileDialog()
+        Colors1975.Filter = "Bin-File (unnamed_1975.bin)|unnamed_1975.bin"
+        Colors1975.FileName = "unnamed_1975.bin"
+        Colors1975.Title = "Datei Öffnen"
 
-        If form.ShowDialog() = DialogResult.OK Then
+        If Colors1975.ShowDialog() = DialogResult.OK Then
 
-            Dim Dateiname As String = form.FileName
+            Dim Dateiname As String = Colors1975.FileName
 
             Me.textBoxPfadunnamed_1975.Text = Dateiname
 
@@ -162,7 +162,7 @@ Partial Public Class Form1
                     My.Computer.FileSystem.DeleteFile(Application.StartupPath & "/Temp/unnamed_1975.bin.unzlib")
                 End If
             End If
-            My.Computer.FileSystem.CopyFile(textBoxPfadunnamed_1975.Text.ToString(), Application.StartupPath & "/Temp/unnamed_1975.bin")
+            My.Computer.FileSystem.CopyFile(textBoxPfadunnamed_1975.Text, Application.StartupPath & "/Temp/unnamed_1975.bin")
 
             Dim zcomp As New Process
             zcomp.StartInfo.WorkingDirectory = Application.StartupPath & ".\Temp\"
@@ -174,7 +174,7 @@ Partial Public Class Form1
             zcomp.Close()
 
             ' The colours go into the unpacked copy, which is packed again below.
-            Dim br As New BinaryWriter(File.Open(Application.StartupPath & "\Temp\" & "unnamed_1975.bin.unzlib", FileMode.Open))
+            Dim bw As New BinaryWriter(File.Open(Application.StartupPath & "\Temp\" & "unnamed_1975.bin.unzlib", FileMode.Open))
 
             My.Forms.color.TextBox12.Text = My.Forms.color.NumericUpDown7.Text
             ' Dividing by 8.2258… (255 / 31) scales a 0–255 channel to 0–31, so it fits in 5
@@ -292,23 +292,23 @@ Partial Public Class Form1
 
                 ' Team blocks are &H184 (388) bytes apart. For example, team 3 writes at
                 ' &H1C66CA + 3 * &H184 = &H1C6B56.
-                br.BaseStream.Position = &H1C66CA + I * &H184
-                Dim blackcards As UShort
+                bw.BaseStream.Position = &H1C66CA + I * &H184
+                Dim awayColor As UShort
                 ' The implicit String-to-UShort conversion throws if the text is not numeric
                 ' or falls outside 0–65535.
-                blackcards = My.Forms.color.TextBox17.Text
+                awayColor = My.Forms.color.TextBox17.Text
                 ' BinaryWriter writes the UShort as 2 little-endian bytes.
-                br.Write(blackcards)
+                bw.Write(awayColor)
 
                 ' The second value sits &HC0 (192) bytes after the first within the same team
                 ' block.
-                br.BaseStream.Position = &H1C678A + I * &H184
-                Dim yellowcards As UShort
-                yellowcards = My.Forms.color.TextBox16.Text
-                br.Write(yellowcards)
+                bw.BaseStream.Position = &H1C678A + I * &H184
+                Dim homeColor As UShort
+                homeColor = My.Forms.color.TextBox16.Text
+                bw.Write(homeColor)
             Next
 
-            br.Close()
+            bw.Close()
 
             ' Clearing these boxes resets the concatenated strings, so the next save does not
             ' append to this one.
@@ -324,7 +324,7 @@ Partial Public Class Form1
             My.Forms.color.TextBox15.Text = ""
             My.Forms.color.TextBox16.Text = ""
 
-            br.Close()
+            bw.Close()
 
             Dim zcomp2 As New Process
             zcomp2.StartInfo.WorkingDirectory = Application.StartupPath & ".\Temp\"
@@ -344,9 +344,9 @@ Partial Public Class Form1
 
             ' MoveFile does not overwrite by default, so the original is deleted before the
             ' packed file is moved over it.
-            My.Computer.FileSystem.DeleteFile(textBoxPfadunnamed_1975.Text.ToString)
+            My.Computer.FileSystem.DeleteFile(textBoxPfadunnamed_1975.Text)
 
-            My.Computer.FileSystem.MoveFile(Application.StartupPath & "./Temp/unnamed_1975.bin", textBoxPfadunnamed_1975.Text.ToString)
+            My.Computer.FileSystem.MoveFile(Application.StartupPath & "./Temp/unnamed_1975.bin", textBoxPfadunnamed_1975.Text)
 
             MessageBox.Show("Radar Color´s relinked !!", "Done...", MessageBoxButtons.OK)
 
