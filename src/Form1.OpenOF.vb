@@ -663,7 +663,7 @@ Partial Public Class Form1
 
         '-------------------------------------- CRC-Check
 
-        Dim data() As Byte = My.Computer.FileSystem.ReadAllBytes(textBoxPfad_PES2010_OF.Text.ToString)
+        Dim data() As Byte = My.Computer.FileSystem.ReadAllBytes(textBoxPfad_PES2010_OF.Text)
 
         '-------------------------------------- CRC-Check   ' Work 
 
@@ -726,7 +726,7 @@ Partial Public Class Form1
         Loop Until n < -1
 
         '-------------------------------------- Datei speichern 
-        FS = New FileStream(textBoxPfad_PES2010_OF.Text.ToString, FileMode.OpenOrCreate) '--------ÖFFNEN-Code
+        FS = New FileStream(textBoxPfad_PES2010_OF.Text, FileMode.OpenOrCreate) '--------ÖFFNEN-Code
         FS.Write(data, 0, data.Length) '----------Datei beschreiben Anfang bis Ende
         FS.Close()
 
@@ -788,7 +788,7 @@ Partial Public Class Form1
                     My.Computer.FileSystem.DeleteFile(Application.StartupPath & "/Temp/unnamed_13.bin.unzlib")
                 End If
             End If
-            My.Computer.FileSystem.CopyFile(textBoxPfadunnamed_13.Text.ToString, Application.StartupPath & "/Temp/unnamed_13.bin")
+            My.Computer.FileSystem.CopyFile(textBoxPfadunnamed_13.Text, Application.StartupPath & "/Temp/unnamed_13.bin")
 
             Dim prozessBegin As New Process 'Erstelle neuen Prozess
             ' UseShellExecute stays at its default of True, so zlibtool.exe is looked up in this
@@ -841,11 +841,11 @@ Partial Public Class Form1
             My.Computer.FileSystem.RenameFile(Application.StartupPath & "./Temp/unnamed_13.bin.unzlib.zlib", "unnamed_13.bin")
 
             ' Verschiebe Temp/unnamed_13.bin an den ursprünglichen Pfad
-            My.Computer.FileSystem.DeleteFile(textBoxPfadunnamed_13.Text.ToString)
+            My.Computer.FileSystem.DeleteFile(textBoxPfadunnamed_13.Text)
             ' The original was deleted just before this because MoveFile without overwrite throws
             ' when the destination exists. From that delete until this move, the original file
             ' does not exist.
-            My.Computer.FileSystem.MoveFile(Application.StartupPath & "./Temp/unnamed_13.bin", textBoxPfadunnamed_13.Text.ToString)
+            My.Computer.FileSystem.MoveFile(Application.StartupPath & "./Temp/unnamed_13.bin", textBoxPfadunnamed_13.Text)
 
             MessageBox.Show("Kit´s relinked !!", "Done...", MessageBoxButtons.OK)
 
