@@ -34,7 +34,7 @@ Partial Public Class Form1
 
             ' All work happens on this copy in Temp, so the picked file stays untouched while the
             ' file is unpacked and read.
-            My.Computer.FileSystem.CopyFile(textBoxPfadunnamed_1964.Text.ToString(), Application.StartupPath & "/Temp/unnamed_1964.bin")
+            My.Computer.FileSystem.CopyFile(textBoxPfadunnamed_1964.Text, Application.StartupPath & "/Temp/unnamed_1964.bin")
 
             Dim processunzlibboots As New Process()
             ' The tool gets a bare file name, so that name is looked up in this working directory,
@@ -105,7 +105,7 @@ Partial Public Class Form1
             End If
 
             ' Works on a copy in Temp, so the picked file is only replaced at the very end.
-            My.Computer.FileSystem.CopyFile(textBoxPfadunnamed_1.Text.ToString(), Application.StartupPath & "/Temp/unnamed_1.bin")
+            My.Computer.FileSystem.CopyFile(textBoxPfadunnamed_1.Text, Application.StartupPath & "/Temp/unnamed_1.bin")
 
             Dim _processunzlibballs1 As New Process()
             _processunzlibballs1.StartInfo.WorkingDirectory = Application.StartupPath & ".\Temp\"
@@ -142,11 +142,11 @@ Partial Public Class Form1
             My.Computer.FileSystem.RenameFile(Application.StartupPath & "./Temp/unnamed_1.bin.unzlib.zlib", "unnamed_1.bin")
 
             'unnamed_1.bin kopieren in dest.Dir
-            My.Computer.FileSystem.DeleteFile(textBoxPfadunnamed_1.Text.ToString())
+            My.Computer.FileSystem.DeleteFile(textBoxPfadunnamed_1.Text)
             ' The picked file was deleted just before this. MoveFile does not overwrite, so that
             ' delete is required, and from then until this move finishes the only copy is the one
             ' in Temp.
-            My.Computer.FileSystem.MoveFile(Application.StartupPath & "./Temp/unnamed_1.bin", textBoxPfadunnamed_1.Text.ToString())
+            My.Computer.FileSystem.MoveFile(Application.StartupPath & "./Temp/unnamed_1.bin", textBoxPfadunnamed_1.Text)
 
             MessageBox.Show("Ball´s Saved... !!", "Done...", MessageBoxButtons.OK)
 
@@ -181,7 +181,7 @@ Partial Public Class Form1
             End If
 
             ' Works on a copy in Temp, so the picked file is only replaced at the very end.
-            My.Computer.FileSystem.CopyFile(textBoxPfadunnamed_1964.Text.ToString(), Application.StartupPath & "/Temp/unnamed_1964.bin")
+            My.Computer.FileSystem.CopyFile(textBoxPfadunnamed_1964.Text, Application.StartupPath & "/Temp/unnamed_1964.bin")
 
             Dim _processunzlibballs1 As New Process()
             _processunzlibballs1.StartInfo.WorkingDirectory = Application.StartupPath & ".\Temp\"
@@ -218,11 +218,11 @@ Partial Public Class Form1
             My.Computer.FileSystem.RenameFile(Application.StartupPath & "./Temp/unnamed_1964.bin.unzlib.zlib", "unnamed_1964.bin")
 
             'unnamed_1964.bin kopieren in dest.Dir
-            My.Computer.FileSystem.DeleteFile(textBoxPfadunnamed_1964.Text.ToString())
+            My.Computer.FileSystem.DeleteFile(textBoxPfadunnamed_1964.Text)
             ' The earlier temp .bin has to be deleted before the rename can reuse its name. The
             ' picked file has to be deleted before this move, because MoveFile will not overwrite
             ' it.
-            My.Computer.FileSystem.MoveFile(Application.StartupPath & "./Temp/unnamed_1964.bin", textBoxPfadunnamed_1964.Text.ToString())
+            My.Computer.FileSystem.MoveFile(Application.StartupPath & "./Temp/unnamed_1964.bin", textBoxPfadunnamed_1964.Text)
 
             MessageBox.Show("Ball´s Saved... !!", "Done...", MessageBoxButtons.OK)
 
@@ -237,7 +237,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub listBoxBalls1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles listBoxBalls.SelectedIndexChanged
-        textBoxBalls.Text = listBoxBalls.Text.ToString
+        textBoxBalls.Text = listBoxBalls.Text
     End Sub
 
     ''' <summary>
@@ -265,7 +265,7 @@ Partial Public Class Form1
 
             End If
 
-            My.Computer.FileSystem.CopyFile(textBoxPfadunnamed_1971.Text.ToString(), Application.StartupPath & "/Temp/unnamed_1971.bin")
+            My.Computer.FileSystem.CopyFile(textBoxPfadunnamed_1971.Text, Application.StartupPath & "/Temp/unnamed_1971.bin")
 
             Dim processunzlibboots971 As New Process()
             processunzlibboots971.StartInfo.WorkingDirectory = Application.StartupPath & ".\Temp\"
@@ -328,7 +328,7 @@ Partial Public Class Form1
 
             End If
 
-            My.Computer.FileSystem.CopyFile(textBoxPfadunnamed_9.Text.ToString(), Application.StartupPath & "/Temp/unnamed_9.bin")
+            My.Computer.FileSystem.CopyFile(textBoxPfadunnamed_9.Text, Application.StartupPath & "/Temp/unnamed_9.bin")
 
             Dim _processunzlibboots1 As New Process()
             _processunzlibboots1.StartInfo.WorkingDirectory = Application.StartupPath & ".\Temp\"
@@ -364,10 +364,10 @@ Partial Public Class Form1
             My.Computer.FileSystem.RenameFile(Application.StartupPath & "./Temp/unnamed_9.bin.unzlib.zlib", "unnamed_9.bin")
 
             'unnamed_9.bin kopieren in dest.Dir
-            My.Computer.FileSystem.DeleteFile(textBoxPfadunnamed_9.Text.ToString())
+            My.Computer.FileSystem.DeleteFile(textBoxPfadunnamed_9.Text)
             ' MoveFile does not overwrite, hence the delete of the picked file just before this
             ' line.
-            My.Computer.FileSystem.MoveFile(Application.StartupPath & "./Temp/unnamed_9.bin", textBoxPfadunnamed_9.Text.ToString())
+            My.Computer.FileSystem.MoveFile(Application.StartupPath & "./Temp/unnamed_9.bin", textBoxPfadunnamed_9.Text)
 
             MessageBox.Show("Boot´s Saved... !!", "Done...", MessageBoxButtons.OK)
 
@@ -400,7 +400,7 @@ Partial Public Class Form1
 
             End If
 
-            My.Computer.FileSystem.CopyFile(textBoxPfadunnamed_1971.Text.ToString(), Application.StartupPath & "/Temp/unnamed_1971.bin")
+            My.Computer.FileSystem.CopyFile(textBoxPfadunnamed_1971.Text, Application.StartupPath & "/Temp/unnamed_1971.bin")
 
             Dim _processunzlibboots1 As New Process()
             _processunzlibboots1.StartInfo.WorkingDirectory = Application.StartupPath & ".\Temp\"
@@ -437,10 +437,10 @@ Partial Public Class Form1
             My.Computer.FileSystem.RenameFile(Application.StartupPath & "./Temp/unnamed_1971.bin.unzlib.zlib", "unnamed_1971.bin")
 
             'unnamed_1971.bin kopieren in dest.Dir
-            My.Computer.FileSystem.DeleteFile(textBoxPfadunnamed_1971.Text.ToString())
+            My.Computer.FileSystem.DeleteFile(textBoxPfadunnamed_1971.Text)
             ' MoveFile does not overwrite, hence the delete of the picked file just before this
             ' line.
-            My.Computer.FileSystem.MoveFile(Application.StartupPath & "./Temp/unnamed_1971.bin", textBoxPfadunnamed_1971.Text.ToString())
+            My.Computer.FileSystem.MoveFile(Application.StartupPath & "./Temp/unnamed_1971.bin", textBoxPfadunnamed_1971.Text)
 
             MessageBox.Show("Boot´s Saved... !!", "Done...", MessageBoxButtons.OK)
 
@@ -448,7 +448,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub listBoxBoot1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles listBoxBoot.SelectedIndexChanged
-        textBoxBoots.Text = listBoxBoot.Text.ToString
+        textBoxBoots.Text = listBoxBoot.Text
     End Sub
 
     Private Sub textBoxBoots1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles textBoxBoots.TextChanged
@@ -479,7 +479,7 @@ Partial Public Class Form1
                 End If
             End If
 
-            My.Computer.FileSystem.CopyFile(textBoxPfadunnamed_4.Text.ToString(), Application.StartupPath & "/Temp/unnamed_4.bin")
+            My.Computer.FileSystem.CopyFile(textBoxPfadunnamed_4.Text, Application.StartupPath & "/Temp/unnamed_4.bin")
             Dim processunzlib As New Process()
             processunzlib.StartInfo.WorkingDirectory = Application.StartupPath & ".\Temp\"
             processunzlib.StartInfo.FileName = "zlibtool.exe"
@@ -526,10 +526,10 @@ Partial Public Class Form1
             My.Computer.FileSystem.RenameFile(Application.StartupPath & "./Temp/unnamed_4.bin.unzlib.zlib", "unnamed_4.bin")
 
             'unnamed_4.bin kopieren in dest.Dir
-            My.Computer.FileSystem.DeleteFile(textBoxPfadunnamed_4.Text.ToString())
+            My.Computer.FileSystem.DeleteFile(textBoxPfadunnamed_4.Text)
             ' The picked file was deleted just before this move because MoveFile does not
             ' overwrite. Until the move completes, the only copy is in Temp.
-            My.Computer.FileSystem.MoveFile(Application.StartupPath & "./Temp/unnamed_4.bin", textBoxPfadunnamed_4.Text.ToString())
+            My.Computer.FileSystem.MoveFile(Application.StartupPath & "./Temp/unnamed_4.bin", textBoxPfadunnamed_4.Text)
 
             MessageBox.Show("OF relinked !!", "Done...", MessageBoxButtons.OK)
         End If
@@ -555,7 +555,7 @@ Partial Public Class Form1
                 End If
             End If
 
-            My.Computer.FileSystem.CopyFile(textBoxPfadunnamed_1967.Text.ToString(), Application.StartupPath & "/Temp/unnamed_1967.bin")
+            My.Computer.FileSystem.CopyFile(textBoxPfadunnamed_1967.Text, Application.StartupPath & "/Temp/unnamed_1967.bin")
             Dim processunzlib As New Process()
             processunzlib.StartInfo.WorkingDirectory = Application.StartupPath & ".\Temp\"
             processunzlib.StartInfo.FileName = "zlibtool.exe"
@@ -595,10 +595,10 @@ Partial Public Class Form1
             My.Computer.FileSystem.RenameFile(Application.StartupPath & "./Temp/unnamed_1967.bin.unzlib.zlib", "unnamed_1967.bin")
 
             'unnamed_1967.bin kopieren in dest.Dir
-            My.Computer.FileSystem.DeleteFile(textBoxPfadunnamed_1967.Text.ToString())
+            My.Computer.FileSystem.DeleteFile(textBoxPfadunnamed_1967.Text)
             ' The picked file was deleted just before this move because MoveFile does not
             ' overwrite. Until the move completes, the only copy is in Temp.
-            My.Computer.FileSystem.MoveFile(Application.StartupPath & "./Temp/unnamed_1967.bin", textBoxPfadunnamed_1967.Text.ToString())
+            My.Computer.FileSystem.MoveFile(Application.StartupPath & "./Temp/unnamed_1967.bin", textBoxPfadunnamed_1967.Text)
 
             MessageBox.Show("OF relinked !!", "Done...", MessageBoxButtons.OK)
         End If
