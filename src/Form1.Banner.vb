@@ -143,7 +143,7 @@ Partial Public Class Form1
         End If
 
 
-        My.Computer.FileSystem.CopyFile(Me.textBoxPfadunnamed_11.Text.ToString, (Application.StartupPath & "/Temp/unnamed_11.bin"))
+        My.Computer.FileSystem.CopyFile(Me.textBoxPfadunnamed_11.Text, Application.StartupPath & "/Temp/unnamed_11.bin")
 
         Dim newp As New Process()
         newp.StartInfo.WorkingDirectory = Application.StartupPath & ".\Temp\"
@@ -172,7 +172,7 @@ Partial Public Class Form1
 
                     ' The combo text is converted to Byte. Text that is not a whole number from 0 to
                     ' 255 throws here, before anything is written.
-                    aa = ComboBoxBannerRelink.Text.ToString
+                    aa = ComboBoxBannerRelink.Text
                     ' One byte is written at the record start. For example, banner 25 is written as 07.
                     Schreibfunktion.Write(CByte(aa - 18))
 
@@ -192,7 +192,7 @@ Partial Public Class Form1
                 For ib = listBoxTeams2.SelectedIndex To listBoxTeams2.SelectedIndex
                     Schreibfunktion.BaseStream.Position = (394288 + ib * 12)
 
-                    bb = ComboBoxBannerRelink.Text.ToString
+                    bb = ComboBoxBannerRelink.Text
                     ' The offset is 4 here instead of 18. For example, banner 25 is written as 15.
                     Schreibfunktion.Write(CByte(bb - 4))
 
@@ -226,9 +226,9 @@ Partial Public Class Form1
 
         ' The original is deleted before the move, because MoveFile without overwrite throws if
         ' the target exists.
-        My.Computer.FileSystem.DeleteFile(Me.textBoxPfadunnamed_11.Text.ToString)
+        My.Computer.FileSystem.DeleteFile(Me.textBoxPfadunnamed_11.Text)
 
-        My.Computer.FileSystem.MoveFile(Application.StartupPath & "./Temp/unnamed_11.bin", textBoxPfadunnamed_11.Text.ToString)
+        My.Computer.FileSystem.MoveFile(Application.StartupPath & "./Temp/unnamed_11.bin", textBoxPfadunnamed_11.Text)
         MessageBox.Show("Banner´s relinked !!", "Done...", MessageBoxButtons.OK)
 
 
@@ -275,7 +275,7 @@ Partial Public Class Form1
         End If
 
 
-        My.Computer.FileSystem.CopyFile(Me.textBoxPfadunnamed_1973.Text.ToString, (Application.StartupPath & "/Temp/unnamed_1973.bin"))
+        My.Computer.FileSystem.CopyFile(Me.textBoxPfadunnamed_1973.Text, Application.StartupPath & "/Temp/unnamed_1973.bin")
 
         Dim newp As New Process()
         newp.StartInfo.WorkingDirectory = Application.StartupPath & ".\Temp\"
@@ -299,7 +299,7 @@ Partial Public Class Form1
 
                     ' Text outside 0 to 255, or text that is not a number, throws on conversion to
                     ' Byte.
-                    aa = ComboBoxBannerRelink.Text.ToString
+                    aa = ComboBoxBannerRelink.Text
                     ' This writes a single byte. For example, banner 20 is written as 02.
                     Schreibfunktion.Write(CByte(aa - 18))
 
@@ -316,7 +316,7 @@ Partial Public Class Form1
                 For ib = listBoxTeams2.SelectedIndex To listBoxTeams2.SelectedIndex
                     Schreibfunktion.BaseStream.Position = (394288 + ib * 12)
 
-                    bb = ComboBoxBannerRelink.Text.ToString
+                    bb = ComboBoxBannerRelink.Text
                     ' For example, banner 10 is written as 06.
                     Schreibfunktion.Write(CByte(bb - 4))
 
@@ -345,9 +345,9 @@ Partial Public Class Form1
         My.Computer.FileSystem.RenameFile(Application.StartupPath & "./Temp/unnamed_1973.bin.unzlib.zlib", "unnamed_1973.bin")
 
         ' MoveFile without overwrite needs the target path to be free.
-        My.Computer.FileSystem.DeleteFile(Me.textBoxPfadunnamed_1973.Text.ToString)
+        My.Computer.FileSystem.DeleteFile(Me.textBoxPfadunnamed_1973.Text)
 
-        My.Computer.FileSystem.MoveFile(Application.StartupPath & "./Temp/unnamed_1973.bin", textBoxPfadunnamed_1973.Text.ToString)
+        My.Computer.FileSystem.MoveFile(Application.StartupPath & "./Temp/unnamed_1973.bin", textBoxPfadunnamed_1973.Text)
         MessageBox.Show("Banner´s relinked !!", "Done...", MessageBoxButtons.OK)
 
     End Sub
