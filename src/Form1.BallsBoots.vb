@@ -70,8 +70,7 @@ Partial Public Class Form1
 
                 DateiListOfPlayers.BallName = nf2.Name
 
-                System.Math.Max(System.Threading.Interlocked.Increment(i), i - 1)
-                i += 1
+                i += 2
             Loop While (i <= 36)
         End If
     End Sub
@@ -295,8 +294,7 @@ Partial Public Class Form1
 
                 DateiListOfPlayers.BallName = nf.Name
 
-                System.Math.Max(System.Threading.Interlocked.Increment(i), i - 1)
-                i += 1
+                i += 2
             Loop While (i <= 66)
         End If
     End Sub
