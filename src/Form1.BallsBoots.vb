@@ -9,14 +9,14 @@ Partial Public Class Form1
     ''' entries in the unpacked data. The picked file itself is never written here.
     ''' </summary>
     Private Sub ButtonLoadBoots1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonLoadBalls.Click
-        Dim _OpenFileBott1 As New OpenFileDialog()
-        _OpenFileBott1.Filter = "Bin-File (unnamed_1.bin)|unnamed_1964.bin"
+        Dim _OpenFileBalls1 As New OpenFileDialog()
+        _OpenFileBalls1.Filter = "Bin-File (unnamed_1.bin)|unnamed_1964.bin"
 
-        _OpenFileBott1.FileName = "unnamed_1964.bin"
-        _OpenFileBott1.Title = "Datei Öffnen"
-        If _OpenFileBott1.ShowDialog() = DialogResult.OK Then
+        _OpenFileBalls1.FileName = "unnamed_1964.bin"
+        _OpenFileBalls1.Title = "Datei Öffnen"
+        If _OpenFileBalls1.ShowDialog() = DialogResult.OK Then
 
-            Dim Dateipfad As String = _OpenFileBott1.FileName
+            Dim Dateipfad As String = _OpenFileBalls1.FileName
 
             textBoxPfadunnamed_1964.Text = Dateipfad
 
@@ -36,20 +36,20 @@ Partial Public Class Form1
             ' file is unpacked and read.
             My.Computer.FileSystem.CopyFile(textBoxPfadunnamed_1964.Text, Application.StartupPath & "/Temp/unnamed_1964.bin")
 
-            Dim processunzlibboots As New Process()
+            Dim processunzlibballs As New Process()
             ' The tool gets a bare file name, so that name is looked up in this working directory,
             ' and the output lands there as well.
-            processunzlibboots.StartInfo.WorkingDirectory = Application.StartupPath & ".\Temp\"
-            processunzlibboots.StartInfo.FileName = "zlibtool.exe"
+            processunzlibballs.StartInfo.WorkingDirectory = Application.StartupPath & ".\Temp\"
+            processunzlibballs.StartInfo.FileName = "zlibtool.exe"
             ' With "-d" the tool unpacks, and the code below reads its output as
             ' unnamed_1964.bin.unzlib in Temp.
-            processunzlibboots.StartInfo.Arguments = "unnamed_1964.bin -d"
-            processunzlibboots.StartInfo.WindowStyle = ProcessWindowStyle.Normal
-            processunzlibboots.Start()
+            processunzlibballs.StartInfo.Arguments = "unnamed_1964.bin -d"
+            processunzlibballs.StartInfo.WindowStyle = ProcessWindowStyle.Normal
+            processunzlibballs.Start()
             ' The output file only exists once the tool has exited. The exit code is not checked,
             ' so a failed unpack shows up as a missing-file exception on the next read.
-            processunzlibboots.WaitForExit()
-            processunzlibboots.Close()
+            processunzlibballs.WaitForExit()
+            processunzlibballs.Close()
 
             playerArray = System.IO.File.ReadAllBytes(Application.StartupPath & "/Temp/unnamed_1964.bin.unzlib")
 
@@ -82,17 +82,17 @@ Partial Public Class Form1
     Private Sub ButtonSaveBalls1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonSaveBalls.Click
 
 
-        Dim _OpenFileBoots1 As New OpenFileDialog()
-        _OpenFileBoots1.Filter = "Bin-File (unnamed_1.bin)|unnamed_1.bin"
+        Dim _OpenFileBalls1 As New OpenFileDialog()
+        _OpenFileBalls1.Filter = "Bin-File (unnamed_1.bin)|unnamed_1.bin"
 
-        _OpenFileBoots1.FileName = "unnamed_1.bin"
-        _OpenFileBoots1.Title = "Datei Öffnen"
+        _OpenFileBalls1.FileName = "unnamed_1.bin"
+        _OpenFileBalls1.Title = "Datei Öffnen"
 
-        If _OpenFileBoots1.ShowDialog() = DialogResult.OK Then
+        If _OpenFileBalls1.ShowDialog() = DialogResult.OK Then
 
-            Dim _Dateipfadboots1 As String = _OpenFileBoots1.FileName
+            Dim _Dateipfadballs1 As String = _OpenFileBalls1.FileName
 
-            textBoxPfadunnamed_1.Text = _Dateipfadboots1
+            textBoxPfadunnamed_1.Text = _Dateipfadballs1
 
             If My.Computer.FileSystem.FileExists(Application.StartupPath & "/Temp/unnamed_1.bin") Then
                 My.Computer.FileSystem.DeleteFile(Application.StartupPath & "/Temp/unnamed_1.bin")
@@ -120,16 +120,16 @@ Partial Public Class Form1
 
             'Alle eigenschaften einer bestimmten Ball:
 
-            Dim _processzlibbott2 As New Process()
-            _processzlibbott2.StartInfo.WorkingDirectory = Application.StartupPath & ".\Temp\"
-            _processzlibbott2.StartInfo.FileName = "zlibtool.exe"
+            Dim _processzlibballs2 As New Process()
+            _processzlibballs2.StartInfo.WorkingDirectory = Application.StartupPath & ".\Temp\"
+            _processzlibballs2.StartInfo.FileName = "zlibtool.exe"
             ' Without "-d" the tool packs, writing unnamed_1.bin.unzlib.zlib next to its input.
             ' The delete and rename steps below depend on that name.
-            _processzlibbott2.StartInfo.Arguments = "unnamed_1.bin.unzlib"
-            _processzlibbott2.StartInfo.WindowStyle = ProcessWindowStyle.Normal
-            _processzlibbott2.Start()
-            _processzlibbott2.WaitForExit()
-            _processzlibbott2.Close()
+            _processzlibballs2.StartInfo.Arguments = "unnamed_1.bin.unzlib"
+            _processzlibballs2.StartInfo.WindowStyle = ProcessWindowStyle.Normal
+            _processzlibballs2.Start()
+            _processzlibballs2.WaitForExit()
+            _processzlibballs2.Close()
 
 
             'Delete unnamed_1.bin
@@ -158,17 +158,17 @@ Partial Public Class Form1
     Private Sub ButtonSaveBalls19641_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
 
-        Dim _OpenFileBoots1 As New OpenFileDialog()
-        _OpenFileBoots1.Filter = "Bin-File (unnamed_1964.bin)|unnamed_1964.bin"
+        Dim _OpenFileBalls1 As New OpenFileDialog()
+        _OpenFileBalls1.Filter = "Bin-File (unnamed_1964.bin)|unnamed_1964.bin"
 
-        _OpenFileBoots1.FileName = "unnamed_1964.bin"
-        _OpenFileBoots1.Title = "Datei Öffnen"
+        _OpenFileBalls1.FileName = "unnamed_1964.bin"
+        _OpenFileBalls1.Title = "Datei Öffnen"
 
-        If _OpenFileBoots1.ShowDialog() = DialogResult.OK Then
+        If _OpenFileBalls1.ShowDialog() = DialogResult.OK Then
 
-            Dim _Dateipfadboots1 As String = _OpenFileBoots1.FileName
+            Dim _Dateipfadballs1 As String = _OpenFileBalls1.FileName
 
-            textBoxPfadunnamed_1964.Text = _Dateipfadboots1
+            textBoxPfadunnamed_1964.Text = _Dateipfadballs1
 
             If My.Computer.FileSystem.FileExists(Application.StartupPath & "/Temp/unnamed_1964.bin") Then
                 My.Computer.FileSystem.DeleteFile(Application.StartupPath & "/Temp/unnamed_1964.bin")
@@ -196,16 +196,16 @@ Partial Public Class Form1
 
             'Alle eigenschaften einer bestimmten Ball:
 
-            Dim _processzlibbott2 As New Process()
-            _processzlibbott2.StartInfo.WorkingDirectory = Application.StartupPath & ".\Temp\"
-            _processzlibbott2.StartInfo.FileName = "zlibtool.exe"
+            Dim _processzlibballs2 As New Process()
+            _processzlibballs2.StartInfo.WorkingDirectory = Application.StartupPath & ".\Temp\"
+            _processzlibballs2.StartInfo.FileName = "zlibtool.exe"
             ' Packing writes unnamed_1964.bin.unzlib.zlib, which is the name the rename below
             ' expects.
-            _processzlibbott2.StartInfo.Arguments = "unnamed_1964.bin.unzlib"
-            _processzlibbott2.StartInfo.WindowStyle = ProcessWindowStyle.Normal
-            _processzlibbott2.Start()
-            _processzlibbott2.WaitForExit()
-            _processzlibbott2.Close()
+            _processzlibballs2.StartInfo.Arguments = "unnamed_1964.bin.unzlib"
+            _processzlibballs2.StartInfo.WindowStyle = ProcessWindowStyle.Normal
+            _processzlibballs2.Start()
+            _processzlibballs2.WaitForExit()
+            _processzlibballs2.Close()
 
 
             'Delete unnamed_1964.bin
