@@ -202,17 +202,17 @@ Partial Public Class Form1
             End Try
         End If
 
-        Dim newUnzip As New Process()
-        newUnzip.StartInfo.WorkingDirectory = Application.StartupPath & ".\Temp\"
-        newUnzip.StartInfo.FileName = "zlibtool.exe"
+        Dim newZip As New Process()
+        newZip.StartInfo.WorkingDirectory = Application.StartupPath & ".\Temp\"
+        newZip.StartInfo.FileName = "zlibtool.exe"
         ' Without -d the tool compresses the file, and the output name gets .zlib appended. That
         ' output is renamed below.
-        newUnzip.StartInfo.Arguments = "unnamed_11.bin.unzlib"
-        newUnzip.StartInfo.WindowStyle = ProcessWindowStyle.Normal
-        newUnzip.Start()
-        newUnzip.WaitForExit()
+        newZip.StartInfo.Arguments = "unnamed_11.bin.unzlib"
+        newZip.StartInfo.WindowStyle = ProcessWindowStyle.Normal
+        newZip.Start()
+        newZip.WaitForExit()
         ' Wait here, because the .zlib file has to exist before the rename.
-        newUnzip.Close()
+        newZip.Close()
 
         ' The old Temp copy must go first, because RenameFile throws if unnamed_11.bin already
         ' exists in Temp.
@@ -326,15 +326,15 @@ Partial Public Class Form1
             End Try
         End If
 
-        Dim newUnzip As New Process()
-        newUnzip.StartInfo.WorkingDirectory = Application.StartupPath & ".\Temp\"
-        newUnzip.StartInfo.FileName = "zlibtool.exe"
-        newUnzip.StartInfo.Arguments = "unnamed_1973.bin.unzlib"
-        newUnzip.StartInfo.WindowStyle = ProcessWindowStyle.Normal
-        newUnzip.Start()
-        newUnzip.WaitForExit()
+        Dim newZip As New Process()
+        newZip.StartInfo.WorkingDirectory = Application.StartupPath & ".\Temp\"
+        newZip.StartInfo.FileName = "zlibtool.exe"
+        newZip.StartInfo.Arguments = "unnamed_1973.bin.unzlib"
+        newZip.StartInfo.WindowStyle = ProcessWindowStyle.Normal
+        newZip.Start()
+        newZip.WaitForExit()
         ' The compressed .unzlib.zlib output must be finished before it is renamed.
-        newUnzip.Close()
+        newZip.Close()
 
         ' RenameFile throws if a file named unnamed_1973.bin is already in Temp.
         My.Computer.FileSystem.DeleteFile(Application.StartupPath & "./Temp/unnamed_1973.bin")
