@@ -9,14 +9,14 @@ Partial Public Class Form1
     ''' entries in the unpacked data. The picked file itself is never written here.
     ''' </summary>
     Private Sub ButtonLoadBoots1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonLoadBalls.Click
-        Dim _OpenFileBott1 As New OpenFileDialog()
-        _OpenFileBott1.Filter = "Bin-File (unnamed_1.bin)|unnamed_1964.bin"
+        Dim _OpenFileBalls1 As New OpenFileDialog()
+        _OpenFileBalls1.Filter = "Bin-File (unnamed_1.bin)|unnamed_1964.bin"
 
-        _OpenFileBott1.FileName = "unnamed_1964.bin"
-        _OpenFileBott1.Title = "Datei Öffnen"
-        If _OpenFileBott1.ShowDialog() = DialogResult.OK Then
+        _OpenFileBalls1.FileName = "unnamed_1964.bin"
+        _OpenFileBalls1.Title = "Datei Öffnen"
+        If _OpenFileBalls1.ShowDialog() = DialogResult.OK Then
 
-            Dim Dateipfad As String = _OpenFileBott1.FileName
+            Dim Dateipfad As String = _OpenFileBalls1.FileName
 
             textBoxPfadunnamed_1964.Text = Dateipfad
 
@@ -34,22 +34,22 @@ Partial Public Class Form1
 
             ' All work happens on this copy in Temp, so the picked file stays untouched while the
             ' file is unpacked and read.
-            My.Computer.FileSystem.CopyFile(textBoxPfadunnamed_1964.Text.ToString(), Application.StartupPath & "/Temp/unnamed_1964.bin")
+            My.Computer.FileSystem.CopyFile(textBoxPfadunnamed_1964.Text, Application.StartupPath & "/Temp/unnamed_1964.bin")
 
-            Dim processunzlibboots As New Process()
+            Dim processunzlibballs As New Process()
             ' The tool gets a bare file name, so that name is looked up in this working directory,
             ' and the output lands there as well.
-            processunzlibboots.StartInfo.WorkingDirectory = Application.StartupPath & ".\Temp\"
-            processunzlibboots.StartInfo.FileName = "zlibtool.exe"
+            processunzlibballs.StartInfo.WorkingDirectory = Application.StartupPath & ".\Temp\"
+            processunzlibballs.StartInfo.FileName = "zlibtool.exe"
             ' With "-d" the tool unpacks, and the code below reads its output as
             ' unnamed_1964.bin.unzlib in Temp.
-            processunzlibboots.StartInfo.Arguments = "unnamed_1964.bin -d"
-            processunzlibboots.StartInfo.WindowStyle = ProcessWindowStyle.Normal
-            processunzlibboots.Start()
+            processunzlibballs.StartInfo.Arguments = "unnamed_1964.bin -d"
+            processunzlibballs.StartInfo.WindowStyle = ProcessWindowStyle.Normal
+            processunzlibballs.Start()
             ' The output file only exists once the tool has exited. The exit code is not checked,
             ' so a failed unpack shows up as a missing-file exception on the next read.
-            processunzlibboots.WaitForExit()
-            processunzlibboots.Close()
+            processunzlibballs.WaitForExit()
+            processunzlibballs.Close()
 
             playerArray = System.IO.File.ReadAllBytes(Application.StartupPath & "/Temp/unnamed_1964.bin.unzlib")
 
@@ -70,8 +70,7 @@ Partial Public Class Form1
 
                 DateiListOfPlayers.BallName = nf2.Name
 
-                System.Math.Max(System.Threading.Interlocked.Increment(i), i - 1)
-                i += 1
+                i += 2
             Loop While (i <= 36)
         End If
     End Sub
@@ -83,17 +82,17 @@ Partial Public Class Form1
     Private Sub ButtonSaveBalls1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonSaveBalls.Click
 
 
-        Dim _OpenFileBoots1 As New OpenFileDialog()
-        _OpenFileBoots1.Filter = "Bin-File (unnamed_1.bin)|unnamed_1.bin"
+        Dim _OpenFileBalls1 As New OpenFileDialog()
+        _OpenFileBalls1.Filter = "Bin-File (unnamed_1.bin)|unnamed_1.bin"
 
-        _OpenFileBoots1.FileName = "unnamed_1.bin"
-        _OpenFileBoots1.Title = "Datei Öffnen"
+        _OpenFileBalls1.FileName = "unnamed_1.bin"
+        _OpenFileBalls1.Title = "Datei Öffnen"
 
-        If _OpenFileBoots1.ShowDialog() = DialogResult.OK Then
+        If _OpenFileBalls1.ShowDialog() = DialogResult.OK Then
 
-            Dim _Dateipfadboots1 As String = _OpenFileBoots1.FileName
+            Dim _Dateipfadballs1 As String = _OpenFileBalls1.FileName
 
-            textBoxPfadunnamed_1.Text = _Dateipfadboots1
+            textBoxPfadunnamed_1.Text = _Dateipfadballs1
 
             If My.Computer.FileSystem.FileExists(Application.StartupPath & "/Temp/unnamed_1.bin") Then
                 My.Computer.FileSystem.DeleteFile(Application.StartupPath & "/Temp/unnamed_1.bin")
@@ -105,7 +104,7 @@ Partial Public Class Form1
             End If
 
             ' Works on a copy in Temp, so the picked file is only replaced at the very end.
-            My.Computer.FileSystem.CopyFile(textBoxPfadunnamed_1.Text.ToString(), Application.StartupPath & "/Temp/unnamed_1.bin")
+            My.Computer.FileSystem.CopyFile(textBoxPfadunnamed_1.Text, Application.StartupPath & "/Temp/unnamed_1.bin")
 
             Dim _processunzlibballs1 As New Process()
             _processunzlibballs1.StartInfo.WorkingDirectory = Application.StartupPath & ".\Temp\"
@@ -121,16 +120,16 @@ Partial Public Class Form1
 
             'Alle eigenschaften einer bestimmten Ball:
 
-            Dim _processzlibbott2 As New Process()
-            _processzlibbott2.StartInfo.WorkingDirectory = Application.StartupPath & ".\Temp\"
-            _processzlibbott2.StartInfo.FileName = "zlibtool.exe"
+            Dim _processzlibballs2 As New Process()
+            _processzlibballs2.StartInfo.WorkingDirectory = Application.StartupPath & ".\Temp\"
+            _processzlibballs2.StartInfo.FileName = "zlibtool.exe"
             ' Without "-d" the tool packs, writing unnamed_1.bin.unzlib.zlib next to its input.
             ' The delete and rename steps below depend on that name.
-            _processzlibbott2.StartInfo.Arguments = "unnamed_1.bin.unzlib"
-            _processzlibbott2.StartInfo.WindowStyle = ProcessWindowStyle.Normal
-            _processzlibbott2.Start()
-            _processzlibbott2.WaitForExit()
-            _processzlibbott2.Close()
+            _processzlibballs2.StartInfo.Arguments = "unnamed_1.bin.unzlib"
+            _processzlibballs2.StartInfo.WindowStyle = ProcessWindowStyle.Normal
+            _processzlibballs2.Start()
+            _processzlibballs2.WaitForExit()
+            _processzlibballs2.Close()
 
 
             'Delete unnamed_1.bin
@@ -142,11 +141,11 @@ Partial Public Class Form1
             My.Computer.FileSystem.RenameFile(Application.StartupPath & "./Temp/unnamed_1.bin.unzlib.zlib", "unnamed_1.bin")
 
             'unnamed_1.bin kopieren in dest.Dir
-            My.Computer.FileSystem.DeleteFile(textBoxPfadunnamed_1.Text.ToString())
+            My.Computer.FileSystem.DeleteFile(textBoxPfadunnamed_1.Text)
             ' The picked file was deleted just before this. MoveFile does not overwrite, so that
             ' delete is required, and from then until this move finishes the only copy is the one
             ' in Temp.
-            My.Computer.FileSystem.MoveFile(Application.StartupPath & "./Temp/unnamed_1.bin", textBoxPfadunnamed_1.Text.ToString())
+            My.Computer.FileSystem.MoveFile(Application.StartupPath & "./Temp/unnamed_1.bin", textBoxPfadunnamed_1.Text)
 
             MessageBox.Show("Ball´s Saved... !!", "Done...", MessageBoxButtons.OK)
 
@@ -159,17 +158,17 @@ Partial Public Class Form1
     Private Sub ButtonSaveBalls19641_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
 
-        Dim _OpenFileBoots1 As New OpenFileDialog()
-        _OpenFileBoots1.Filter = "Bin-File (unnamed_1964.bin)|unnamed_1964.bin"
+        Dim _OpenFileBalls1 As New OpenFileDialog()
+        _OpenFileBalls1.Filter = "Bin-File (unnamed_1964.bin)|unnamed_1964.bin"
 
-        _OpenFileBoots1.FileName = "unnamed_1964.bin"
-        _OpenFileBoots1.Title = "Datei Öffnen"
+        _OpenFileBalls1.FileName = "unnamed_1964.bin"
+        _OpenFileBalls1.Title = "Datei Öffnen"
 
-        If _OpenFileBoots1.ShowDialog() = DialogResult.OK Then
+        If _OpenFileBalls1.ShowDialog() = DialogResult.OK Then
 
-            Dim _Dateipfadboots1 As String = _OpenFileBoots1.FileName
+            Dim _Dateipfadballs1 As String = _OpenFileBalls1.FileName
 
-            textBoxPfadunnamed_1964.Text = _Dateipfadboots1
+            textBoxPfadunnamed_1964.Text = _Dateipfadballs1
 
             If My.Computer.FileSystem.FileExists(Application.StartupPath & "/Temp/unnamed_1964.bin") Then
                 My.Computer.FileSystem.DeleteFile(Application.StartupPath & "/Temp/unnamed_1964.bin")
@@ -181,7 +180,7 @@ Partial Public Class Form1
             End If
 
             ' Works on a copy in Temp, so the picked file is only replaced at the very end.
-            My.Computer.FileSystem.CopyFile(textBoxPfadunnamed_1964.Text.ToString(), Application.StartupPath & "/Temp/unnamed_1964.bin")
+            My.Computer.FileSystem.CopyFile(textBoxPfadunnamed_1964.Text, Application.StartupPath & "/Temp/unnamed_1964.bin")
 
             Dim _processunzlibballs1 As New Process()
             _processunzlibballs1.StartInfo.WorkingDirectory = Application.StartupPath & ".\Temp\"
@@ -197,16 +196,16 @@ Partial Public Class Form1
 
             'Alle eigenschaften einer bestimmten Ball:
 
-            Dim _processzlibbott2 As New Process()
-            _processzlibbott2.StartInfo.WorkingDirectory = Application.StartupPath & ".\Temp\"
-            _processzlibbott2.StartInfo.FileName = "zlibtool.exe"
+            Dim _processzlibballs2 As New Process()
+            _processzlibballs2.StartInfo.WorkingDirectory = Application.StartupPath & ".\Temp\"
+            _processzlibballs2.StartInfo.FileName = "zlibtool.exe"
             ' Packing writes unnamed_1964.bin.unzlib.zlib, which is the name the rename below
             ' expects.
-            _processzlibbott2.StartInfo.Arguments = "unnamed_1964.bin.unzlib"
-            _processzlibbott2.StartInfo.WindowStyle = ProcessWindowStyle.Normal
-            _processzlibbott2.Start()
-            _processzlibbott2.WaitForExit()
-            _processzlibbott2.Close()
+            _processzlibballs2.StartInfo.Arguments = "unnamed_1964.bin.unzlib"
+            _processzlibballs2.StartInfo.WindowStyle = ProcessWindowStyle.Normal
+            _processzlibballs2.Start()
+            _processzlibballs2.WaitForExit()
+            _processzlibballs2.Close()
 
 
             'Delete unnamed_1964.bin
@@ -218,11 +217,11 @@ Partial Public Class Form1
             My.Computer.FileSystem.RenameFile(Application.StartupPath & "./Temp/unnamed_1964.bin.unzlib.zlib", "unnamed_1964.bin")
 
             'unnamed_1964.bin kopieren in dest.Dir
-            My.Computer.FileSystem.DeleteFile(textBoxPfadunnamed_1964.Text.ToString())
+            My.Computer.FileSystem.DeleteFile(textBoxPfadunnamed_1964.Text)
             ' The earlier temp .bin has to be deleted before the rename can reuse its name. The
             ' picked file has to be deleted before this move, because MoveFile will not overwrite
             ' it.
-            My.Computer.FileSystem.MoveFile(Application.StartupPath & "./Temp/unnamed_1964.bin", textBoxPfadunnamed_1964.Text.ToString())
+            My.Computer.FileSystem.MoveFile(Application.StartupPath & "./Temp/unnamed_1964.bin", textBoxPfadunnamed_1964.Text)
 
             MessageBox.Show("Ball´s Saved... !!", "Done...", MessageBoxButtons.OK)
 
@@ -237,7 +236,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub listBoxBalls1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles listBoxBalls.SelectedIndexChanged
-        textBoxBalls.Text = listBoxBalls.Text.ToString
+        textBoxBalls.Text = listBoxBalls.Text
     End Sub
 
     ''' <summary>
@@ -265,7 +264,7 @@ Partial Public Class Form1
 
             End If
 
-            My.Computer.FileSystem.CopyFile(textBoxPfadunnamed_1971.Text.ToString(), Application.StartupPath & "/Temp/unnamed_1971.bin")
+            My.Computer.FileSystem.CopyFile(textBoxPfadunnamed_1971.Text, Application.StartupPath & "/Temp/unnamed_1971.bin")
 
             Dim processunzlibboots971 As New Process()
             processunzlibboots971.StartInfo.WorkingDirectory = Application.StartupPath & ".\Temp\"
@@ -295,8 +294,7 @@ Partial Public Class Form1
 
                 DateiListOfPlayers.BallName = nf.Name
 
-                System.Math.Max(System.Threading.Interlocked.Increment(i), i - 1)
-                i += 1
+                i += 2
             Loop While (i <= 66)
         End If
     End Sub
@@ -328,7 +326,7 @@ Partial Public Class Form1
 
             End If
 
-            My.Computer.FileSystem.CopyFile(textBoxPfadunnamed_9.Text.ToString(), Application.StartupPath & "/Temp/unnamed_9.bin")
+            My.Computer.FileSystem.CopyFile(textBoxPfadunnamed_9.Text, Application.StartupPath & "/Temp/unnamed_9.bin")
 
             Dim _processunzlibboots1 As New Process()
             _processunzlibboots1.StartInfo.WorkingDirectory = Application.StartupPath & ".\Temp\"
@@ -364,10 +362,10 @@ Partial Public Class Form1
             My.Computer.FileSystem.RenameFile(Application.StartupPath & "./Temp/unnamed_9.bin.unzlib.zlib", "unnamed_9.bin")
 
             'unnamed_9.bin kopieren in dest.Dir
-            My.Computer.FileSystem.DeleteFile(textBoxPfadunnamed_9.Text.ToString())
+            My.Computer.FileSystem.DeleteFile(textBoxPfadunnamed_9.Text)
             ' MoveFile does not overwrite, hence the delete of the picked file just before this
             ' line.
-            My.Computer.FileSystem.MoveFile(Application.StartupPath & "./Temp/unnamed_9.bin", textBoxPfadunnamed_9.Text.ToString())
+            My.Computer.FileSystem.MoveFile(Application.StartupPath & "./Temp/unnamed_9.bin", textBoxPfadunnamed_9.Text)
 
             MessageBox.Show("Boot´s Saved... !!", "Done...", MessageBoxButtons.OK)
 
@@ -400,7 +398,7 @@ Partial Public Class Form1
 
             End If
 
-            My.Computer.FileSystem.CopyFile(textBoxPfadunnamed_1971.Text.ToString(), Application.StartupPath & "/Temp/unnamed_1971.bin")
+            My.Computer.FileSystem.CopyFile(textBoxPfadunnamed_1971.Text, Application.StartupPath & "/Temp/unnamed_1971.bin")
 
             Dim _processunzlibboots1 As New Process()
             _processunzlibboots1.StartInfo.WorkingDirectory = Application.StartupPath & ".\Temp\"
@@ -437,10 +435,10 @@ Partial Public Class Form1
             My.Computer.FileSystem.RenameFile(Application.StartupPath & "./Temp/unnamed_1971.bin.unzlib.zlib", "unnamed_1971.bin")
 
             'unnamed_1971.bin kopieren in dest.Dir
-            My.Computer.FileSystem.DeleteFile(textBoxPfadunnamed_1971.Text.ToString())
+            My.Computer.FileSystem.DeleteFile(textBoxPfadunnamed_1971.Text)
             ' MoveFile does not overwrite, hence the delete of the picked file just before this
             ' line.
-            My.Computer.FileSystem.MoveFile(Application.StartupPath & "./Temp/unnamed_1971.bin", textBoxPfadunnamed_1971.Text.ToString())
+            My.Computer.FileSystem.MoveFile(Application.StartupPath & "./Temp/unnamed_1971.bin", textBoxPfadunnamed_1971.Text)
 
             MessageBox.Show("Boot´s Saved... !!", "Done...", MessageBoxButtons.OK)
 
@@ -448,7 +446,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub listBoxBoot1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles listBoxBoot.SelectedIndexChanged
-        textBoxBoots.Text = listBoxBoot.Text.ToString
+        textBoxBoots.Text = listBoxBoot.Text
     End Sub
 
     Private Sub textBoxBoots1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles textBoxBoots.TextChanged
@@ -479,7 +477,7 @@ Partial Public Class Form1
                 End If
             End If
 
-            My.Computer.FileSystem.CopyFile(textBoxPfadunnamed_4.Text.ToString(), Application.StartupPath & "/Temp/unnamed_4.bin")
+            My.Computer.FileSystem.CopyFile(textBoxPfadunnamed_4.Text, Application.StartupPath & "/Temp/unnamed_4.bin")
             Dim processunzlib As New Process()
             processunzlib.StartInfo.WorkingDirectory = Application.StartupPath & ".\Temp\"
             processunzlib.StartInfo.FileName = "zlibtool.exe"
@@ -526,10 +524,10 @@ Partial Public Class Form1
             My.Computer.FileSystem.RenameFile(Application.StartupPath & "./Temp/unnamed_4.bin.unzlib.zlib", "unnamed_4.bin")
 
             'unnamed_4.bin kopieren in dest.Dir
-            My.Computer.FileSystem.DeleteFile(textBoxPfadunnamed_4.Text.ToString())
+            My.Computer.FileSystem.DeleteFile(textBoxPfadunnamed_4.Text)
             ' The picked file was deleted just before this move because MoveFile does not
             ' overwrite. Until the move completes, the only copy is in Temp.
-            My.Computer.FileSystem.MoveFile(Application.StartupPath & "./Temp/unnamed_4.bin", textBoxPfadunnamed_4.Text.ToString())
+            My.Computer.FileSystem.MoveFile(Application.StartupPath & "./Temp/unnamed_4.bin", textBoxPfadunnamed_4.Text)
 
             MessageBox.Show("OF relinked !!", "Done...", MessageBoxButtons.OK)
         End If
@@ -555,7 +553,7 @@ Partial Public Class Form1
                 End If
             End If
 
-            My.Computer.FileSystem.CopyFile(textBoxPfadunnamed_1967.Text.ToString(), Application.StartupPath & "/Temp/unnamed_1967.bin")
+            My.Computer.FileSystem.CopyFile(textBoxPfadunnamed_1967.Text, Application.StartupPath & "/Temp/unnamed_1967.bin")
             Dim processunzlib As New Process()
             processunzlib.StartInfo.WorkingDirectory = Application.StartupPath & ".\Temp\"
             processunzlib.StartInfo.FileName = "zlibtool.exe"
@@ -595,10 +593,10 @@ Partial Public Class Form1
             My.Computer.FileSystem.RenameFile(Application.StartupPath & "./Temp/unnamed_1967.bin.unzlib.zlib", "unnamed_1967.bin")
 
             'unnamed_1967.bin kopieren in dest.Dir
-            My.Computer.FileSystem.DeleteFile(textBoxPfadunnamed_1967.Text.ToString())
+            My.Computer.FileSystem.DeleteFile(textBoxPfadunnamed_1967.Text)
             ' The picked file was deleted just before this move because MoveFile does not
             ' overwrite. Until the move completes, the only copy is in Temp.
-            My.Computer.FileSystem.MoveFile(Application.StartupPath & "./Temp/unnamed_1967.bin", textBoxPfadunnamed_1967.Text.ToString())
+            My.Computer.FileSystem.MoveFile(Application.StartupPath & "./Temp/unnamed_1967.bin", textBoxPfadunnamed_1967.Text)
 
             MessageBox.Show("OF relinked !!", "Done...", MessageBoxButtons.OK)
         End If
