@@ -212,8 +212,7 @@ Partial Public Class Form1
             ' and indexes 0 to 680 give 681 IDs.
             Dim BinaryOffsetTeamID As Integer = 2016416 + i * 1896
             OFPlayer.BaseStream.Position = BinaryOffsetTeamID
-            Dim listBoxTeamsList As UInt16 = OFPlayer.ReadUInt16()
-            listBoxTeamID.Items.Add(listBoxTeamsList)
+            listBoxTeamID.Items.Add(OFPlayer.ReadUInt16())
         Next
         ' Each read above positions the stream absolutely, so the order of the read loops does not
         ' matter. The reader is only needed up to this point.
@@ -251,8 +250,8 @@ Partial Public Class Form1
         ' the same player in each.
         listBoxPlayerID.SelectedIndex = listBoxPlayerList.SelectedIndex
         listBoxPlayerAge.SelectedIndex = listBoxPlayerList.SelectedIndex
-        comboBoxFaces.Text = listBoxFaces.Text.ToString
-        comboBoxHair.Text = listBoxHair.Text.ToString
+        comboBoxFaces.Text = listBoxFaces.Text
+        comboBoxHair.Text = listBoxHair.Text
 
 
         ' _ListOfPlayers must stay in the same order as listBoxPlayerList.
