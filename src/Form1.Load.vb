@@ -204,7 +204,7 @@ Partial Public Class Form1
 
             _ListOfPlayers.Add(_ListOfPlayersLeagues)
 
-            System.Math.Max(Interlocked.Increment(ii), ii - 1)
+            ii += 1
         Next
 
         For i As Integer = 0 To 680
@@ -390,11 +390,10 @@ Partial Public Class Form1
         ' Empty text returns above, but any other non-numeric text makes Integer.Parse throw. No
         ' range limit is applied, so Down on 0 gives -1.
         Dim iKeyValue As Integer = Integer.Parse(tb.Text)
-        ' Only the side effect on the local iKeyValue counts: Up adds one and Down subtracts one.
-        ' The Math.Max result is dropped.
-        If KeyInfo = "Up" Then System.Math.Max(Interlocked.Increment(iKeyValue), iKeyValue - 1)
+        ' Up adds one and Down subtracts one.
+        If KeyInfo = "Up" Then Interlocked.Increment(iKeyValue)
 
-        If KeyInfo = "Down" Then System.Math.Max(Interlocked.Decrement(iKeyValue), iKeyValue + 1)
+        If KeyInfo = "Down" Then Interlocked.Decrement(iKeyValue)
         tb.Text = iKeyValue.ToString()
     End Sub
 
