@@ -51,7 +51,7 @@ Partial Public Class Form1
             ElseIf Integer.Parse(s.Text) >= 95 AndAlso Integer.Parse(s.Text) < 100 Then
                 s.BackColor = Color.Red
             ElseIf Integer.Parse(s.Text) > 99 Then
-                s.Text = (99).ToString
+                s.Text = "99"
             End If
         End If
     End Sub
@@ -91,7 +91,7 @@ Partial Public Class Form1
             ElseIf Integer.Parse(s.Text) >= 95 AndAlso Integer.Parse(s.Text) < 100 Then
                 s.BackColor = Color.Red
             ElseIf Integer.Parse(s.Text) > 99 Then
-                s.Text = (99).ToString
+                s.Text = "99"
             End If
         End If
     End Sub
@@ -130,7 +130,7 @@ Partial Public Class Form1
             ElseIf Integer.Parse(s.Text) >= 95 AndAlso Integer.Parse(s.Text) < 100 Then
                 s.BackColor = Color.Red
             ElseIf Integer.Parse(s.Text) > 99 Then
-                s.Text = (99).ToString
+                s.Text = "99"
             End If
         End If
     End Sub
@@ -170,7 +170,7 @@ Partial Public Class Form1
             ElseIf Integer.Parse(s.Text) >= 95 AndAlso Integer.Parse(s.Text) < 100 Then
                 s.BackColor = Color.Red
             ElseIf Integer.Parse(s.Text) > 99 Then
-                s.Text = (99).ToString
+                s.Text = "99"
             End If
         End If
     End Sub
@@ -209,7 +209,7 @@ Partial Public Class Form1
             ElseIf Integer.Parse(s.Text) >= 95 AndAlso Integer.Parse(s.Text) < 100 Then
                 s.BackColor = Color.Red
             ElseIf Integer.Parse(s.Text) > 99 Then
-                s.Text = (99).ToString
+                s.Text = "99"
             End If
         End If
     End Sub
@@ -248,7 +248,7 @@ Partial Public Class Form1
             ElseIf Integer.Parse(s.Text) >= 95 AndAlso Integer.Parse(s.Text) < 100 Then
                 s.BackColor = Color.Red
             ElseIf Integer.Parse(s.Text) > 99 Then
-                s.Text = (99).ToString
+                s.Text = "99"
             End If
         End If
     End Sub
@@ -287,7 +287,7 @@ Partial Public Class Form1
             ElseIf Integer.Parse(s.Text) >= 95 AndAlso Integer.Parse(s.Text) < 100 Then
                 s.BackColor = Color.Red
             ElseIf Integer.Parse(s.Text) > 99 Then
-                s.Text = (99).ToString
+                s.Text = "99"
             End If
         End If
     End Sub
@@ -326,7 +326,7 @@ Partial Public Class Form1
             ElseIf Integer.Parse(s.Text) >= 95 AndAlso Integer.Parse(s.Text) < 100 Then
                 s.BackColor = Color.Red
             ElseIf Integer.Parse(s.Text) > 99 Then
-                s.Text = (99).ToString
+                s.Text = "99"
             End If
         End If
     End Sub
@@ -365,7 +365,7 @@ Partial Public Class Form1
             ElseIf Integer.Parse(s.Text) >= 95 AndAlso Integer.Parse(s.Text) < 100 Then
                 s.BackColor = Color.Red
             ElseIf Integer.Parse(s.Text) > 99 Then
-                s.Text = (99).ToString
+                s.Text = "99"
             End If
         End If
     End Sub
@@ -404,7 +404,7 @@ Partial Public Class Form1
             ElseIf Integer.Parse(s.Text) >= 95 AndAlso Integer.Parse(s.Text) < 100 Then
                 s.BackColor = Color.Red
             ElseIf Integer.Parse(s.Text) > 99 Then
-                s.Text = (99).ToString
+                s.Text = "99"
             End If
         End If
     End Sub
