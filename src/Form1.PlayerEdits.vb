@@ -257,7 +257,7 @@ Partial Public Class Form1
             ElseIf (Int32.Parse(MyTextbox.Text) >= 95 AndAlso Int32.Parse(MyTextbox.Text) < 100) Then
                 MyTextbox.BackColor = Color.Red
             ElseIf Int32.Parse(MyTextbox.Text) > 99 Then
-                MyTextbox.Text = 99.ToString
+                MyTextbox.Text = "99"
             End If
 
 
@@ -319,7 +319,7 @@ Partial Public Class Form1
             ElseIf (Int32.Parse(MyTextbox.Text) >= 95 AndAlso Int32.Parse(MyTextbox.Text) < 100) Then
                 MyTextbox.BackColor = Color.Red
             ElseIf Int32.Parse(MyTextbox.Text) > 99 Then
-                MyTextbox.Text = 99.ToString
+                MyTextbox.Text = "99"
             End If
 
 
@@ -367,17 +367,17 @@ Partial Public Class Form1
 
         ' The ArrayList holds Objects, while WriteAllLines takes a String array, so each entry is
         ' copied across as text.
-        Dim [Arr](strings.Count - 1) As String
+        Dim Arr(strings.Count - 1) As String
 
         For i As Integer = 0 To strings.Count - 1
-            [Arr](i) = strings.Item(i).ToString()
+            Arr(i) = strings.Item(i).ToString()
         Next
 
         Try
 
             ' Encoding.Unicode writes UTF-16 little-endian with a byte order mark, which keeps the
             ' "ä" in the labels intact. WriteAllLines replaces any existing file of that name.
-            System.IO.File.WriteAllLines(saveFileDialog.FileName, [Arr], System.Text.Encoding.Unicode)
+            System.IO.File.WriteAllLines(saveFileDialog.FileName, Arr, System.Text.Encoding.Unicode)
 
         Catch ex As Exception
             ' Any write failure only shows its message, and nothing is retried.
