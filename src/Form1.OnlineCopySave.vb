@@ -196,7 +196,7 @@ Partial Public Class Form1
       basic_settings1.Injury = temp4.injury
       basic_settings1.Nationality = temp4.nationality ' Natiolität bei Spielservariablen
       System.Buffer.BlockCopy(buffer, 0, array, &H12A + (i * &HDC), &HDC)
-      System.Threading.Interlocked.Increment(i)
+      i += 1
     Next
     ' This pass uses a base 6 bytes later (&H130) over the same 220-byte stride.
     For i As Integer = 0 To listBoxPlayerList.SelectedIndex
@@ -210,7 +210,7 @@ Partial Public Class Form1
       physique1.Height = temp8.height
       physique1.Weigth = temp8.weight
       System.Buffer.BlockCopy(buffer, 0, array, &H130 + (i * &HDC), &HDC)
-      System.Threading.Interlocked.Increment(i)
+      i += 1
     Next
     ' This pass uses base &H132.
     For i As Integer = 0 To listBoxPlayerList.SelectedIndex
@@ -220,7 +220,7 @@ Partial Public Class Form1
       Dim basic_settings1 As New PESLib.Player.BasicSettings
       basic_settings1.Nationality = temp4.nationality
       System.Buffer.BlockCopy(buffer, 0, array, &H132 + (i * &HDC), &HDC)
-      System.Threading.Interlocked.Increment(i)
+      i += 1
     Next
     ' This pass uses base &H128, 2 bytes before the name pass.
     For i As Integer = 0 To listBoxPlayerList.SelectedIndex
@@ -310,7 +310,7 @@ Partial Public Class Form1
       special_abilities.TacticalDribbling = temp8.tacticdrible
 
       System.Buffer.BlockCopy(buffer, 0, array, &H128 + (i * &HDC), &HDC)
-      System.Threading.Interlocked.Increment(i)
+      i += 1
     Next
 
     ' The whole array is written back before the passes that start at index 1, which then work on
@@ -332,7 +332,7 @@ Partial Public Class Form1
       basic_settings1.Injury = temp5.injury
       basic_settings1.Nationality = temp5.nationality ' Natiolität bei Spielservariablen
       System.Buffer.BlockCopy(buffer, 0, array, &H12A + (i * &HDC), &HDC)
-      System.Threading.Interlocked.Increment(i)
+      i += 1
     Next
     For i As Integer = 1 To listBoxPlayerList.SelectedIndex
       Dim temp5 As ListOfPlayers = Me._ListOfPlayers.Item(i)
@@ -345,7 +345,7 @@ Partial Public Class Form1
       physique1.Height = temp5.height
       physique1.Weigth = temp5.weight
       System.Buffer.BlockCopy(buffer, 0, array, &H130 + (i * &HDC), &HDC)
-      System.Threading.Interlocked.Increment(i)
+      i += 1
     Next
 
 
@@ -436,7 +436,7 @@ Partial Public Class Form1
       special_abilities.TacticalDribbling = temp10.tacticdrible
 
       System.Buffer.BlockCopy(buffer, 0, array, &H128 + (i * &HDC), &HDC)
-      System.Threading.Interlocked.Increment(i)
+      i += 1
     Next
 
     System.IO.File.WriteAllBytes(System.Windows.Forms.Application.StartupPath & "\Temp\tempd.bin", array)

@@ -66,7 +66,7 @@ Partial Public Class Form1
                 ' The block goes back to the same offset it was read from, so neighbouring records
                 ' are left as they are.
                 Buffer.BlockCopy(byteArray, 0, playerFile, 341 * 2 + i * 220, 220)
-                Math.Max(Threading.Interlocked.Increment(i), i - 1)
+                i += 1
             Next
 
             For i = 0 To listBoxPlayerList.SelectedIndex
@@ -81,7 +81,7 @@ Partial Public Class Form1
                 physique.Height = listOfPlayer.height
                 physique.Weigth = listOfPlayer.weight
                 Buffer.BlockCopy(byteArray, 0, playerFile, 341 * 2 + 6 + i * 220, 220)
-                Math.Max(Threading.Interlocked.Increment(i), i - 1)
+                i += 1
             Next
 
             For i = 0 To listBoxPlayerList.SelectedIndex
@@ -188,7 +188,7 @@ Partial Public Class Form1
 
 
                 Buffer.BlockCopy(byteArray, 0, playerFile, 340 * 2 + i * 220, 220)
-                Math.Max(Threading.Interlocked.Increment(i), i - 1)
+                i += 1
             Next
 
             ' The first write of the edited buffer. The passes below keep changing the same array
@@ -211,7 +211,7 @@ Partial Public Class Form1
                 BasicSettingsStats.Nationality = listOfPlayer.nationality
 
                 Buffer.BlockCopy(byteArray, 0, playerFile, 682 + i * 220, 220)
-                Math.Max(Threading.Interlocked.Increment(i), i - 1)
+                i += 1
             Next
             For i = 1 To listBoxPlayerList.SelectedIndex
                 Dim listOfPlayer As ListOfPlayers = _ListOfPlayers(i)
@@ -224,7 +224,7 @@ Partial Public Class Form1
                 physique.Height = listOfPlayer.height
                 physique.Weigth = listOfPlayer.weight
                 Buffer.BlockCopy(byteArray, 0, playerFile, 688 + i * 220, 220)
-                Math.Max(Threading.Interlocked.Increment(i), i - 1)
+                i += 1
             Next
 
             For i = 1 To listBoxPlayerList.SelectedIndex
@@ -317,7 +317,7 @@ Partial Public Class Form1
 
 
                 Buffer.BlockCopy(byteArray, 0, playerFile, 680 + i * 220, 220)
-                Math.Max(Threading.Interlocked.Increment(i), i - 1)
+                i += 1
             Next
 
             ' The age and boot writes below open the file directly, so they must come after this
