@@ -64,11 +64,11 @@ Partial Public Class Form1
     End Sub
 
     Private Sub listBoxFaces_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles listBoxFaces.SelectedIndexChanged
-        comboBoxFaces.Text = listBoxFaces.Text.ToString
+        comboBoxFaces.Text = listBoxFaces.Text
     End Sub
 
     Private Sub listBoxHair_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles listBoxHair.SelectedIndexChanged
-        comboBoxHair.Text = listBoxHair.Text.ToString
+        comboBoxHair.Text = listBoxHair.Text
     End Sub
 
 #End Region
@@ -83,7 +83,7 @@ Partial Public Class Form1
         ' _ListOfPlayers, where the players stand, so they are off while the names are shown.
         RemoveHandler textBoxTeamsRename.TextChanged, AddressOf textBoxTeamsRename_TextChanged
         RemoveHandler textBoxTeamsShortRename.TextChanged, AddressOf textBoxTeamsShortRename_TextChanged
-        textBoxTeamsRename.Text = listBoxTeamList.Text.ToString
+        textBoxTeamsRename.Text = listBoxTeamList.Text
         ' Short names and IDs are only there after Open OF...alt.
         If i < listBoxTeamsShort.Items.Count Then textBoxTeamsShortRename.Text = listBoxTeamsShort.Items(i).ToString
         If i < listBoxTeamID.Items.Count Then textBoxTeamID.Text = listBoxTeamID.Items(i).ToString
@@ -92,7 +92,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub listBoxTeamsShort_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles listBoxTeamsShort.SelectedIndexChanged
-        textBoxTeamsShortRename.Text = listBoxTeamsShort.Text.ToString
+        textBoxTeamsShortRename.Text = listBoxTeamsShort.Text
     End Sub
 
     ''' <summary>
@@ -170,7 +170,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub listBoxStadium_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles listBoxStadium.SelectedIndexChanged
-        textBoxStadium.Text = listBoxStadium.Text.ToString
+        textBoxStadium.Text = listBoxStadium.Text
     End Sub
 
     ''' <summary>

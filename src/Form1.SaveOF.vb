@@ -485,7 +485,7 @@ Partial Public Class Form1
     ''' edits have been written, since it reads the file from disk and not from any buffer.
     ''' </summary>
     Private Sub SaveOFToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SaveOFToolStripMenuItem.Click
-        Dim buff As Byte() = My.Computer.FileSystem.ReadAllBytes(textBoxPfad_PES2010_OF.Text.ToString)
+        Dim buff As Byte() = My.Computer.FileSystem.ReadAllBytes(textBoxPfad_PES2010_OF.Text)
 
         Dim d As New PesComplete.CRC32()
         Dim crc As Integer = 0
@@ -537,7 +537,7 @@ Partial Public Class Form1
 
         ' The whole buffer is written back over the same path, so only bytes 392 to 395 differ
         ' from what was read.
-        fio = New IO.FileStream(textBoxPfad_PES2010_OF.Text.ToString, IO.FileMode.OpenOrCreate)
+        fio = New IO.FileStream(textBoxPfad_PES2010_OF.Text, IO.FileMode.OpenOrCreate)
         fio.Write(buff, 0, buff.Length)
         fio.Close()
         My.Computer.FileSystem.DeleteFile("checksum.tmp")
