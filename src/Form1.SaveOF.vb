@@ -512,7 +512,7 @@ Partial Public Class Form1
         fis = New IO.FileStream("checksum.tmp", IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.Read, 8192)
         ' The temp file is opened read-only here, after both writes to it have been closed, so the
         ' checksum sees the zeroed slot.
-        crc = d.GetCrc32(CType(fis, IO.Stream))
+        crc = d.GetCrc32(fis)
         fis.Close()
 
         ' Eight hex digits, always. A negative Integer gives its two's complement form, so -1
