@@ -45,7 +45,7 @@ Partial Public Class Form1
                 ' 680 it starts at 3162552 and ends at 3163122, so the file must be at least that
                 ' long or Buffer.BlockCopy throws ArgumentException and the list stays partly
                 ' filled.
-                Buffer.BlockCopy(playerArray, 2774952 + CInt(i) * 570, Verein, 0, 570)
+                Buffer.BlockCopy(playerArray, 2774952 + i * 570, Verein, 0, 570)
                 Dim myPlayer As Player = New Player(Verein)
                 Dim playerListName As PlayerName = New PlayerName()
 
@@ -95,7 +95,7 @@ Partial Public Class Form1
                 ' The league start offsets used here and in the other handlers are 2774812,
                 ' 2774882, 2774952, 2775022, 2775092 and 2775512. The first five are 70 bytes
                 ' apart while the block stride is 570, so their byte windows overlap.
-                Buffer.BlockCopy(playerArray, 2774882 + CInt(i) * 570, Verein, 0, 570)
+                Buffer.BlockCopy(playerArray, 2774882 + i * 570, Verein, 0, 570)
                 Dim myPlayer As Player = New Player(Verein)
                 Dim playerListName As PlayerName = New PlayerName()
 
@@ -138,7 +138,7 @@ Partial Public Class Form1
                 Verein = New Byte(570) {}
                 ' Start offset 2775022: 70 bytes after the Germany start and 70 before the Spain
                 ' start.
-                Buffer.BlockCopy(playerArray, 2775022 + CInt(i) * 570, Verein, 0, 570)
+                Buffer.BlockCopy(playerArray, 2775022 + i * 570, Verein, 0, 570)
                 Dim myPlayer As Player = New Player(Verein)
                 Dim playerListName As PlayerName = New PlayerName()
 
@@ -181,7 +181,7 @@ Partial Public Class Form1
                 Verein = New Byte(570) {}
                 ' Start offset 2775092. At i = 680 this block ends at 2775092 + 387600 + 570 =
                 ' 3163262.
-                Buffer.BlockCopy(playerArray, 2775092 + CInt(i) * 570, Verein, 0, 570)
+                Buffer.BlockCopy(playerArray, 2775092 + i * 570, Verein, 0, 570)
                 Dim myPlayer As Player = New Player(Verein)
                 Dim playerListName As PlayerName = New PlayerName()
 
@@ -224,7 +224,7 @@ Partial Public Class Form1
                 ' Start offset 2775512 is 420 bytes after the Spain start, not 70. The last block
                 ' ends at 2775512 + 387600 + 570 = 3163682, the highest end offset of all the
                 ' loads.
-                Buffer.BlockCopy(playerArray, 2775512 + CInt(i) * 570, Verein, 0, 570)
+                Buffer.BlockCopy(playerArray, 2775512 + i * 570, Verein, 0, 570)
                 Dim myPlayer As Player = New Player(Verein)
                 Dim playerListName As PlayerName = New PlayerName()
 
@@ -266,7 +266,7 @@ Partial Public Class Form1
                 Verein = New Byte(570) {}
                 ' Same offset as the English range in ButtonRefreshTeams_Click. This method runs
                 ' only while checkBoxSelectEnglish is already checked.
-                Buffer.BlockCopy(playerArray, 2774812 + CInt(i) * 570, Verein, 0, 570)
+                Buffer.BlockCopy(playerArray, 2774812 + i * 570, Verein, 0, 570)
                 Dim myPlayer As Player = New Player(Verein)
                 Dim playerListName As PlayerName = New PlayerName()
 
@@ -303,7 +303,7 @@ Partial Public Class Form1
 
                 ''Wird eine Kopie der Daten genommen
                 Verein = New Byte(570) {}
-                Buffer.BlockCopy(playerArray, 2774882 + CInt(i) * 570, Verein, 0, 570)
+                Buffer.BlockCopy(playerArray, 2774882 + i * 570, Verein, 0, 570)
                 Dim myPlayer As Player = New Player(Verein)
                 Dim playerListName As PlayerName = New PlayerName()
 
@@ -340,7 +340,7 @@ Partial Public Class Form1
 
                 ''Wird eine Kopie der Daten genommen
                 Verein = New Byte(570) {}
-                Buffer.BlockCopy(playerArray, 2774952 + CInt(i) * 570, Verein, 0, 570)
+                Buffer.BlockCopy(playerArray, 2774952 + i * 570, Verein, 0, 570)
                 Dim myPlayer As Player = New Player(Verein)
                 Dim playerListName As PlayerName = New PlayerName()
 
@@ -378,7 +378,7 @@ Partial Public Class Form1
 
                 ''Wird eine Kopie der Daten genommen
                 Verein = New Byte(570) {}
-                Buffer.BlockCopy(playerArray, 2775022 + CInt(i) * 570, Verein, 0, 570)
+                Buffer.BlockCopy(playerArray, 2775022 + i * 570, Verein, 0, 570)
                 Dim myPlayer As Player = New Player(Verein)
                 Dim playerListName As PlayerName = New PlayerName()
 
@@ -416,7 +416,7 @@ Partial Public Class Form1
 
                 ''Wird eine Kopie der Daten genommen
                 Verein = New Byte(570) {}
-                Buffer.BlockCopy(playerArray, 2775092 + CInt(i) * 570, Verein, 0, 570)
+                Buffer.BlockCopy(playerArray, 2775092 + i * 570, Verein, 0, 570)
                 Dim myPlayer As Player = New Player(Verein)
                 Dim playerListName As PlayerName = New PlayerName()
 
@@ -453,7 +453,7 @@ Partial Public Class Form1
             For i = 0 To 680
                 ''Wird eine Kopie der Daten genommen
                 Verein = New Byte(570) {}
-                Buffer.BlockCopy(playerArray, 2775512 + CInt(i) * 570, Verein, 0, 570)
+                Buffer.BlockCopy(playerArray, 2775512 + i * 570, Verein, 0, 570)
                 Dim myPlayer As Player = New Player(Verein)
                 Dim playerListName As PlayerName = New PlayerName()
 
@@ -487,7 +487,7 @@ Partial Public Class Form1
             Verein = New Byte(570) {}
             ' This is the same start offset as ButtonRefreshEng_Click. The following ranges use
             ' the offsets of the France, Germany, Italy, Spain and Portugal loads, in that order.
-            Buffer.BlockCopy(playerArray, 2774812 + CInt(i) * 570, Verein, 0, 570)
+            Buffer.BlockCopy(playerArray, 2774812 + i * 570, Verein, 0, 570)
             Dim myPlayer As Player = New Player(Verein)
             Dim playerListName As PlayerName = New PlayerName()
 
@@ -506,7 +506,7 @@ Partial Public Class Form1
         playerArray = IO.File.ReadAllBytes(textBoxPfad_PES2010_OF.Text)
         For i = 0 To 680
             Verein = New Byte(570) {}
-            Buffer.BlockCopy(playerArray, 2774882 + CInt(i) * 570, Verein, 0, 570)
+            Buffer.BlockCopy(playerArray, 2774882 + i * 570, Verein, 0, 570)
             Dim myPlayer As Player = New Player(Verein)
             Dim playerListName As PlayerName = New PlayerName()
 
@@ -522,7 +522,7 @@ Partial Public Class Form1
         playerArray = IO.File.ReadAllBytes(textBoxPfad_PES2010_OF.Text)
         For i = 0 To 680
             Verein = New Byte(570) {}
-            Buffer.BlockCopy(playerArray, 2774952 + CInt(i) * 570, Verein, 0, 570)
+            Buffer.BlockCopy(playerArray, 2774952 + i * 570, Verein, 0, 570)
             Dim myPlayer As Player = New Player(Verein)
             Dim playerListName As PlayerName = New PlayerName()
 
@@ -538,7 +538,7 @@ Partial Public Class Form1
         playerArray = IO.File.ReadAllBytes(textBoxPfad_PES2010_OF.Text)
         For i = 0 To 680
             Verein = New Byte(570) {}
-            Buffer.BlockCopy(playerArray, 2775022 + CInt(i) * 570, Verein, 0, 570)
+            Buffer.BlockCopy(playerArray, 2775022 + i * 570, Verein, 0, 570)
             Dim myPlayer As Player = New Player(Verein)
             Dim playerListName As PlayerName = New PlayerName()
 
@@ -554,7 +554,7 @@ Partial Public Class Form1
         playerArray = IO.File.ReadAllBytes(textBoxPfad_PES2010_OF.Text)
         For i = 0 To 680
             Verein = New Byte(570) {}
-            Buffer.BlockCopy(playerArray, 2775092 + CInt(i) * 570, Verein, 0, 570)
+            Buffer.BlockCopy(playerArray, 2775092 + i * 570, Verein, 0, 570)
             Dim myPlayer As Player = New Player(Verein)
             Dim playerListName As PlayerName = New PlayerName()
 
@@ -570,7 +570,7 @@ Partial Public Class Form1
         playerArray = IO.File.ReadAllBytes(textBoxPfad_PES2010_OF.Text)
         For i = 0 To 680
             Verein = New Byte(570) {}
-            Buffer.BlockCopy(playerArray, 2775512 + CInt(i) * 570, Verein, 0, 570)
+            Buffer.BlockCopy(playerArray, 2775512 + i * 570, Verein, 0, 570)
             Dim myPlayer As Player = New Player(Verein)
             Dim playerListName As PlayerName = New PlayerName()
 
