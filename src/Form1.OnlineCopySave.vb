@@ -448,14 +448,14 @@ Partial Public Class Form1
     Try
       ' The loop runs once, for the selected player only. It reopens the file just written so that
       ' only the age position changes.
-      For num2 As Integer = listBoxPlayerList.SelectedIndex To listBoxPlayerList.SelectedIndex
+      For i As Integer = listBoxPlayerList.SelectedIndex To listBoxPlayerList.SelectedIndex
         ' The age position is &H1D6 (470) + index * 220. For player 2 that is 470 + 440 = 910.
-        writer.BaseStream.Position = (CLng((&H1D6 + (num2 * 220))))
+        writer.BaseStream.Position = &H1D6 + (i * 220)
         ' CByte throws if the age text is empty, not a number, or outside 0 to 255.
-        Dim numberq As Byte = CByte(Me.textBoxAge.Text)
+        Dim age As Byte = CByte(textBoxAge.Text)
         ' The age is stored minus 15 in one byte, so an entered age of 25 is written as 10. Ages
         ' under 15 make the second CByte throw.
-        writer.Write(CByte(numberq - &HF))
+        writer.Write(CByte(age - &HF))
       Next
     Finally
       writer.Close()
