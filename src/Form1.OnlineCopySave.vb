@@ -129,18 +129,16 @@ Partial Public Class Form1
     color.TextBox17.Text = rgb3.dezimalZahl(color.TextBox20.Text)
 
     ' The loop runs exactly once, for the selected team.
-    For kite2d As Integer = listBoxTeamList.SelectedIndex To listBoxTeamList.SelectedIndex
+    For i As Integer = listBoxTeamList.SelectedIndex To listBoxTeamList.SelectedIndex
 
       ' Each team slot is 388 bytes wide. For team index 2 the first value goes to 1861322 + 776 =
       ' 1862098, and the second goes 192 bytes further on, at 1862290.
-      bw8.BaseStream.Position = 1861322 + kite2d * 388
+      bw8.BaseStream.Position = 1861322 + i * 388
       ' The second colour (TextBox17) goes to the first offset, and the first colour (TextBox16)
       ' goes to the second offset. BinaryWriter writes each UInt16 as two little-endian bytes.
-      Dim number10 As UInt16 = CUShort(color.TextBox17.Text)
-      bw8.Write(number10)
-      bw8.BaseStream.Position = 1861514 + kite2d * 388
-      Dim number11 As UInt16 = CUShort(color.TextBox16.Text)
-      bw8.Write(number11)
+      bw8.Write(CUShort(color.TextBox17.Text))
+      bw8.BaseStream.Position = 1861514 + i * 388
+      bw8.Write(CUShort(color.TextBox16.Text))
     Next
     bw8.Close()
 
