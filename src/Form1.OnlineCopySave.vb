@@ -167,7 +167,7 @@ Partial Public Class Form1
 
   Private Sub SaveToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveToolStripMenuItem1.Click
     ' With no players loaded nothing is read or written.
-    If (Me._ListOfPlayers.Count = 0) Then
+    If _ListOfPlayers.Count = 0 Then
       Return
     End If
     Dim writer As System.IO.BinaryWriter
@@ -179,7 +179,7 @@ Partial Public Class Form1
     ' This covers players 0 through the selected index. Record i starts at &H12A + i * 220, so
     ' player 3 starts at 298 + 660 = 958.
     For i As Integer = 0 To listBoxPlayerList.SelectedIndex
-      Dim temp4 As ListOfPlayers = Me._ListOfPlayers.Item(i)
+      Dim temp4 As ListOfPlayers = _ListOfPlayers(i)
       ' Each record is copied out, wrapped in a Player, and then copied back to the same offset.
       ' Bytes outside that 220-byte window are untouched.
       System.Buffer.BlockCopy(array, &H12A + (i * &HDC), buffer, 0, &HDC)
@@ -198,7 +198,7 @@ Partial Public Class Form1
     Next
     ' This pass uses a base 6 bytes later (&H130) over the same 220-byte stride.
     For i As Integer = 0 To listBoxPlayerList.SelectedIndex
-      Dim temp8 As ListOfPlayers = Me._ListOfPlayers.Item(i)
+      Dim temp8 As ListOfPlayers = _ListOfPlayers(i)
       System.Buffer.BlockCopy(array, &H130 + (i * &HDC), buffer, 0, &HDC)
       Dim pl As New PESLib.Player.Player(buffer)
 
@@ -212,7 +212,7 @@ Partial Public Class Form1
     Next
     ' This pass uses base &H132.
     For i As Integer = 0 To listBoxPlayerList.SelectedIndex
-      Dim temp4 As ListOfPlayers = Me._ListOfPlayers.Item(i)
+      Dim temp4 As ListOfPlayers = _ListOfPlayers(i)
       System.Buffer.BlockCopy(array, &H132 + (i * &HDC), buffer, 0, &HDC)
       Dim playerer As New PESLib.Player.Player(buffer)
       Dim basic_settings1 As New PESLib.Player.BasicSettings
@@ -222,7 +222,7 @@ Partial Public Class Form1
     Next
     ' This pass uses base &H128, 2 bytes before the name pass.
     For i As Integer = 0 To listBoxPlayerList.SelectedIndex
-      Dim temp8 As ListOfPlayers = Me._ListOfPlayers.Item(i)
+      Dim temp8 As ListOfPlayers = _ListOfPlayers(i)
       System.Buffer.BlockCopy(array, &H128 + (i * &HDC), buffer, 0, &HDC)
       Dim playerer As New PESLib.Player.Player(buffer)
       Dim abilities As New PESLib.Player.Abilities
@@ -317,7 +317,7 @@ Partial Public Class Form1
 
     ' These passes start at 1, so player 0 is covered only by the passes above.
     For i As Integer = 1 To listBoxPlayerList.SelectedIndex
-      Dim temp5 As ListOfPlayers = Me._ListOfPlayers.Item(i)
+      Dim temp5 As ListOfPlayers = _ListOfPlayers(i)
       System.Buffer.BlockCopy(array, &H12A + (i * &HDC), buffer, 0, &HDC)
       Dim playerer As New PESLib.Player.Player(buffer)
 
@@ -333,7 +333,7 @@ Partial Public Class Form1
       i += 1
     Next
     For i As Integer = 1 To listBoxPlayerList.SelectedIndex
-      Dim temp5 As ListOfPlayers = Me._ListOfPlayers.Item(i)
+      Dim temp5 As ListOfPlayers = _ListOfPlayers(i)
       System.Buffer.BlockCopy(array, &H130 + (i * &HDC), buffer, 0, &HDC)
       Dim pl As New PESLib.Player.Player(buffer)
 
@@ -348,7 +348,7 @@ Partial Public Class Form1
 
 
     For i As Integer = 1 To listBoxPlayerList.SelectedIndex
-      Dim temp10 As ListOfPlayers = Me._ListOfPlayers.Item(i)
+      Dim temp10 As ListOfPlayers = _ListOfPlayers(i)
       System.Buffer.BlockCopy(array, &H128 + (i * &HDC), buffer, 0, &HDC)
       Dim playerer As New PESLib.Player.Player(buffer)
       Dim abilities As New PESLib.Player.Abilities
