@@ -173,7 +173,7 @@ Partial Public Class Form1
     Dim writer As System.IO.BinaryWriter
     ' The working copy under Temp must already exist. Each edit is made on this in-memory array
     ' and written back as a whole.
-    Dim array As Byte() = System.IO.File.ReadAllBytes(System.Windows.Forms.Application.StartupPath & "\Temp\tempd.bin")
+    Dim playerFile As Byte() = System.IO.File.ReadAllBytes(System.Windows.Forms.Application.StartupPath & "\Temp\tempd.bin")
     ' The buffer is 221 bytes, but only the first 220 (&HDC) bytes are copied in and out.
     Dim buffer As Byte() = New Byte(220) {}
     ' This covers players 0 through the selected index. Record i starts at &H12A + i * 220, so
@@ -182,7 +182,7 @@ Partial Public Class Form1
       Dim temp4 As ListOfPlayers = _ListOfPlayers(i)
       ' Each record is copied out, wrapped in a Player, and then copied back to the same offset.
       ' Bytes outside that 220-byte window are untouched.
-      System.Buffer.BlockCopy(array, &H12A + (i * &HDC), buffer, 0, &HDC)
+      System.Buffer.BlockCopy(playerFile, &H12A + (i * &HDC), buffer, 0, &HDC)
       Dim playerer As New PESLib.Player.Player(buffer)
 
       Dim name2 As New PESLib.Player.PlayerName
@@ -193,13 +193,13 @@ Partial Public Class Form1
 
       basic_settings1.Injury = temp4.injury
       basic_settings1.Nationality = temp4.nationality ' Natiolität bei Spielservariablen
-      System.Buffer.BlockCopy(buffer, 0, array, &H12A + (i * &HDC), &HDC)
+      System.Buffer.BlockCopy(buffer, 0, playerFile, &H12A + (i * &HDC), &HDC)
       i += 1
     Next
     ' This pass uses a base 6 bytes later (&H130) over the same 220-byte stride.
     For i As Integer = 0 To listBoxPlayerList.SelectedIndex
       Dim temp8 As ListOfPlayers = _ListOfPlayers(i)
-      System.Buffer.BlockCopy(array, &H130 + (i * &HDC), buffer, 0, &HDC)
+      System.Buffer.BlockCopy(playerFile, &H130 + (i * &HDC), buffer, 0, &HDC)
       Dim pl As New PESLib.Player.Player(buffer)
 
       Dim basic_settings As New PESLib.Player.BasicSettings
@@ -207,23 +207,23 @@ Partial Public Class Form1
       Dim physique1 As New PESLib.Player.Physique
       physique1.Height = temp8.height
       physique1.Weigth = temp8.weight
-      System.Buffer.BlockCopy(buffer, 0, array, &H130 + (i * &HDC), &HDC)
+      System.Buffer.BlockCopy(buffer, 0, playerFile, &H130 + (i * &HDC), &HDC)
       i += 1
     Next
     ' This pass uses base &H132.
     For i As Integer = 0 To listBoxPlayerList.SelectedIndex
       Dim temp4 As ListOfPlayers = _ListOfPlayers(i)
-      System.Buffer.BlockCopy(array, &H132 + (i * &HDC), buffer, 0, &HDC)
+      System.Buffer.BlockCopy(playerFile, &H132 + (i * &HDC), buffer, 0, &HDC)
       Dim playerer As New PESLib.Player.Player(buffer)
       Dim basic_settings1 As New PESLib.Player.BasicSettings
       basic_settings1.Nationality = temp4.nationality
-      System.Buffer.BlockCopy(buffer, 0, array, &H132 + (i * &HDC), &HDC)
+      System.Buffer.BlockCopy(buffer, 0, playerFile, &H132 + (i * &HDC), &HDC)
       i += 1
     Next
     ' This pass uses base &H128, 2 bytes before the name pass.
     For i As Integer = 0 To listBoxPlayerList.SelectedIndex
       Dim temp8 As ListOfPlayers = _ListOfPlayers(i)
-      System.Buffer.BlockCopy(array, &H128 + (i * &HDC), buffer, 0, &HDC)
+      System.Buffer.BlockCopy(playerFile, &H128 + (i * &HDC), buffer, 0, &HDC)
       Dim playerer As New PESLib.Player.Player(buffer)
       Dim abilities As New PESLib.Player.Abilities
 
@@ -307,18 +307,18 @@ Partial Public Class Form1
       special_abilities.Stopper1on1 = temp8.oneononestop
       special_abilities.TacticalDribbling = temp8.tacticdrible
 
-      System.Buffer.BlockCopy(buffer, 0, array, &H128 + (i * &HDC), &HDC)
+      System.Buffer.BlockCopy(buffer, 0, playerFile, &H128 + (i * &HDC), &HDC)
       i += 1
     Next
 
     ' The whole array is written back before the passes that start at index 1, which then work on
     ' the same in-memory array.
-    System.IO.File.WriteAllBytes(System.Windows.Forms.Application.StartupPath & "\Temp\tempd.bin", array)
+    System.IO.File.WriteAllBytes(System.Windows.Forms.Application.StartupPath & "\Temp\tempd.bin", playerFile)
 
     ' These passes start at 1, so player 0 is covered only by the passes above.
     For i As Integer = 1 To listBoxPlayerList.SelectedIndex
       Dim temp5 As ListOfPlayers = _ListOfPlayers(i)
-      System.Buffer.BlockCopy(array, &H12A + (i * &HDC), buffer, 0, &HDC)
+      System.Buffer.BlockCopy(playerFile, &H12A + (i * &HDC), buffer, 0, &HDC)
       Dim playerer As New PESLib.Player.Player(buffer)
 
       Dim name2 As New PESLib.Player.PlayerName
@@ -329,12 +329,12 @@ Partial Public Class Form1
 
       basic_settings1.Injury = temp5.injury
       basic_settings1.Nationality = temp5.nationality ' Natiolität bei Spielservariablen
-      System.Buffer.BlockCopy(buffer, 0, array, &H12A + (i * &HDC), &HDC)
+      System.Buffer.BlockCopy(buffer, 0, playerFile, &H12A + (i * &HDC), &HDC)
       i += 1
     Next
     For i As Integer = 1 To listBoxPlayerList.SelectedIndex
       Dim temp5 As ListOfPlayers = _ListOfPlayers(i)
-      System.Buffer.BlockCopy(array, &H130 + (i * &HDC), buffer, 0, &HDC)
+      System.Buffer.BlockCopy(playerFile, &H130 + (i * &HDC), buffer, 0, &HDC)
       Dim pl As New PESLib.Player.Player(buffer)
 
       Dim basic_settings As New PESLib.Player.BasicSettings
@@ -342,14 +342,14 @@ Partial Public Class Form1
       Dim physique1 As New PESLib.Player.Physique
       physique1.Height = temp5.height
       physique1.Weigth = temp5.weight
-      System.Buffer.BlockCopy(buffer, 0, array, &H130 + (i * &HDC), &HDC)
+      System.Buffer.BlockCopy(buffer, 0, playerFile, &H130 + (i * &HDC), &HDC)
       i += 1
     Next
 
 
     For i As Integer = 1 To listBoxPlayerList.SelectedIndex
       Dim temp10 As ListOfPlayers = _ListOfPlayers(i)
-      System.Buffer.BlockCopy(array, &H128 + (i * &HDC), buffer, 0, &HDC)
+      System.Buffer.BlockCopy(playerFile, &H128 + (i * &HDC), buffer, 0, &HDC)
       Dim playerer As New PESLib.Player.Player(buffer)
       Dim abilities As New PESLib.Player.Abilities
 
@@ -433,11 +433,11 @@ Partial Public Class Form1
       special_abilities.Stopper1on1 = temp10.oneononestop
       special_abilities.TacticalDribbling = temp10.tacticdrible
 
-      System.Buffer.BlockCopy(buffer, 0, array, &H128 + (i * &HDC), &HDC)
+      System.Buffer.BlockCopy(buffer, 0, playerFile, &H128 + (i * &HDC), &HDC)
       i += 1
     Next
 
-    System.IO.File.WriteAllBytes(System.Windows.Forms.Application.StartupPath & "\Temp\tempd.bin", array)
+    System.IO.File.WriteAllBytes(System.Windows.Forms.Application.StartupPath & "\Temp\tempd.bin", playerFile)
 
 
     ' Age speichern
