@@ -183,12 +183,12 @@ Partial Public Class Form1
       ' Each record is copied out, wrapped in a Player, and then copied back to the same offset.
       ' Bytes outside that 220-byte window are untouched.
       System.Buffer.BlockCopy(playerFile, &H12A + (i * &HDC), buffer, 0, &HDC)
-      Dim playerer As New PESLib.Player.Player(buffer)
+      Dim player As New PESLib.Player.Player(buffer)
 
-      Dim name2 As New PESLib.Player.PlayerName
-      name2.Name = temp4.name
-      name2.Shirts = temp4.shirtname
-      name2.Spacing = temp4.spacing
+      Dim playerName As New PESLib.Player.PlayerName
+      playerName.Name = temp4.name
+      playerName.Shirts = temp4.shirtname
+      playerName.Spacing = temp4.spacing
       Dim basic_settings1 As New PESLib.Player.BasicSettings
 
       basic_settings1.Injury = temp4.injury
@@ -200,7 +200,7 @@ Partial Public Class Form1
     For i As Integer = 0 To listBoxPlayerList.SelectedIndex
       Dim temp8 As ListOfPlayers = _ListOfPlayers(i)
       System.Buffer.BlockCopy(playerFile, &H130 + (i * &HDC), buffer, 0, &HDC)
-      Dim pl As New PESLib.Player.Player(buffer)
+      Dim player As New PESLib.Player.Player(buffer)
 
       Dim basic_settings As New PESLib.Player.BasicSettings
       basic_settings.Nationality = temp8.nationality
@@ -214,7 +214,7 @@ Partial Public Class Form1
     For i As Integer = 0 To listBoxPlayerList.SelectedIndex
       Dim temp4 As ListOfPlayers = _ListOfPlayers(i)
       System.Buffer.BlockCopy(playerFile, &H132 + (i * &HDC), buffer, 0, &HDC)
-      Dim playerer As New PESLib.Player.Player(buffer)
+      Dim player As New PESLib.Player.Player(buffer)
       Dim basic_settings1 As New PESLib.Player.BasicSettings
       basic_settings1.Nationality = temp4.nationality
       System.Buffer.BlockCopy(buffer, 0, playerFile, &H132 + (i * &HDC), &HDC)
@@ -224,7 +224,7 @@ Partial Public Class Form1
     For i As Integer = 0 To listBoxPlayerList.SelectedIndex
       Dim temp8 As ListOfPlayers = _ListOfPlayers(i)
       System.Buffer.BlockCopy(playerFile, &H128 + (i * &HDC), buffer, 0, &HDC)
-      Dim playerer As New PESLib.Player.Player(buffer)
+      Dim player As New PESLib.Player.Player(buffer)
       Dim abilities As New PESLib.Player.Abilities
 
       abilities.Attack = temp8.attack
@@ -319,12 +319,12 @@ Partial Public Class Form1
     For i As Integer = 1 To listBoxPlayerList.SelectedIndex
       Dim temp5 As ListOfPlayers = _ListOfPlayers(i)
       System.Buffer.BlockCopy(playerFile, &H12A + (i * &HDC), buffer, 0, &HDC)
-      Dim playerer As New PESLib.Player.Player(buffer)
+      Dim player As New PESLib.Player.Player(buffer)
 
-      Dim name2 As New PESLib.Player.PlayerName
-      name2.Name = temp5.name
-      name2.Shirts = temp5.shirtname
-      name2.Spacing = temp5.spacing
+      Dim playerName As New PESLib.Player.PlayerName
+      playerName.Name = temp5.name
+      playerName.Shirts = temp5.shirtname
+      playerName.Spacing = temp5.spacing
       Dim basic_settings1 As New PESLib.Player.BasicSettings
 
       basic_settings1.Injury = temp5.injury
@@ -335,7 +335,7 @@ Partial Public Class Form1
     For i As Integer = 1 To listBoxPlayerList.SelectedIndex
       Dim temp5 As ListOfPlayers = _ListOfPlayers(i)
       System.Buffer.BlockCopy(playerFile, &H130 + (i * &HDC), buffer, 0, &HDC)
-      Dim pl As New PESLib.Player.Player(buffer)
+      Dim player As New PESLib.Player.Player(buffer)
 
       Dim basic_settings As New PESLib.Player.BasicSettings
       basic_settings.Nationality = temp5.nationality
@@ -350,7 +350,7 @@ Partial Public Class Form1
     For i As Integer = 1 To listBoxPlayerList.SelectedIndex
       Dim temp10 As ListOfPlayers = _ListOfPlayers(i)
       System.Buffer.BlockCopy(playerFile, &H128 + (i * &HDC), buffer, 0, &HDC)
-      Dim playerer As New PESLib.Player.Player(buffer)
+      Dim player As New PESLib.Player.Player(buffer)
       Dim abilities As New PESLib.Player.Abilities
 
       abilities.Attack = temp10.attack
