@@ -129,18 +129,16 @@ Partial Public Class Form1
     color.TextBox17.Text = rgb3.dezimalZahl(color.TextBox20.Text)
 
     ' The loop runs exactly once, for the selected team.
-    For kite2d As Integer = listBoxTeamList.SelectedIndex To listBoxTeamList.SelectedIndex
+    For i As Integer = listBoxTeamList.SelectedIndex To listBoxTeamList.SelectedIndex
 
       ' Each team slot is 388 bytes wide. For team index 2 the first value goes to 1861322 + 776 =
       ' 1862098, and the second goes 192 bytes further on, at 1862290.
-      bw8.BaseStream.Position = 1861322 + kite2d * 388
+      bw8.BaseStream.Position = 1861322 + i * 388
       ' The second colour (TextBox17) goes to the first offset, and the first colour (TextBox16)
       ' goes to the second offset. BinaryWriter writes each UInt16 as two little-endian bytes.
-      Dim number10 As UInt16 = CUShort(color.TextBox17.Text)
-      bw8.Write(number10)
-      bw8.BaseStream.Position = 1861514 + kite2d * 388
-      Dim number11 As UInt16 = CUShort(color.TextBox16.Text)
-      bw8.Write(number11)
+      bw8.Write(CUShort(color.TextBox17.Text))
+      bw8.BaseStream.Position = 1861514 + i * 388
+      bw8.Write(CUShort(color.TextBox16.Text))
     Next
     bw8.Close()
 
@@ -169,64 +167,64 @@ Partial Public Class Form1
 
   Private Sub SaveToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveToolStripMenuItem1.Click
     ' With no players loaded nothing is read or written.
-    If (Me._ListOfPlayers.Count = 0) Then
+    If _ListOfPlayers.Count = 0 Then
       Return
     End If
     Dim writer As System.IO.BinaryWriter
     ' The working copy under Temp must already exist. Each edit is made on this in-memory array
     ' and written back as a whole.
-    Dim array As Byte() = System.IO.File.ReadAllBytes(System.Windows.Forms.Application.StartupPath & "\Temp\tempd.bin")
+    Dim playerFile As Byte() = System.IO.File.ReadAllBytes(System.Windows.Forms.Application.StartupPath & "\Temp\tempd.bin")
     ' The buffer is 221 bytes, but only the first 220 (&HDC) bytes are copied in and out.
     Dim buffer As Byte() = New Byte(220) {}
     ' This covers players 0 through the selected index. Record i starts at &H12A + i * 220, so
     ' player 3 starts at 298 + 660 = 958.
     For i As Integer = 0 To listBoxPlayerList.SelectedIndex
-      Dim temp4 As ListOfPlayers = Me._ListOfPlayers.Item(i)
+      Dim temp4 As ListOfPlayers = _ListOfPlayers(i)
       ' Each record is copied out, wrapped in a Player, and then copied back to the same offset.
       ' Bytes outside that 220-byte window are untouched.
-      System.Buffer.BlockCopy(array, &H12A + (i * &HDC), buffer, 0, &HDC)
-      Dim playerer As New PESLib.Player.Player(buffer)
+      System.Buffer.BlockCopy(playerFile, &H12A + (i * &HDC), buffer, 0, &HDC)
+      Dim player As New PESLib.Player.Player(buffer)
 
-      Dim name2 As New PESLib.Player.PlayerName
-      name2.Name = temp4.name
-      name2.Shirts = temp4.shirtname
-      name2.Spacing = temp4.spacing
+      Dim playerName As New PESLib.Player.PlayerName
+      playerName.Name = temp4.name
+      playerName.Shirts = temp4.shirtname
+      playerName.Spacing = temp4.spacing
       Dim basic_settings1 As New PESLib.Player.BasicSettings
 
       basic_settings1.Injury = temp4.injury
       basic_settings1.Nationality = temp4.nationality ' Natiolität bei Spielservariablen
-      System.Buffer.BlockCopy(buffer, 0, array, &H12A + (i * &HDC), &HDC)
-      System.Threading.Interlocked.Increment(i)
+      System.Buffer.BlockCopy(buffer, 0, playerFile, &H12A + (i * &HDC), &HDC)
+      i += 1
     Next
     ' This pass uses a base 6 bytes later (&H130) over the same 220-byte stride.
     For i As Integer = 0 To listBoxPlayerList.SelectedIndex
-      Dim temp8 As ListOfPlayers = Me._ListOfPlayers.Item(i)
-      System.Buffer.BlockCopy(array, &H130 + (i * &HDC), buffer, 0, &HDC)
-      Dim pl As New PESLib.Player.Player(buffer)
+      Dim temp8 As ListOfPlayers = _ListOfPlayers(i)
+      System.Buffer.BlockCopy(playerFile, &H130 + (i * &HDC), buffer, 0, &HDC)
+      Dim player As New PESLib.Player.Player(buffer)
 
       Dim basic_settings As New PESLib.Player.BasicSettings
       basic_settings.Nationality = temp8.nationality
       Dim physique1 As New PESLib.Player.Physique
       physique1.Height = temp8.height
       physique1.Weigth = temp8.weight
-      System.Buffer.BlockCopy(buffer, 0, array, &H130 + (i * &HDC), &HDC)
-      System.Threading.Interlocked.Increment(i)
+      System.Buffer.BlockCopy(buffer, 0, playerFile, &H130 + (i * &HDC), &HDC)
+      i += 1
     Next
     ' This pass uses base &H132.
     For i As Integer = 0 To listBoxPlayerList.SelectedIndex
-      Dim temp4 As ListOfPlayers = Me._ListOfPlayers.Item(i)
-      System.Buffer.BlockCopy(array, &H132 + (i * &HDC), buffer, 0, &HDC)
-      Dim playerer As New PESLib.Player.Player(buffer)
+      Dim temp4 As ListOfPlayers = _ListOfPlayers(i)
+      System.Buffer.BlockCopy(playerFile, &H132 + (i * &HDC), buffer, 0, &HDC)
+      Dim player As New PESLib.Player.Player(buffer)
       Dim basic_settings1 As New PESLib.Player.BasicSettings
       basic_settings1.Nationality = temp4.nationality
-      System.Buffer.BlockCopy(buffer, 0, array, &H132 + (i * &HDC), &HDC)
-      System.Threading.Interlocked.Increment(i)
+      System.Buffer.BlockCopy(buffer, 0, playerFile, &H132 + (i * &HDC), &HDC)
+      i += 1
     Next
     ' This pass uses base &H128, 2 bytes before the name pass.
     For i As Integer = 0 To listBoxPlayerList.SelectedIndex
-      Dim temp8 As ListOfPlayers = Me._ListOfPlayers.Item(i)
-      System.Buffer.BlockCopy(array, &H128 + (i * &HDC), buffer, 0, &HDC)
-      Dim playerer As New PESLib.Player.Player(buffer)
+      Dim temp8 As ListOfPlayers = _ListOfPlayers(i)
+      System.Buffer.BlockCopy(playerFile, &H128 + (i * &HDC), buffer, 0, &HDC)
+      Dim player As New PESLib.Player.Player(buffer)
       Dim abilities As New PESLib.Player.Abilities
 
       abilities.Attack = temp8.attack
@@ -309,50 +307,50 @@ Partial Public Class Form1
       special_abilities.Stopper1on1 = temp8.oneononestop
       special_abilities.TacticalDribbling = temp8.tacticdrible
 
-      System.Buffer.BlockCopy(buffer, 0, array, &H128 + (i * &HDC), &HDC)
-      System.Threading.Interlocked.Increment(i)
+      System.Buffer.BlockCopy(buffer, 0, playerFile, &H128 + (i * &HDC), &HDC)
+      i += 1
     Next
 
     ' The whole array is written back before the passes that start at index 1, which then work on
     ' the same in-memory array.
-    System.IO.File.WriteAllBytes(System.Windows.Forms.Application.StartupPath & "\Temp\tempd.bin", array)
+    System.IO.File.WriteAllBytes(System.Windows.Forms.Application.StartupPath & "\Temp\tempd.bin", playerFile)
 
     ' These passes start at 1, so player 0 is covered only by the passes above.
     For i As Integer = 1 To listBoxPlayerList.SelectedIndex
-      Dim temp5 As ListOfPlayers = Me._ListOfPlayers.Item(i)
-      System.Buffer.BlockCopy(array, &H12A + (i * &HDC), buffer, 0, &HDC)
-      Dim playerer As New PESLib.Player.Player(buffer)
+      Dim temp5 As ListOfPlayers = _ListOfPlayers(i)
+      System.Buffer.BlockCopy(playerFile, &H12A + (i * &HDC), buffer, 0, &HDC)
+      Dim player As New PESLib.Player.Player(buffer)
 
-      Dim name2 As New PESLib.Player.PlayerName
-      name2.Name = temp5.name
-      name2.Shirts = temp5.shirtname
-      name2.Spacing = temp5.spacing
+      Dim playerName As New PESLib.Player.PlayerName
+      playerName.Name = temp5.name
+      playerName.Shirts = temp5.shirtname
+      playerName.Spacing = temp5.spacing
       Dim basic_settings1 As New PESLib.Player.BasicSettings
 
       basic_settings1.Injury = temp5.injury
       basic_settings1.Nationality = temp5.nationality ' Natiolität bei Spielservariablen
-      System.Buffer.BlockCopy(buffer, 0, array, &H12A + (i * &HDC), &HDC)
-      System.Threading.Interlocked.Increment(i)
+      System.Buffer.BlockCopy(buffer, 0, playerFile, &H12A + (i * &HDC), &HDC)
+      i += 1
     Next
     For i As Integer = 1 To listBoxPlayerList.SelectedIndex
-      Dim temp5 As ListOfPlayers = Me._ListOfPlayers.Item(i)
-      System.Buffer.BlockCopy(array, &H130 + (i * &HDC), buffer, 0, &HDC)
-      Dim pl As New PESLib.Player.Player(buffer)
+      Dim temp5 As ListOfPlayers = _ListOfPlayers(i)
+      System.Buffer.BlockCopy(playerFile, &H130 + (i * &HDC), buffer, 0, &HDC)
+      Dim player As New PESLib.Player.Player(buffer)
 
       Dim basic_settings As New PESLib.Player.BasicSettings
       basic_settings.Nationality = temp5.nationality
       Dim physique1 As New PESLib.Player.Physique
       physique1.Height = temp5.height
       physique1.Weigth = temp5.weight
-      System.Buffer.BlockCopy(buffer, 0, array, &H130 + (i * &HDC), &HDC)
-      System.Threading.Interlocked.Increment(i)
+      System.Buffer.BlockCopy(buffer, 0, playerFile, &H130 + (i * &HDC), &HDC)
+      i += 1
     Next
 
 
     For i As Integer = 1 To listBoxPlayerList.SelectedIndex
-      Dim temp10 As ListOfPlayers = Me._ListOfPlayers.Item(i)
-      System.Buffer.BlockCopy(array, &H128 + (i * &HDC), buffer, 0, &HDC)
-      Dim playerer As New PESLib.Player.Player(buffer)
+      Dim temp10 As ListOfPlayers = _ListOfPlayers(i)
+      System.Buffer.BlockCopy(playerFile, &H128 + (i * &HDC), buffer, 0, &HDC)
+      Dim player As New PESLib.Player.Player(buffer)
       Dim abilities As New PESLib.Player.Abilities
 
       abilities.Attack = temp10.attack
@@ -435,11 +433,11 @@ Partial Public Class Form1
       special_abilities.Stopper1on1 = temp10.oneononestop
       special_abilities.TacticalDribbling = temp10.tacticdrible
 
-      System.Buffer.BlockCopy(buffer, 0, array, &H128 + (i * &HDC), &HDC)
-      System.Threading.Interlocked.Increment(i)
+      System.Buffer.BlockCopy(buffer, 0, playerFile, &H128 + (i * &HDC), &HDC)
+      i += 1
     Next
 
-    System.IO.File.WriteAllBytes(System.Windows.Forms.Application.StartupPath & "\Temp\tempd.bin", array)
+    System.IO.File.WriteAllBytes(System.Windows.Forms.Application.StartupPath & "\Temp\tempd.bin", playerFile)
 
 
     ' Age speichern
@@ -448,14 +446,14 @@ Partial Public Class Form1
     Try
       ' The loop runs once, for the selected player only. It reopens the file just written so that
       ' only the age position changes.
-      For num2 As Integer = listBoxPlayerList.SelectedIndex To listBoxPlayerList.SelectedIndex
+      For i As Integer = listBoxPlayerList.SelectedIndex To listBoxPlayerList.SelectedIndex
         ' The age position is &H1D6 (470) + index * 220. For player 2 that is 470 + 440 = 910.
-        writer.BaseStream.Position = (CLng((&H1D6 + (num2 * 220))))
+        writer.BaseStream.Position = &H1D6 + (i * 220)
         ' CByte throws if the age text is empty, not a number, or outside 0 to 255.
-        Dim numberq As Byte = CByte(Me.textBoxAge.Text)
+        Dim age As Byte = CByte(textBoxAge.Text)
         ' The age is stored minus 15 in one byte, so an entered age of 25 is written as 10. Ages
         ' under 15 make the second CByte throw.
-        writer.Write(CByte(numberq - &HF))
+        writer.Write(CByte(age - &HF))
       Next
     Finally
       writer.Close()

@@ -66,7 +66,7 @@ Partial Public Class Form1
                 ' The block goes back to the same offset it was read from, so neighbouring records
                 ' are left as they are.
                 Buffer.BlockCopy(byteArray, 0, playerFile, 341 * 2 + i * 220, 220)
-                Math.Max(Threading.Interlocked.Increment(i), i - 1)
+                i += 1
             Next
 
             For i = 0 To listBoxPlayerList.SelectedIndex
@@ -81,7 +81,7 @@ Partial Public Class Form1
                 physique.Height = listOfPlayer.height
                 physique.Weigth = listOfPlayer.weight
                 Buffer.BlockCopy(byteArray, 0, playerFile, 341 * 2 + 6 + i * 220, 220)
-                Math.Max(Threading.Interlocked.Increment(i), i - 1)
+                i += 1
             Next
 
             For i = 0 To listBoxPlayerList.SelectedIndex
@@ -188,7 +188,7 @@ Partial Public Class Form1
 
 
                 Buffer.BlockCopy(byteArray, 0, playerFile, 340 * 2 + i * 220, 220)
-                Math.Max(Threading.Interlocked.Increment(i), i - 1)
+                i += 1
             Next
 
             ' The first write of the edited buffer. The passes below keep changing the same array
@@ -211,7 +211,7 @@ Partial Public Class Form1
                 BasicSettingsStats.Nationality = listOfPlayer.nationality
 
                 Buffer.BlockCopy(byteArray, 0, playerFile, 682 + i * 220, 220)
-                Math.Max(Threading.Interlocked.Increment(i), i - 1)
+                i += 1
             Next
             For i = 1 To listBoxPlayerList.SelectedIndex
                 Dim listOfPlayer As ListOfPlayers = _ListOfPlayers(i)
@@ -224,7 +224,7 @@ Partial Public Class Form1
                 physique.Height = listOfPlayer.height
                 physique.Weigth = listOfPlayer.weight
                 Buffer.BlockCopy(byteArray, 0, playerFile, 688 + i * 220, 220)
-                Math.Max(Threading.Interlocked.Increment(i), i - 1)
+                i += 1
             Next
 
             For i = 1 To listBoxPlayerList.SelectedIndex
@@ -317,7 +317,7 @@ Partial Public Class Form1
 
 
                 Buffer.BlockCopy(byteArray, 0, playerFile, 680 + i * 220, 220)
-                Math.Max(Threading.Interlocked.Increment(i), i - 1)
+                i += 1
             Next
 
             ' The age and boot writes below open the file directly, so they must come after this
@@ -485,7 +485,7 @@ Partial Public Class Form1
     ''' edits have been written, since it reads the file from disk and not from any buffer.
     ''' </summary>
     Private Sub SaveOFToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SaveOFToolStripMenuItem.Click
-        Dim buff As Byte() = My.Computer.FileSystem.ReadAllBytes(textBoxPfad_PES2010_OF.Text.ToString)
+        Dim buff As Byte() = My.Computer.FileSystem.ReadAllBytes(textBoxPfad_PES2010_OF.Text)
 
         Dim d As New PesComplete.CRC32()
         Dim crc As Integer = 0
@@ -512,7 +512,7 @@ Partial Public Class Form1
         fis = New IO.FileStream("checksum.tmp", IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.Read, 8192)
         ' The temp file is opened read-only here, after both writes to it have been closed, so the
         ' checksum sees the zeroed slot.
-        crc = d.GetCrc32(CType(fis, IO.Stream))
+        crc = d.GetCrc32(fis)
         fis.Close()
 
         ' Eight hex digits, always. A negative Integer gives its two's complement form, so -1
@@ -537,7 +537,7 @@ Partial Public Class Form1
 
         ' The whole buffer is written back over the same path, so only bytes 392 to 395 differ
         ' from what was read.
-        fio = New IO.FileStream(textBoxPfad_PES2010_OF.Text.ToString, IO.FileMode.OpenOrCreate)
+        fio = New IO.FileStream(textBoxPfad_PES2010_OF.Text, IO.FileMode.OpenOrCreate)
         fio.Write(buff, 0, buff.Length)
         fio.Close()
         My.Computer.FileSystem.DeleteFile("checksum.tmp")

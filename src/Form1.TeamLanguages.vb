@@ -45,7 +45,7 @@ Partial Public Class Form1
                 ' 680 it starts at 3162552 and ends at 3163122, so the file must be at least that
                 ' long or Buffer.BlockCopy throws ArgumentException and the list stays partly
                 ' filled.
-                Buffer.BlockCopy(playerArray, 2774952 + CInt(i) * 570, Verein, 0, 570)
+                Buffer.BlockCopy(playerArray, 2774952 + i * 570, Verein, 0, 570)
                 Dim myPlayer As Player = New Player(Verein)
                 Dim playerListName As PlayerName = New PlayerName()
 
@@ -95,7 +95,7 @@ Partial Public Class Form1
                 ' The league start offsets used here and in the other handlers are 2774812,
                 ' 2774882, 2774952, 2775022, 2775092 and 2775512. The first five are 70 bytes
                 ' apart while the block stride is 570, so their byte windows overlap.
-                Buffer.BlockCopy(playerArray, 2774882 + CInt(i) * 570, Verein, 0, 570)
+                Buffer.BlockCopy(playerArray, 2774882 + i * 570, Verein, 0, 570)
                 Dim myPlayer As Player = New Player(Verein)
                 Dim playerListName As PlayerName = New PlayerName()
 
@@ -138,7 +138,7 @@ Partial Public Class Form1
                 Verein = New Byte(570) {}
                 ' Start offset 2775022: 70 bytes after the Germany start and 70 before the Spain
                 ' start.
-                Buffer.BlockCopy(playerArray, 2775022 + CInt(i) * 570, Verein, 0, 570)
+                Buffer.BlockCopy(playerArray, 2775022 + i * 570, Verein, 0, 570)
                 Dim myPlayer As Player = New Player(Verein)
                 Dim playerListName As PlayerName = New PlayerName()
 
@@ -181,7 +181,7 @@ Partial Public Class Form1
                 Verein = New Byte(570) {}
                 ' Start offset 2775092. At i = 680 this block ends at 2775092 + 387600 + 570 =
                 ' 3163262.
-                Buffer.BlockCopy(playerArray, 2775092 + CInt(i) * 570, Verein, 0, 570)
+                Buffer.BlockCopy(playerArray, 2775092 + i * 570, Verein, 0, 570)
                 Dim myPlayer As Player = New Player(Verein)
                 Dim playerListName As PlayerName = New PlayerName()
 
@@ -224,7 +224,7 @@ Partial Public Class Form1
                 ' Start offset 2775512 is 420 bytes after the Spain start, not 70. The last block
                 ' ends at 2775512 + 387600 + 570 = 3163682, the highest end offset of all the
                 ' loads.
-                Buffer.BlockCopy(playerArray, 2775512 + CInt(i) * 570, Verein, 0, 570)
+                Buffer.BlockCopy(playerArray, 2775512 + i * 570, Verein, 0, 570)
                 Dim myPlayer As Player = New Player(Verein)
                 Dim playerListName As PlayerName = New PlayerName()
 
@@ -266,7 +266,7 @@ Partial Public Class Form1
                 Verein = New Byte(570) {}
                 ' Same offset as the English range in ButtonRefreshTeams_Click. This method runs
                 ' only while checkBoxSelectEnglish is already checked.
-                Buffer.BlockCopy(playerArray, 2774812 + CInt(i) * 570, Verein, 0, 570)
+                Buffer.BlockCopy(playerArray, 2774812 + i * 570, Verein, 0, 570)
                 Dim myPlayer As Player = New Player(Verein)
                 Dim playerListName As PlayerName = New PlayerName()
 
@@ -303,7 +303,7 @@ Partial Public Class Form1
 
                 ''Wird eine Kopie der Daten genommen
                 Verein = New Byte(570) {}
-                Buffer.BlockCopy(playerArray, 2774882 + CInt(i) * 570, Verein, 0, 570)
+                Buffer.BlockCopy(playerArray, 2774882 + i * 570, Verein, 0, 570)
                 Dim myPlayer As Player = New Player(Verein)
                 Dim playerListName As PlayerName = New PlayerName()
 
@@ -340,7 +340,7 @@ Partial Public Class Form1
 
                 ''Wird eine Kopie der Daten genommen
                 Verein = New Byte(570) {}
-                Buffer.BlockCopy(playerArray, 2774952 + CInt(i) * 570, Verein, 0, 570)
+                Buffer.BlockCopy(playerArray, 2774952 + i * 570, Verein, 0, 570)
                 Dim myPlayer As Player = New Player(Verein)
                 Dim playerListName As PlayerName = New PlayerName()
 
@@ -378,7 +378,7 @@ Partial Public Class Form1
 
                 ''Wird eine Kopie der Daten genommen
                 Verein = New Byte(570) {}
-                Buffer.BlockCopy(playerArray, 2775022 + CInt(i) * 570, Verein, 0, 570)
+                Buffer.BlockCopy(playerArray, 2775022 + i * 570, Verein, 0, 570)
                 Dim myPlayer As Player = New Player(Verein)
                 Dim playerListName As PlayerName = New PlayerName()
 
@@ -416,7 +416,7 @@ Partial Public Class Form1
 
                 ''Wird eine Kopie der Daten genommen
                 Verein = New Byte(570) {}
-                Buffer.BlockCopy(playerArray, 2775092 + CInt(i) * 570, Verein, 0, 570)
+                Buffer.BlockCopy(playerArray, 2775092 + i * 570, Verein, 0, 570)
                 Dim myPlayer As Player = New Player(Verein)
                 Dim playerListName As PlayerName = New PlayerName()
 
@@ -453,7 +453,7 @@ Partial Public Class Form1
             For i = 0 To 680
                 ''Wird eine Kopie der Daten genommen
                 Verein = New Byte(570) {}
-                Buffer.BlockCopy(playerArray, 2775512 + CInt(i) * 570, Verein, 0, 570)
+                Buffer.BlockCopy(playerArray, 2775512 + i * 570, Verein, 0, 570)
                 Dim myPlayer As Player = New Player(Verein)
                 Dim playerListName As PlayerName = New PlayerName()
 
@@ -487,7 +487,7 @@ Partial Public Class Form1
             Verein = New Byte(570) {}
             ' This is the same start offset as ButtonRefreshEng_Click. The following ranges use
             ' the offsets of the France, Germany, Italy, Spain and Portugal loads, in that order.
-            Buffer.BlockCopy(playerArray, 2774812 + CInt(i) * 570, Verein, 0, 570)
+            Buffer.BlockCopy(playerArray, 2774812 + i * 570, Verein, 0, 570)
             Dim myPlayer As Player = New Player(Verein)
             Dim playerListName As PlayerName = New PlayerName()
 
@@ -506,7 +506,7 @@ Partial Public Class Form1
         playerArray = IO.File.ReadAllBytes(textBoxPfad_PES2010_OF.Text)
         For i = 0 To 680
             Verein = New Byte(570) {}
-            Buffer.BlockCopy(playerArray, 2774882 + CInt(i) * 570, Verein, 0, 570)
+            Buffer.BlockCopy(playerArray, 2774882 + i * 570, Verein, 0, 570)
             Dim myPlayer As Player = New Player(Verein)
             Dim playerListName As PlayerName = New PlayerName()
 
@@ -522,7 +522,7 @@ Partial Public Class Form1
         playerArray = IO.File.ReadAllBytes(textBoxPfad_PES2010_OF.Text)
         For i = 0 To 680
             Verein = New Byte(570) {}
-            Buffer.BlockCopy(playerArray, 2774952 + CInt(i) * 570, Verein, 0, 570)
+            Buffer.BlockCopy(playerArray, 2774952 + i * 570, Verein, 0, 570)
             Dim myPlayer As Player = New Player(Verein)
             Dim playerListName As PlayerName = New PlayerName()
 
@@ -538,7 +538,7 @@ Partial Public Class Form1
         playerArray = IO.File.ReadAllBytes(textBoxPfad_PES2010_OF.Text)
         For i = 0 To 680
             Verein = New Byte(570) {}
-            Buffer.BlockCopy(playerArray, 2775022 + CInt(i) * 570, Verein, 0, 570)
+            Buffer.BlockCopy(playerArray, 2775022 + i * 570, Verein, 0, 570)
             Dim myPlayer As Player = New Player(Verein)
             Dim playerListName As PlayerName = New PlayerName()
 
@@ -554,7 +554,7 @@ Partial Public Class Form1
         playerArray = IO.File.ReadAllBytes(textBoxPfad_PES2010_OF.Text)
         For i = 0 To 680
             Verein = New Byte(570) {}
-            Buffer.BlockCopy(playerArray, 2775092 + CInt(i) * 570, Verein, 0, 570)
+            Buffer.BlockCopy(playerArray, 2775092 + i * 570, Verein, 0, 570)
             Dim myPlayer As Player = New Player(Verein)
             Dim playerListName As PlayerName = New PlayerName()
 
@@ -570,7 +570,7 @@ Partial Public Class Form1
         playerArray = IO.File.ReadAllBytes(textBoxPfad_PES2010_OF.Text)
         For i = 0 To 680
             Verein = New Byte(570) {}
-            Buffer.BlockCopy(playerArray, 2775512 + CInt(i) * 570, Verein, 0, 570)
+            Buffer.BlockCopy(playerArray, 2775512 + i * 570, Verein, 0, 570)
             Dim myPlayer As Player = New Player(Verein)
             Dim playerListName As PlayerName = New PlayerName()
 
@@ -604,107 +604,107 @@ Partial Public Class Form1
     ''' handlers below follow this same rule.
     ''' </summary>
     Private Sub ListBox1_SelectedIndexChanged_1(sender As Object, e As EventArgs) Handles listBoxPlayerAttack.SelectedIndexChanged
-        textBoxAttack.Text = listBoxPlayerAttack.Text.ToString
+        textBoxAttack.Text = listBoxPlayerAttack.Text
     End Sub
 
     Private Sub ListBox2_SelectedIndexChanged(sender As Object, e As EventArgs) Handles listBoxPLayerDefence.SelectedIndexChanged
-        textBoxDefence.Text = listBoxPLayerDefence.Text.ToString
+        textBoxDefence.Text = listBoxPLayerDefence.Text
     End Sub
 
     Private Sub ListBox3_SelectedIndexChanged(sender As Object, e As EventArgs) Handles listBoxPLayerBalance.SelectedIndexChanged
-        textBoxBalance.Text = listBoxPLayerBalance.Text.ToString
+        textBoxBalance.Text = listBoxPLayerBalance.Text
     End Sub
 
     Private Sub listBoxPlayerStamina_SelectedIndexChanged(sender As Object, e As EventArgs) Handles listBoxPlayerStamina.SelectedIndexChanged
-        textBoxStamina.Text = listBoxPlayerStamina.Text.ToString
+        textBoxStamina.Text = listBoxPlayerStamina.Text
     End Sub
 
     Private Sub listBoxPlayerSpeed_SelectedIndexChanged(sender As Object, e As EventArgs) Handles listBoxPlayerSpeed.SelectedIndexChanged
-        textBoxSpeed.Text = listBoxPlayerSpeed.Text.ToString
+        textBoxSpeed.Text = listBoxPlayerSpeed.Text
     End Sub
 
     Private Sub listBoxPlayerAccerlation_SelectedIndexChanged(sender As Object, e As EventArgs) Handles listBoxPlayerAccerlation.SelectedIndexChanged
-        textBoxAcc.Text = listBoxPlayerAccerlation.Text.ToString
+        textBoxAcc.Text = listBoxPlayerAccerlation.Text
     End Sub
 
     Private Sub listBoxPlayerResponse_SelectedIndexChanged(sender As Object, e As EventArgs) Handles listBoxPlayerResponse.SelectedIndexChanged
-        textBoxResponse.Text = listBoxPlayerResponse.Text.ToString
+        textBoxResponse.Text = listBoxPlayerResponse.Text
     End Sub
 
     Private Sub listBoxPlayerAgility_SelectedIndexChanged(sender As Object, e As EventArgs) Handles listBoxPlayerAgility.SelectedIndexChanged
-        textBoxAgility.Text = listBoxPlayerAgility.Text.ToString
+        textBoxAgility.Text = listBoxPlayerAgility.Text
     End Sub
 
     Private Sub listBoxPlayerDribbAcc_SelectedIndexChanged(sender As Object, e As EventArgs) Handles listBoxPlayerDribbAcc.SelectedIndexChanged
-        textBoxDribleAcc.Text = listBoxPlayerDribbAcc.Text.ToString
+        textBoxDribleAcc.Text = listBoxPlayerDribbAcc.Text
     End Sub
 
     Private Sub listBoxPlayerDribSpeed_SelectedIndexChanged(sender As Object, e As EventArgs) Handles listBoxPlayerDribSpeed.SelectedIndexChanged
-        textBoxDribleSpd.Text = listBoxPlayerDribSpeed.Text.ToString
+        textBoxDribleSpd.Text = listBoxPlayerDribSpeed.Text
     End Sub
 
     Private Sub listBoxPlayerShortPassAcc_SelectedIndexChanged(sender As Object, e As EventArgs) Handles listBoxPlayerShortPassAcc.SelectedIndexChanged
-        textBoxShortPassAcc.Text = listBoxPlayerShortPassAcc.Text.ToString
+        textBoxShortPassAcc.Text = listBoxPlayerShortPassAcc.Text
     End Sub
 
     Private Sub listBoxPlayerShortPassSpeed_SelectedIndexChanged(sender As Object, e As EventArgs) Handles listBoxPlayerShortPassSpeed.SelectedIndexChanged
-        textBoxShortPassSpd.Text = listBoxPlayerShortPassSpeed.Text.ToString
+        textBoxShortPassSpd.Text = listBoxPlayerShortPassSpeed.Text
     End Sub
 
     Private Sub listBoxPlayerLongPassAcc_SelectedIndexChanged(sender As Object, e As EventArgs) Handles listBoxPlayerLongPassAcc.SelectedIndexChanged
-        textBoxLongPassAcc.Text = listBoxPlayerLongPassAcc.Text.ToString
+        textBoxLongPassAcc.Text = listBoxPlayerLongPassAcc.Text
     End Sub
 
     Private Sub listBoxPlayerLongPassSpeed_SelectedIndexChanged(sender As Object, e As EventArgs) Handles listBoxPlayerLongPassSpeed.SelectedIndexChanged
-        textBoxLongPassSpd.Text = listBoxPlayerLongPassSpeed.Text.ToString
+        textBoxLongPassSpd.Text = listBoxPlayerLongPassSpeed.Text
     End Sub
 
     Private Sub listBoxPlayerShootAcc_SelectedIndexChanged(sender As Object, e As EventArgs) Handles listBoxPlayerShootAcc.SelectedIndexChanged
-        textBoxShotAcc.Text = listBoxPlayerShootAcc.Text.ToString
+        textBoxShotAcc.Text = listBoxPlayerShootAcc.Text
     End Sub
 
     Private Sub listBoxPlayerShootPower_SelectedIndexChanged(sender As Object, e As EventArgs) Handles listBoxPlayerShootPower.SelectedIndexChanged
-        textBoxShotPwr.Text = listBoxPlayerShootPower.Text.ToString
+        textBoxShotPwr.Text = listBoxPlayerShootPower.Text
     End Sub
 
     Private Sub listBoxPlayerShootTech_SelectedIndexChanged(sender As Object, e As EventArgs) Handles listBoxPlayerShootTech.SelectedIndexChanged
-        textBoxShotTech.Text = listBoxPlayerShootTech.Text.ToString
+        textBoxShotTech.Text = listBoxPlayerShootTech.Text
     End Sub
 
     Private Sub listBoxPlayerFreeKick_SelectedIndexChanged(sender As Object, e As EventArgs) Handles listBoxPlayerFreeKick.SelectedIndexChanged
-        textBoxFKAcc.Text = listBoxPlayerFreeKick.Text.ToString
+        textBoxFKAcc.Text = listBoxPlayerFreeKick.Text
     End Sub
 
     Private Sub listBoxPlayerCurving_SelectedIndexChanged(sender As Object, e As EventArgs) Handles listBoxPlayerCurving.SelectedIndexChanged
-        textBoxSwerveCurving.Text = listBoxPlayerCurving.Text.ToString
+        textBoxSwerveCurving.Text = listBoxPlayerCurving.Text
     End Sub
 
     Private Sub listBoxPlayerHeading_SelectedIndexChanged(sender As Object, e As EventArgs) Handles listBoxPlayerHeading.SelectedIndexChanged
-        textBoxHeading.Text = listBoxPlayerHeading.Text.ToString
+        textBoxHeading.Text = listBoxPlayerHeading.Text
     End Sub
 
     Private Sub ListBoxPlayerJump_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ListBoxPlayerJump.SelectedIndexChanged
-        textBoxJump.Text = ListBoxPlayerJump.Text.ToString
+        textBoxJump.Text = ListBoxPlayerJump.Text
     End Sub
 
     Private Sub listBoxPlayerTech_SelectedIndexChanged(sender As Object, e As EventArgs) Handles listBoxPlayerTech.SelectedIndexChanged
-        textBoxTechnique.Text = listBoxPlayerTech.Text.ToString
+        textBoxTechnique.Text = listBoxPlayerTech.Text
     End Sub
 
     Private Sub listBoxPlayerAggression_SelectedIndexChanged(sender As Object, e As EventArgs) Handles listBoxPlayerAggression.SelectedIndexChanged
-        textBoxAgression.Text = listBoxPlayerAggression.Text.ToString
+        textBoxAgression.Text = listBoxPlayerAggression.Text
     End Sub
 
     Private Sub listBoxPlayerMentality_SelectedIndexChanged(sender As Object, e As EventArgs) Handles listBoxPlayerMentality.SelectedIndexChanged
-        textBoxMentality.Text = listBoxPlayerMentality.Text.ToString
+        textBoxMentality.Text = listBoxPlayerMentality.Text
     End Sub
 
     Private Sub listBoxPlayerGoalkeeperSkill_SelectedIndexChanged(sender As Object, e As EventArgs) Handles listBoxPlayerGoalkeeperSkill.SelectedIndexChanged
-        textBoxGKSkill.Text = listBoxPlayerGoalkeeperSkill.Text.ToString
+        textBoxGKSkill.Text = listBoxPlayerGoalkeeperSkill.Text
     End Sub
 
     Private Sub listBoxPlayerTeamWork_SelectedIndexChanged(sender As Object, e As EventArgs) Handles listBoxPlayerTeamWork.SelectedIndexChanged
-        textBoxTeamWork.Text = listBoxPlayerTeamWork.Text.ToString
+        textBoxTeamWork.Text = listBoxPlayerTeamWork.Text
     End Sub
 
     ''' <summary>
@@ -712,14 +712,14 @@ Partial Public Class Form1
     ''' unchanged.
     ''' </summary>
     Private Sub listBoxPlayerID_SelectedIndexChanged(sender As Object, e As EventArgs) Handles listBoxPlayerID.SelectedIndexChanged
-        textBoxPlayerID.Text = listBoxPlayerID.Text.ToString
+        textBoxPlayerID.Text = listBoxPlayerID.Text
     End Sub
 
     ''' <summary>
     ''' Age is copied as text as well, with no range check at this point.
     ''' </summary>
     Private Sub listBoxPlayerAge_SelectedIndexChanged(sender As Object, e As EventArgs) Handles listBoxPlayerAge.SelectedIndexChanged
-        textBoxAge.Text = listBoxPlayerAge.Text.ToString
+        textBoxAge.Text = listBoxPlayerAge.Text
     End Sub
 #End Region
 
