@@ -391,9 +391,9 @@ Partial Public Class Form1
         ' range limit is applied, so Down on 0 gives -1.
         Dim iKeyValue As Integer = Integer.Parse(tb.Text)
         ' Up adds one and Down subtracts one.
-        If KeyInfo = "Up" Then Interlocked.Increment(iKeyValue)
+        If KeyInfo = "Up" Then iKeyValue += 1
 
-        If KeyInfo = "Down" Then Interlocked.Decrement(iKeyValue)
+        If KeyInfo = "Down" Then iKeyValue -= 1
         tb.Text = iKeyValue.ToString()
     End Sub
 

@@ -80,7 +80,7 @@ Partial Public Class Form1
 				'////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////
 				'////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////
 				'////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////
-				Dim filePath As Byte() = System.IO.File.ReadAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib")
+				Dim fileData As Byte() = System.IO.File.ReadAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib")
 				Dim TheData(148) As Byte
 				'Position = 401206 i hab nur lust auf frei erfundenen dreck
 				'int i, endwert nur damit ich nicht innerhalb befehlsverlauf stehe
@@ -93,25 +93,25 @@ Partial Public Class Form1
 					' + i * 148. Example: index 3 gives 401206 + 444 = 401650. If the end of the
 					' slot lies past the end of the file, BlockCopy throws ArgumentException. The
 					' rest of the save is then skipped and the original stays in place.
-					System.Buffer.BlockCopy(filePath, 401206 + i * 148, TheData, 0, 148)
+					System.Buffer.BlockCopy(fileData, 401206 + i * 148, TheData, 0, 148)
 					Dim playfer = New PESLib.Player.Player(TheData)
 					Dim pn As New PESLib.Player.PlayerName
 
 					pn.Name = curPlayer.injury
 
 					' The whole 148-byte slot is written back at the same offset it was read from.
-					System.Buffer.BlockCopy(TheData, 0, filePath, 401206 + i * 148, 148)
-					i = i + 1
+					System.Buffer.BlockCopy(TheData, 0, fileData, 401206 + i * 148, 148)
+					i += 1
 				Next i
 				' Each block reads the file fresh and writes it back in full, so every block sees
 				' what the blocks before it wrote. The order of the blocks therefore decides which
 				' write wins where slots overlap.
-				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", filePath)
+				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", fileData)
 			End If
 			'------------------------
 			If CheckBoxSaveAll.Checked = True Then
 				' Reading the file again here picks up the bytes the previous block just wrote.
-				Dim filePath As Byte() = System.IO.File.ReadAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib")
+				Dim fileData As Byte() = System.IO.File.ReadAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib")
 				Dim TheData(148) As Byte
 				'Position = 401202 i hab nur lust auf frei erfundenen dreck
 				'int i, endwert nur damit ich nicht innerhalb befehlsverlauf stehe
@@ -120,7 +120,7 @@ Partial Public Class Form1
 					' This slot starts 4 bytes before the previous one and, with the same 148
 					' stride, overlaps it almost completely. Example: index 3 gives 401202 + 444 =
 					' 401646.
-					System.Buffer.BlockCopy(filePath, 401202 + i * 148, TheData, 0, 148)
+					System.Buffer.BlockCopy(fileData, 401202 + i * 148, TheData, 0, 148)
 					Dim playfer = New PESLib.Player.Player(TheData)
 					Dim pn As New PESLib.Player.PlayerName
 
@@ -128,17 +128,17 @@ Partial Public Class Form1
 
 					' Only the first 8 bytes of the slot go back into the file. The remaining
 					' bytes of the range keep what the previous block left there.
-					System.Buffer.BlockCopy(TheData, 0, filePath, 401202 + i * 148, 8)
-					i = i + 1
+					System.Buffer.BlockCopy(TheData, 0, fileData, 401202 + i * 148, 8)
+					i += 1
 				Next i
 				'////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////
 				'////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////
 				'////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////
-				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", filePath)
+				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", fileData)
 			End If 'checki
 			'------------------------
 			If CheckBoxSaveAll.Checked = True Then
-				Dim filePath As Byte() = System.IO.File.ReadAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib")
+				Dim fileData As Byte() = System.IO.File.ReadAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib")
 				Dim TheData(148) As Byte
 				'Position = 401132 i hab nur lust auf frei erfundenen dreck
 				'int i, endwert nur damit ich nicht innerhalb befehlsverlauf stehe
@@ -146,7 +146,7 @@ Partial Public Class Form1
 					Dim curPlayer As ListOfPlayers = _ListOfPlayers(i)
 					' This 148-byte slot starts 70 bytes before the 401202 one and covers it.
 					' Example: index 0 spans 401132 to 401279, which includes 401202 and 401206.
-					System.Buffer.BlockCopy(filePath, 401132 + i * 148, TheData, 0, 148)
+					System.Buffer.BlockCopy(fileData, 401132 + i * 148, TheData, 0, 148)
 					Dim playfer = New PESLib.Player.Player(TheData)
 					Dim pn As New PESLib.Player.PlayerName
 
@@ -155,12 +155,12 @@ Partial Public Class Form1
 					' above. This keeps their changes only because this block read the file after
 					' they wrote it. Running this block earlier would change which bytes end up in
 					' the file.
-					System.Buffer.BlockCopy(TheData, 0, filePath, 401132 + i * 148, 148)
-					i = i + 1
+					System.Buffer.BlockCopy(TheData, 0, fileData, 401132 + i * 148, 148)
+					i += 1
 				Next i
 				' The three blocks above run in the order 401206, then 401202, then 401132. Every
 				' later group repeats that order.
-				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", filePath)
+				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", fileData)
 			End If
 			'------------------------
 			'------
@@ -169,104 +169,104 @@ Partial Public Class Form1
 				' Kit records are 1140 bytes apart, and each league group uses its own base
 				' offset. The save-all pass covers bases 76, 146, 216, 286 and 356. Base 776
 				' appears only under the Portugal switch.
-				Dim filePath As Byte() = System.IO.File.ReadAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib")
+				Dim fileData As Byte() = System.IO.File.ReadAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib")
 				Dim TheData(1140) As Byte
 				For i As Integer = listBoxTeamList.SelectedIndex To listBoxTeamList.SelectedIndex
 					Dim curPlayer As ListOfPlayers = _ListOfPlayers(i)
 					' Team i's kit slot starts at 76 + i * 1140. Example: index 3 gives 76 + 3420
 					' = 3496. A slot that runs past the end of the file makes BlockCopy throw.
-					System.Buffer.BlockCopy(filePath, 76 + i * 1140, TheData, 0, 1140)
+					System.Buffer.BlockCopy(fileData, 76 + i * 1140, TheData, 0, 1140)
 					Dim playfer = New PESLib.Player.Player(TheData)
 					Dim pn As New PESLib.Player.PlayerName
 
 					pn.Name = curPlayer.name
 					' The whole 1140-byte slot is written back unchanged in length.
-					System.Buffer.BlockCopy(TheData, 0, filePath, 76 + i * 1140, 1140)
-					i = i + 1
+					System.Buffer.BlockCopy(TheData, 0, fileData, 76 + i * 1140, 1140)
+					i += 1
 				Next i
-				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", filePath)
+				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", fileData)
 			End If
 			'------------------------
 			If CheckBoxSaveAll.Checked = True Then
 				' This is the sleeve block. Every group uses base 1196 here, so each league pass
 				' rewrites the same bytes.
-				Dim filePath As Byte() = System.IO.File.ReadAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib")
+				Dim fileData As Byte() = System.IO.File.ReadAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib")
 				Dim TheData(1140) As Byte
 				For i As Integer = listBoxTeamList.SelectedIndex To listBoxTeamList.SelectedIndex
 					Dim curPlayer As ListOfPlayers = _ListOfPlayers(i)
 					' Example for the sleeve slot: index 2 gives 1196 + 2280 = 3476. The read
 					' takes 1140 bytes, so the end of that range must lie within the file.
-					System.Buffer.BlockCopy(filePath, 1196 + i * 1140, TheData, 0, 1140)
+					System.Buffer.BlockCopy(fileData, 1196 + i * 1140, TheData, 0, 1140)
 					Dim playfer = New PESLib.Player.Player(TheData)
 					Dim pn As New PESLib.Player.PlayerName
 
 					pn.Name = curPlayer.shirtname
 					' Only 8 bytes are written back at the slot start. The other 1132 bytes that
 					' were read are left as they are in the file.
-					System.Buffer.BlockCopy(TheData, 0, filePath, 1196 + i * 1140, 8)
-					i = i + 1
+					System.Buffer.BlockCopy(TheData, 0, fileData, 1196 + i * 1140, 8)
+					i += 1
 				Next i
 
-				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", filePath)
+				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", fileData)
 			End If 'checki kdata
 			'------------------------
 			If CheckBoxSaveAll.Checked = True Then
 				' From here the save-all pass repeats the same three 148-byte blocks and two kit
 				' blocks per group. Only the kit base changes: 146, 216, 286 and 356. Each repeat
 				' reads the file again, so the results of all earlier passes carry forward.
-				Dim filePath As Byte() = System.IO.File.ReadAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib")
+				Dim fileData As Byte() = System.IO.File.ReadAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib")
 				Dim TheData(148) As Byte
 				'Position = 401206 i hab nur lust auf frei erfundenen dreck
 				'int i, endwert nur damit ich nicht innerhalb befehlsverlauf stehe
 				For i As Integer = listBoxTeamList.SelectedIndex To listBoxTeamList.SelectedIndex
 					Dim curPlayer As ListOfPlayers = _ListOfPlayers(i)
-					System.Buffer.BlockCopy(filePath, 401206 + i * 148, TheData, 0, 148)
+					System.Buffer.BlockCopy(fileData, 401206 + i * 148, TheData, 0, 148)
 					Dim playfer = New PESLib.Player.Player(TheData)
 					Dim pn As New PESLib.Player.PlayerName
 
 					pn.Name = curPlayer.injury
-					System.Buffer.BlockCopy(TheData, 0, filePath, 401206 + i * 148, 148)
-					i = i + 1
+					System.Buffer.BlockCopy(TheData, 0, fileData, 401206 + i * 148, 148)
+					i += 1
 				Next i
 
-				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", filePath)
+				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", fileData)
 			End If
 			'------------------------
 			If CheckBoxSaveAll.Checked = True Then
-				Dim filePath As Byte() = System.IO.File.ReadAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib")
+				Dim fileData As Byte() = System.IO.File.ReadAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib")
 				Dim TheData(148) As Byte
 				'Position = 401202 i hab nur lust auf frei erfundenen dreck
 				'int i, endwert nur damit ich nicht innerhalb befehlsverlauf stehe
 				For i As Integer = listBoxTeamList.SelectedIndex To listBoxTeamList.SelectedIndex
 					Dim curPlayer As ListOfPlayers = _ListOfPlayers(i)
-					System.Buffer.BlockCopy(filePath, 401202 + i * 148, TheData, 0, 148)
+					System.Buffer.BlockCopy(fileData, 401202 + i * 148, TheData, 0, 148)
 					Dim playfer = New PESLib.Player.Player(TheData)
 					Dim pn As New PESLib.Player.PlayerName
 
 					pn.Name = curPlayer.shirtname
-					System.Buffer.BlockCopy(TheData, 0, filePath, 401202 + i * 148, 8)
-					i = i + 1
+					System.Buffer.BlockCopy(TheData, 0, fileData, 401202 + i * 148, 8)
+					i += 1
 				Next i
 
-				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", filePath)
+				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", fileData)
 			End If
 			'------------------------
 			If CheckBoxSaveAll.Checked = True Then
-				Dim filePath As Byte() = System.IO.File.ReadAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib")
+				Dim fileData As Byte() = System.IO.File.ReadAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib")
 				Dim TheData(148) As Byte
 				'Position = 401132 i hab nur lust auf frei erfundenen dreck
 				'int i, endwert nur damit ich nicht innerhalb befehlsverlauf stehe
 				For i As Integer = listBoxTeamList.SelectedIndex To listBoxTeamList.SelectedIndex
 					Dim curPlayer As ListOfPlayers = _ListOfPlayers(i)
-					System.Buffer.BlockCopy(filePath, 401132 + i * 148, TheData, 0, 148)
+					System.Buffer.BlockCopy(fileData, 401132 + i * 148, TheData, 0, 148)
 					Dim playfer = New PESLib.Player.Player(TheData)
 					Dim pn As New PESLib.Player.PlayerName
 
 					pn.Name = curPlayer.name
-					System.Buffer.BlockCopy(TheData, 0, filePath, 401132 + i * 148, 148)
-					i = i + 1
+					System.Buffer.BlockCopy(TheData, 0, fileData, 401132 + i * 148, 148)
+					i += 1
 				Next i
-				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", filePath)
+				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", fileData)
 			End If
 			'------------------------
 			'------
@@ -274,94 +274,94 @@ Partial Public Class Form1
 			'------
 			'kdata
 			If CheckBoxSaveAll.Checked = True Then
-				Dim filePath As Byte() = System.IO.File.ReadAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib")
+				Dim fileData As Byte() = System.IO.File.ReadAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib")
 				Dim TheData(1140) As Byte
 				For i As Integer = listBoxTeamList.SelectedIndex To listBoxTeamList.SelectedIndex
 					Dim curPlayer As ListOfPlayers = _ListOfPlayers(i)
 					' The kit base moves up by 70 for each group. With base 146, index 1 gives 146
 					' + 1140 = 1286.
-					System.Buffer.BlockCopy(filePath, 146 + i * 1140, TheData, 0, 1140)
+					System.Buffer.BlockCopy(fileData, 146 + i * 1140, TheData, 0, 1140)
 					Dim playfer = New PESLib.Player.Player(TheData)
 					Dim pn As New PESLib.Player.PlayerName
 
 					pn.Name = curPlayer.name
-					System.Buffer.BlockCopy(TheData, 0, filePath, 146 + i * 1140, 1140)
-					i = i + 1
+					System.Buffer.BlockCopy(TheData, 0, fileData, 146 + i * 1140, 1140)
+					i += 1
 				Next i
-				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", filePath)
+				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", fileData)
 			End If
 			'kdata sleevename
 			If CheckBoxSaveAll.Checked = True Then
-				Dim filePath As Byte() = System.IO.File.ReadAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib")
+				Dim fileData As Byte() = System.IO.File.ReadAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib")
 				Dim TheData(1140) As Byte
 				For i As Integer = listBoxTeamList.SelectedIndex To listBoxTeamList.SelectedIndex
 					Dim curPlayer As ListOfPlayers = _ListOfPlayers(i)
-					System.Buffer.BlockCopy(filePath, 1196 + i * 1140, TheData, 0, 1140)
+					System.Buffer.BlockCopy(fileData, 1196 + i * 1140, TheData, 0, 1140)
 					Dim playfer = New PESLib.Player.Player(TheData)
 					Dim pn As New PESLib.Player.PlayerName
 
 					pn.Name = curPlayer.shirtname
-					System.Buffer.BlockCopy(TheData, 0, filePath, 1196 + i * 1140, 8)
-					i = i + 1
+					System.Buffer.BlockCopy(TheData, 0, fileData, 1196 + i * 1140, 8)
+					i += 1
 				Next i
-				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", filePath)
+				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", fileData)
 			End If
 			'------
 
 			If CheckBoxSaveAll.Checked = True Then
-				Dim filePath As Byte() = System.IO.File.ReadAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib")
+				Dim fileData As Byte() = System.IO.File.ReadAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib")
 				Dim TheData(148) As Byte
 				'Position = 401206 i hab nur lust auf frei erfundenen dreck
 				'int i, endwert nur damit ich nicht innerhalb befehlsverlauf stehe
 				For i As Integer = listBoxTeamList.SelectedIndex To listBoxTeamList.SelectedIndex
 					Dim curPlayer As ListOfPlayers = _ListOfPlayers(i)
-					System.Buffer.BlockCopy(filePath, 401206 + i * 148, TheData, 0, 148)
+					System.Buffer.BlockCopy(fileData, 401206 + i * 148, TheData, 0, 148)
 					Dim playfer = New PESLib.Player.Player(TheData)
 					Dim pn As New PESLib.Player.PlayerName
 
 					pn.Name = curPlayer.injury
-					System.Buffer.BlockCopy(TheData, 0, filePath, 401206 + i * 148, 148)
-					i = i + 1
+					System.Buffer.BlockCopy(TheData, 0, fileData, 401206 + i * 148, 148)
+					i += 1
 				Next i
 
-				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", filePath)
+				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", fileData)
 			End If
 			'------------------------
 			If CheckBoxSaveAll.Checked = True Then
-				Dim filePath As Byte() = System.IO.File.ReadAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib")
+				Dim fileData As Byte() = System.IO.File.ReadAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib")
 				Dim TheData(148) As Byte
 				'Position = 401202 i hab nur lust auf frei erfundenen dreck
 				'int i, endwert nur damit ich nicht innerhalb befehlsverlauf stehe
 				For i As Integer = listBoxTeamList.SelectedIndex To listBoxTeamList.SelectedIndex
 					Dim curPlayer As ListOfPlayers = _ListOfPlayers(i)
-					System.Buffer.BlockCopy(filePath, 401202 + i * 148, TheData, 0, 148)
+					System.Buffer.BlockCopy(fileData, 401202 + i * 148, TheData, 0, 148)
 					Dim playfer = New PESLib.Player.Player(TheData)
 					Dim pn As New PESLib.Player.PlayerName
 
 					pn.Name = curPlayer.shirtname
-					System.Buffer.BlockCopy(TheData, 0, filePath, 401202 + i * 148, 8)
-					i = i + 1
+					System.Buffer.BlockCopy(TheData, 0, fileData, 401202 + i * 148, 8)
+					i += 1
 				Next i
 
-				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", filePath)
+				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", fileData)
 			End If
 			'------------------------
 			If CheckBoxSaveAll.Checked = True Then
-				Dim filePath As Byte() = System.IO.File.ReadAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib")
+				Dim fileData As Byte() = System.IO.File.ReadAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib")
 				Dim TheData(148) As Byte
 				'Position = 401132 i hab nur lust auf frei erfundenen dreck
 				'int i, endwert nur damit ich nicht innerhalb befehlsverlauf stehe
 				For i As Integer = listBoxTeamList.SelectedIndex To listBoxTeamList.SelectedIndex
 					Dim curPlayer As ListOfPlayers = _ListOfPlayers(i)
-					System.Buffer.BlockCopy(filePath, 401132 + i * 148, TheData, 0, 148)
+					System.Buffer.BlockCopy(fileData, 401132 + i * 148, TheData, 0, 148)
 					Dim playfer = New PESLib.Player.Player(TheData)
 					Dim pn As New PESLib.Player.PlayerName
 
 					pn.Name = curPlayer.name
-					System.Buffer.BlockCopy(TheData, 0, filePath, 401132 + i * 148, 148)
-					i = i + 1
+					System.Buffer.BlockCopy(TheData, 0, fileData, 401132 + i * 148, 148)
+					i += 1
 				Next i
-				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", filePath)
+				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", fileData)
 			End If
 			'------------------------
 			'------
@@ -369,93 +369,93 @@ Partial Public Class Form1
 			'------
 			'kdata
 			If CheckBoxSaveAll.Checked = True Then
-				Dim filePath As Byte() = System.IO.File.ReadAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib")
+				Dim fileData As Byte() = System.IO.File.ReadAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib")
 				Dim TheData(1140) As Byte
 				For i As Integer = listBoxTeamList.SelectedIndex To listBoxTeamList.SelectedIndex
 					Dim curPlayer As ListOfPlayers = _ListOfPlayers(i)
 					' Base 216. Example: index 1 gives 216 + 1140 = 1356.
-					System.Buffer.BlockCopy(filePath, 216 + i * 1140, TheData, 0, 1140)
+					System.Buffer.BlockCopy(fileData, 216 + i * 1140, TheData, 0, 1140)
 					Dim playfer = New PESLib.Player.Player(TheData)
 					Dim pn As New PESLib.Player.PlayerName
 
 					pn.Name = curPlayer.name
-					System.Buffer.BlockCopy(TheData, 0, filePath, 216 + i * 1140, 1140)
-					i = i + 1
+					System.Buffer.BlockCopy(TheData, 0, fileData, 216 + i * 1140, 1140)
+					i += 1
 				Next i
-				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", filePath)
+				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", fileData)
 			End If
 			'kdata sleevename
 			If CheckBoxSaveAll.Checked = True Then
-				Dim filePath As Byte() = System.IO.File.ReadAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib")
+				Dim fileData As Byte() = System.IO.File.ReadAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib")
 				Dim TheData(1140) As Byte
 				For i As Integer = listBoxTeamList.SelectedIndex To listBoxTeamList.SelectedIndex
 					Dim curPlayer As ListOfPlayers = _ListOfPlayers(i)
-					System.Buffer.BlockCopy(filePath, 1196 + i * 1140, TheData, 0, 1140)
+					System.Buffer.BlockCopy(fileData, 1196 + i * 1140, TheData, 0, 1140)
 					Dim playfer = New PESLib.Player.Player(TheData)
 					Dim pn As New PESLib.Player.PlayerName
 
 					pn.Name = curPlayer.shirtname
-					System.Buffer.BlockCopy(TheData, 0, filePath, 1196 + i * 1140, 8)
-					i = i + 1
+					System.Buffer.BlockCopy(TheData, 0, fileData, 1196 + i * 1140, 8)
+					i += 1
 				Next i
-				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", filePath)
+				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", fileData)
 			End If
 			'------
 
 			If CheckBoxSaveAll.Checked = True Then
-				Dim filePath As Byte() = System.IO.File.ReadAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib")
+				Dim fileData As Byte() = System.IO.File.ReadAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib")
 				Dim TheData(148) As Byte
 				'Position = 401206 i hab nur lust auf frei erfundenen dreck
 				'int i, endwert nur damit ich nicht innerhalb befehlsverlauf stehe
 				For i As Integer = listBoxTeamList.SelectedIndex To listBoxTeamList.SelectedIndex
 					Dim curPlayer As ListOfPlayers = _ListOfPlayers(i)
-					System.Buffer.BlockCopy(filePath, 401206 + i * 148, TheData, 0, 148)
+					System.Buffer.BlockCopy(fileData, 401206 + i * 148, TheData, 0, 148)
 					Dim playfer = New PESLib.Player.Player(TheData)
 					Dim pn As New PESLib.Player.PlayerName
 
 					pn.Name = curPlayer.injury
-					System.Buffer.BlockCopy(TheData, 0, filePath, 401206 + i * 148, 148)
-					i = i + 1
+					System.Buffer.BlockCopy(TheData, 0, fileData, 401206 + i * 148, 148)
+					i += 1
 				Next i
 
-				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", filePath)
+				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", fileData)
 			End If
 			'------------------------
 			If CheckBoxSaveAll.Checked = True Then
-				Dim filePath As Byte() = System.IO.File.ReadAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib")
+				Dim fileData As Byte() = System.IO.File.ReadAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib")
 				Dim TheData(148) As Byte
 				'Position = 401202 i hab nur lust auf frei erfundenen dreck
 				'int i, endwert nur damit ich nicht innerhalb befehlsverlauf stehe
 				For i As Integer = listBoxTeamList.SelectedIndex To listBoxTeamList.SelectedIndex
 					Dim curPlayer As ListOfPlayers = _ListOfPlayers(i)
-					System.Buffer.BlockCopy(filePath, 401202 + i * 148, TheData, 0, 148)
+					System.Buffer.BlockCopy(fileData, 401202 + i * 148, TheData, 0, 148)
 					Dim playfer = New PESLib.Player.Player(TheData)
 					Dim pn As New PESLib.Player.PlayerName
 
 					pn.Name = curPlayer.shirtname
-					System.Buffer.BlockCopy(TheData, 0, filePath, 401202 + i * 148, 8)
-					i = i + 1
+					System.Buffer.BlockCopy(TheData, 0, fileData, 401202 + i * 148, 8)
+					i += 1
 				Next i
 
-				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", filePath)
+				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", fileData)
 			End If
 			'------------------------
 			If CheckBoxSaveAll.Checked = True Then
-				Dim filePath As Byte() = System.IO.File.ReadAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib")
+				Dim fileData As Byte() = System.IO.File.ReadAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib")
 				Dim TheData(148) As Byte
 				'Position = 401132 i hab nur lust auf frei erfundenen dreck
 				'int i, endwert nur damit ich nicht innerhalb befehlsverlauf stehe
 				For i As Integer = listBoxTeamList.SelectedIndex To listBoxTeamList.SelectedIndex
 					Dim curPlayer As ListOfPlayers = _ListOfPlayers(i)
-					System.Buffer.BlockCopy(filePath, 401132 + i * 148, TheData, 0, 148)
+					System.Buffer.BlockCopy(fileData, 401132 + i * 148, TheData, 0, 148)
 					Dim playfer = New PESLib.Player.Player(TheData)
 					Dim pn As New PESLib.Player.PlayerName
 
 					pn.Name = curPlayer.name
-					System.Buffer.BlockCopy(TheData, 0, filePath, 401132 + i * 148, 148)
-					i = i + 1
+					System.Buffer.BlockCopy(TheData, 0, fileData, 401132 + i * 148, 148)
+					i += 1
 				Next i
-				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", filePath)
+				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", fileData)
 			End If
 			'------------------------
 			'------
@@ -463,93 +463,93 @@ Partial Public Class Form1
 			'------
 			'kdata
 			If CheckBoxSaveAll.Checked = True Then
-				Dim filePath As Byte() = System.IO.File.ReadAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib")
+				Dim fileData As Byte() = System.IO.File.ReadAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib")
 				Dim TheData(1140) As Byte
 				For i As Integer = listBoxTeamList.SelectedIndex To listBoxTeamList.SelectedIndex
 					Dim curPlayer As ListOfPlayers = _ListOfPlayers(i)
 					' Base 286. Example: index 1 gives 286 + 1140 = 1426.
-					System.Buffer.BlockCopy(filePath, 286 + i * 1140, TheData, 0, 1140)
+					System.Buffer.BlockCopy(fileData, 286 + i * 1140, TheData, 0, 1140)
 					Dim playfer = New PESLib.Player.Player(TheData)
 					Dim pn As New PESLib.Player.PlayerName
 
 					pn.Name = curPlayer.name
-					System.Buffer.BlockCopy(TheData, 0, filePath, 286 + i * 1140, 1140)
-					i = i + 1
+					System.Buffer.BlockCopy(TheData, 0, fileData, 286 + i * 1140, 1140)
+					i += 1
 				Next i
-				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", filePath)
+				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", fileData)
 			End If
 			'kdata sleevename
 			If CheckBoxSaveAll.Checked = True Then
-				Dim filePath As Byte() = System.IO.File.ReadAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib")
+				Dim fileData As Byte() = System.IO.File.ReadAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib")
 				Dim TheData(1140) As Byte
 				For i As Integer = listBoxTeamList.SelectedIndex To listBoxTeamList.SelectedIndex
 					Dim curPlayer As ListOfPlayers = _ListOfPlayers(i)
-					System.Buffer.BlockCopy(filePath, 1196 + i * 1140, TheData, 0, 1140)
+					System.Buffer.BlockCopy(fileData, 1196 + i * 1140, TheData, 0, 1140)
 					Dim playfer = New PESLib.Player.Player(TheData)
 					Dim pn As New PESLib.Player.PlayerName
 
 					pn.Name = curPlayer.shirtname
-					System.Buffer.BlockCopy(TheData, 0, filePath, 1196 + i * 1140, 8)
-					i = i + 1
+					System.Buffer.BlockCopy(TheData, 0, fileData, 1196 + i * 1140, 8)
+					i += 1
 				Next i
-				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", filePath)
+				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", fileData)
 			End If
 			'------
 
 			If CheckBoxSaveAll.Checked = True Then
-				Dim filePath As Byte() = System.IO.File.ReadAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib")
+				Dim fileData As Byte() = System.IO.File.ReadAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib")
 				Dim TheData(148) As Byte
 				'Position = 401206 i hab nur lust auf frei erfundenen dreck
 				'int i, endwert nur damit ich nicht innerhalb befehlsverlauf stehe
 				For i As Integer = listBoxTeamList.SelectedIndex To listBoxTeamList.SelectedIndex
 					Dim curPlayer As ListOfPlayers = _ListOfPlayers(i)
-					System.Buffer.BlockCopy(filePath, 401206 + i * 148, TheData, 0, 148)
+					System.Buffer.BlockCopy(fileData, 401206 + i * 148, TheData, 0, 148)
 					Dim playfer = New PESLib.Player.Player(TheData)
 					Dim pn As New PESLib.Player.PlayerName
 
 					pn.Name = curPlayer.injury
-					System.Buffer.BlockCopy(TheData, 0, filePath, 401206 + i * 148, 148)
-					i = i + 1
+					System.Buffer.BlockCopy(TheData, 0, fileData, 401206 + i * 148, 148)
+					i += 1
 				Next i
 
-				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", filePath)
+				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", fileData)
 			End If
 			'------------------------
 			If CheckBoxSaveAll.Checked = True Then
-				Dim filePath As Byte() = System.IO.File.ReadAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib")
+				Dim fileData As Byte() = System.IO.File.ReadAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib")
 				Dim TheData(148) As Byte
 				'Position = 401202 i hab nur lust auf frei erfundenen dreck
 				'int i, endwert nur damit ich nicht innerhalb befehlsverlauf stehe
 				For i As Integer = listBoxTeamList.SelectedIndex To listBoxTeamList.SelectedIndex
 					Dim curPlayer As ListOfPlayers = _ListOfPlayers(i)
-					System.Buffer.BlockCopy(filePath, 401202 + i * 148, TheData, 0, 148)
+					System.Buffer.BlockCopy(fileData, 401202 + i * 148, TheData, 0, 148)
 					Dim playfer = New PESLib.Player.Player(TheData)
 					Dim pn As New PESLib.Player.PlayerName
 
 					pn.Name = curPlayer.shirtname
-					System.Buffer.BlockCopy(TheData, 0, filePath, 401202 + i * 148, 8)
-					i = i + 1
+					System.Buffer.BlockCopy(TheData, 0, fileData, 401202 + i * 148, 8)
+					i += 1
 				Next i
 
-				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", filePath)
+				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", fileData)
 			End If
 			'------------------------
 			If CheckBoxSaveAll.Checked = True Then
-				Dim filePath As Byte() = System.IO.File.ReadAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib")
+				Dim fileData As Byte() = System.IO.File.ReadAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib")
 				Dim TheData(148) As Byte
 				'Position = 401132 i hab nur lust auf frei erfundenen dreck
 				'int i, endwert nur damit ich nicht innerhalb befehlsverlauf stehe
 				For i As Integer = listBoxTeamList.SelectedIndex To listBoxTeamList.SelectedIndex
 					Dim curPlayer As ListOfPlayers = _ListOfPlayers(i)
-					System.Buffer.BlockCopy(filePath, 401132 + i * 148, TheData, 0, 148)
+					System.Buffer.BlockCopy(fileData, 401132 + i * 148, TheData, 0, 148)
 					Dim playfer = New PESLib.Player.Player(TheData)
 					Dim pn As New PESLib.Player.PlayerName
 
 					pn.Name = curPlayer.name
-					System.Buffer.BlockCopy(TheData, 0, filePath, 401132 + i * 148, 148)
-					i = i + 1
+					System.Buffer.BlockCopy(TheData, 0, fileData, 401132 + i * 148, 148)
+					i += 1
 				Next i
-				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", filePath)
+				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", fileData)
 			End If
 			'------------------------
 			'------
@@ -557,36 +557,36 @@ Partial Public Class Form1
 			'------
 			'kdata
 			If CheckBoxSaveAll.Checked = True Then
-				Dim filePath As Byte() = System.IO.File.ReadAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib")
+				Dim fileData As Byte() = System.IO.File.ReadAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib")
 				Dim TheData(1140) As Byte
 				For i As Integer = listBoxTeamList.SelectedIndex To listBoxTeamList.SelectedIndex
 					Dim curPlayer As ListOfPlayers = _ListOfPlayers(i)
 					' Base 356. Example: index 1 gives 356 + 1140 = 1496.
-					System.Buffer.BlockCopy(filePath, 356 + i * 1140, TheData, 0, 1140)
+					System.Buffer.BlockCopy(fileData, 356 + i * 1140, TheData, 0, 1140)
 					Dim playfer = New PESLib.Player.Player(TheData)
 					Dim pn As New PESLib.Player.PlayerName
 
 					pn.Name = curPlayer.name
-					System.Buffer.BlockCopy(TheData, 0, filePath, 356 + i * 1140, 1140)
-					i = i + 1
+					System.Buffer.BlockCopy(TheData, 0, fileData, 356 + i * 1140, 1140)
+					i += 1
 				Next i
-				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", filePath)
+				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", fileData)
 			End If
 			'kdata sleevename
 			If CheckBoxSaveAll.Checked = True Then
-				Dim filePath As Byte() = System.IO.File.ReadAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib")
+				Dim fileData As Byte() = System.IO.File.ReadAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib")
 				Dim TheData(1140) As Byte
 				For i As Integer = listBoxTeamList.SelectedIndex To listBoxTeamList.SelectedIndex
 					Dim curPlayer As ListOfPlayers = _ListOfPlayers(i)
-					System.Buffer.BlockCopy(filePath, 1196 + i * 1140, TheData, 0, 1140)
+					System.Buffer.BlockCopy(fileData, 1196 + i * 1140, TheData, 0, 1140)
 					Dim playfer = New PESLib.Player.Player(TheData)
 					Dim pn As New PESLib.Player.PlayerName
 
 					pn.Name = curPlayer.shirtname
-					System.Buffer.BlockCopy(TheData, 0, filePath, 1196 + i * 1140, 8)
-					i = i + 1
+					System.Buffer.BlockCopy(TheData, 0, fileData, 1196 + i * 1140, 8)
+					i += 1
 				Next i
-				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", filePath)
+				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", fileData)
 			End If
 
 			'------
@@ -595,59 +595,59 @@ Partial Public Class Form1
 				' runs only when its own box is ticked, regardless of whether the box is enabled.
 				' Their kit bases are 76 for English, 146 for France, 216 for German, 286 for
 				' Italy, 356 for Spain and 776 for Portugal.
-				Dim filePath As Byte() = System.IO.File.ReadAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib")
+				Dim fileData As Byte() = System.IO.File.ReadAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib")
 				Dim TheData(148) As Byte
 				'Position = 401206 i hab nur lust auf frei erfundenen dreck
 				'int i, endwert nur damit ich nicht innerhalb befehlsverlauf stehe
 				For i As Integer = listBoxTeamList.SelectedIndex To listBoxTeamList.SelectedIndex
 					Dim curPlayer As ListOfPlayers = _ListOfPlayers(i)
-					System.Buffer.BlockCopy(filePath, 401206 + i * 148, TheData, 0, 148)
+					System.Buffer.BlockCopy(fileData, 401206 + i * 148, TheData, 0, 148)
 					Dim playfer = New PESLib.Player.Player(TheData)
 					Dim pn As New PESLib.Player.PlayerName
 
 					pn.Name = curPlayer.injury
-					System.Buffer.BlockCopy(TheData, 0, filePath, 401206 + i * 148, 148)
-					i = i + 1
+					System.Buffer.BlockCopy(TheData, 0, fileData, 401206 + i * 148, 148)
+					i += 1
 				Next i
 
-				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", filePath)
+				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", fileData)
 			End If
 			'------------------------
 			If checkBoxSelectEnglish.Checked = True Then
-				Dim filePath As Byte() = System.IO.File.ReadAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib")
+				Dim fileData As Byte() = System.IO.File.ReadAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib")
 				Dim TheData(148) As Byte
 				'Position = 401202 i hab nur lust auf frei erfundenen dreck
 				'int i, endwert nur damit ich nicht innerhalb befehlsverlauf stehe
 				For i As Integer = listBoxTeamList.SelectedIndex To listBoxTeamList.SelectedIndex
 					Dim curPlayer As ListOfPlayers = _ListOfPlayers(i)
-					System.Buffer.BlockCopy(filePath, 401202 + i * 148, TheData, 0, 148)
+					System.Buffer.BlockCopy(fileData, 401202 + i * 148, TheData, 0, 148)
 					Dim playfer = New PESLib.Player.Player(TheData)
 					Dim pn As New PESLib.Player.PlayerName
 
 					pn.Name = curPlayer.shirtname
-					System.Buffer.BlockCopy(TheData, 0, filePath, 401202 + i * 148, 8)
-					i = i + 1
+					System.Buffer.BlockCopy(TheData, 0, fileData, 401202 + i * 148, 8)
+					i += 1
 				Next i
 
-				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", filePath)
+				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", fileData)
 			End If
 			'------------------------
 			If checkBoxSelectEnglish.Checked = True Then
-				Dim filePath As Byte() = System.IO.File.ReadAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib")
+				Dim fileData As Byte() = System.IO.File.ReadAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib")
 				Dim TheData(148) As Byte
 				'Position = 401132 i hab nur lust auf frei erfundenen dreck
 				'int i, endwert nur damit ich nicht innerhalb befehlsverlauf stehe
 				For i As Integer = listBoxTeamList.SelectedIndex To listBoxTeamList.SelectedIndex
 					Dim curPlayer As ListOfPlayers = _ListOfPlayers(i)
-					System.Buffer.BlockCopy(filePath, 401132 + i * 148, TheData, 0, 148)
+					System.Buffer.BlockCopy(fileData, 401132 + i * 148, TheData, 0, 148)
 					Dim playfer = New PESLib.Player.Player(TheData)
 					Dim pn As New PESLib.Player.PlayerName
 
 					pn.Name = curPlayer.name
-					System.Buffer.BlockCopy(TheData, 0, filePath, 401132 + i * 148, 148)
-					i = i + 1
+					System.Buffer.BlockCopy(TheData, 0, fileData, 401132 + i * 148, 148)
+					i += 1
 				Next i
-				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", filePath)
+				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", fileData)
 			End If
 			'------------------------
 			'------
@@ -655,95 +655,95 @@ Partial Public Class Form1
 			'------
 			'kdata
 			If checkBoxSelectEnglish.Checked = True Then
-				Dim filePath As Byte() = System.IO.File.ReadAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib")
+				Dim fileData As Byte() = System.IO.File.ReadAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib")
 				Dim TheData(1140) As Byte
 				For i As Integer = listBoxTeamList.SelectedIndex To listBoxTeamList.SelectedIndex
 					Dim curPlayer As ListOfPlayers = _ListOfPlayers(i)
 					' English uses the same kit base as the first save-all group. With both
 					' switches on, the same slot is read and written twice.
-					System.Buffer.BlockCopy(filePath, 76 + i * 1140, TheData, 0, 1140)
+					System.Buffer.BlockCopy(fileData, 76 + i * 1140, TheData, 0, 1140)
 					Dim playfer = New PESLib.Player.Player(TheData)
 					Dim pn As New PESLib.Player.PlayerName
 
 					pn.Name = curPlayer.name
-					System.Buffer.BlockCopy(TheData, 0, filePath, 76 + i * 1140, 1140)
-					i = i + 1
+					System.Buffer.BlockCopy(TheData, 0, fileData, 76 + i * 1140, 1140)
+					i += 1
 				Next i
-				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", filePath)
+				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", fileData)
 			End If
 			'kdata sleevename
 			If checkBoxSelectEnglish.Checked = True Then
-				Dim filePath As Byte() = System.IO.File.ReadAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib")
+				Dim fileData As Byte() = System.IO.File.ReadAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib")
 				Dim TheData(1140) As Byte
 				For i As Integer = listBoxTeamList.SelectedIndex To listBoxTeamList.SelectedIndex
 					Dim curPlayer As ListOfPlayers = _ListOfPlayers(i)
-					System.Buffer.BlockCopy(filePath, 1196 + i * 1140, TheData, 0, 1140)
+					System.Buffer.BlockCopy(fileData, 1196 + i * 1140, TheData, 0, 1140)
 					Dim playfer = New PESLib.Player.Player(TheData)
 					Dim pn As New PESLib.Player.PlayerName
 
 					pn.Name = curPlayer.shirtname
-					System.Buffer.BlockCopy(TheData, 0, filePath, 1196 + i * 1140, 8)
-					i = i + 1
+					System.Buffer.BlockCopy(TheData, 0, fileData, 1196 + i * 1140, 8)
+					i += 1
 				Next i
-				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", filePath)
+				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", fileData)
 			End If
 			'------
 			'------
 			'------
 			If checkBoxSelectFrance.Checked = True Then
-				Dim filePath As Byte() = System.IO.File.ReadAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib")
+				Dim fileData As Byte() = System.IO.File.ReadAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib")
 				Dim TheData(148) As Byte
 				'Position = 401206 i hab nur lust auf frei erfundenen dreck
 				'int i, endwert nur damit ich nicht innerhalb befehlsverlauf stehe
 				For i As Integer = listBoxTeamList.SelectedIndex To listBoxTeamList.SelectedIndex
 					Dim curPlayer As ListOfPlayers = _ListOfPlayers(i)
-					System.Buffer.BlockCopy(filePath, 401206 + i * 148, TheData, 0, 148)
+					System.Buffer.BlockCopy(fileData, 401206 + i * 148, TheData, 0, 148)
 					Dim playfer = New PESLib.Player.Player(TheData)
 					Dim pn As New PESLib.Player.PlayerName
 
 					pn.Name = curPlayer.injury
-					System.Buffer.BlockCopy(TheData, 0, filePath, 401206 + i * 148, 148)
-					i = i + 1
+					System.Buffer.BlockCopy(TheData, 0, fileData, 401206 + i * 148, 148)
+					i += 1
 				Next i
 
-				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", filePath)
+				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", fileData)
 			End If
 			'------------------------
 			If checkBoxSelectFrance.Checked = True Then
-				Dim filePath As Byte() = System.IO.File.ReadAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib")
+				Dim fileData As Byte() = System.IO.File.ReadAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib")
 				Dim TheData(148) As Byte
 				'Position = 401202 i hab nur lust auf frei erfundenen dreck
 				'int i, endwert nur damit ich nicht innerhalb befehlsverlauf stehe
 				For i As Integer = listBoxTeamList.SelectedIndex To listBoxTeamList.SelectedIndex
 					Dim curPlayer As ListOfPlayers = _ListOfPlayers(i)
-					System.Buffer.BlockCopy(filePath, 401202 + i * 148, TheData, 0, 148)
+					System.Buffer.BlockCopy(fileData, 401202 + i * 148, TheData, 0, 148)
 					Dim playfer = New PESLib.Player.Player(TheData)
 					Dim pn As New PESLib.Player.PlayerName
 
 					pn.Name = curPlayer.shirtname
-					System.Buffer.BlockCopy(TheData, 0, filePath, 401202 + i * 148, 8)
-					i = i + 1
+					System.Buffer.BlockCopy(TheData, 0, fileData, 401202 + i * 148, 8)
+					i += 1
 				Next i
 
-				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", filePath)
+				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", fileData)
 			End If
 			'------------------------
 			If checkBoxSelectFrance.Checked = True Then
-				Dim filePath As Byte() = System.IO.File.ReadAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib")
+				Dim fileData As Byte() = System.IO.File.ReadAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib")
 				Dim TheData(148) As Byte
 				'Position = 401132 i hab nur lust auf frei erfundenen dreck
 				'int i, endwert nur damit ich nicht innerhalb befehlsverlauf stehe
 				For i As Integer = listBoxTeamList.SelectedIndex To listBoxTeamList.SelectedIndex
 					Dim curPlayer As ListOfPlayers = _ListOfPlayers(i)
-					System.Buffer.BlockCopy(filePath, 401132 + i * 148, TheData, 0, 148)
+					System.Buffer.BlockCopy(fileData, 401132 + i * 148, TheData, 0, 148)
 					Dim playfer = New PESLib.Player.Player(TheData)
 					Dim pn As New PESLib.Player.PlayerName
 
 					pn.Name = curPlayer.name
-					System.Buffer.BlockCopy(TheData, 0, filePath, 401132 + i * 148, 148)
-					i = i + 1
+					System.Buffer.BlockCopy(TheData, 0, fileData, 401132 + i * 148, 148)
+					i += 1
 				Next i
-				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", filePath)
+				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", fileData)
 			End If
 			'------------------------
 			'------
@@ -751,92 +751,92 @@ Partial Public Class Form1
 			'------
 			'kdata
 			If checkBoxSelectFrance.Checked = True Then
-				Dim filePath As Byte() = System.IO.File.ReadAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib")
+				Dim fileData As Byte() = System.IO.File.ReadAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib")
 				Dim TheData(1140) As Byte
 				For i As Integer = listBoxTeamList.SelectedIndex To listBoxTeamList.SelectedIndex
 					Dim curPlayer As ListOfPlayers = _ListOfPlayers(i)
-					System.Buffer.BlockCopy(filePath, 146 + i * 1140, TheData, 0, 1140)
+					System.Buffer.BlockCopy(fileData, 146 + i * 1140, TheData, 0, 1140)
 					Dim playfer = New PESLib.Player.Player(TheData)
 					Dim pn As New PESLib.Player.PlayerName
 
 					pn.Name = curPlayer.name
-					System.Buffer.BlockCopy(TheData, 0, filePath, 146 + i * 1140, 1140)
-					i = i + 1
+					System.Buffer.BlockCopy(TheData, 0, fileData, 146 + i * 1140, 1140)
+					i += 1
 				Next i
-				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", filePath)
+				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", fileData)
 			End If
 			'kdata sleevename
 			If checkBoxSelectFrance.Checked = True Then
-				Dim filePath As Byte() = System.IO.File.ReadAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib")
+				Dim fileData As Byte() = System.IO.File.ReadAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib")
 				Dim TheData(1140) As Byte
 				For i As Integer = listBoxTeamList.SelectedIndex To listBoxTeamList.SelectedIndex
 					Dim curPlayer As ListOfPlayers = _ListOfPlayers(i)
-					System.Buffer.BlockCopy(filePath, 1196 + i * 1140, TheData, 0, 1140)
+					System.Buffer.BlockCopy(fileData, 1196 + i * 1140, TheData, 0, 1140)
 					Dim playfer = New PESLib.Player.Player(TheData)
 					Dim pn As New PESLib.Player.PlayerName
 
 					pn.Name = curPlayer.shirtname
-					System.Buffer.BlockCopy(TheData, 0, filePath, 1196 + i * 1140, 8)
-					i = i + 1
+					System.Buffer.BlockCopy(TheData, 0, fileData, 1196 + i * 1140, 8)
+					i += 1
 				Next i
-				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", filePath)
+				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", fileData)
 			End If
 			'------
 
 			If checkBoxSelectGerman.Checked = True Then
-				Dim filePath As Byte() = System.IO.File.ReadAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib")
+				Dim fileData As Byte() = System.IO.File.ReadAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib")
 				Dim TheData(148) As Byte
 				'Position = 401206 i hab nur lust auf frei erfundenen dreck
 				'int i, endwert nur damit ich nicht innerhalb befehlsverlauf stehe
 				For i As Integer = listBoxTeamList.SelectedIndex To listBoxTeamList.SelectedIndex
 					Dim curPlayer As ListOfPlayers = _ListOfPlayers(i)
-					System.Buffer.BlockCopy(filePath, 401206 + i * 148, TheData, 0, 148)
+					System.Buffer.BlockCopy(fileData, 401206 + i * 148, TheData, 0, 148)
 					Dim playfer = New PESLib.Player.Player(TheData)
 					Dim pn As New PESLib.Player.PlayerName
 
 					pn.Name = curPlayer.injury
-					System.Buffer.BlockCopy(TheData, 0, filePath, 401206 + i * 148, 148)
-					i = i + 1
+					System.Buffer.BlockCopy(TheData, 0, fileData, 401206 + i * 148, 148)
+					i += 1
 				Next i
 
-				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", filePath)
+				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", fileData)
 			End If
 			'------------------------
 			If checkBoxSelectGerman.Checked = True Then
-				Dim filePath As Byte() = System.IO.File.ReadAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib")
+				Dim fileData As Byte() = System.IO.File.ReadAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib")
 				Dim TheData(148) As Byte
 				'Position = 401202 i hab nur lust auf frei erfundenen dreck
 				'int i, endwert nur damit ich nicht innerhalb befehlsverlauf stehe
 				For i As Integer = listBoxTeamList.SelectedIndex To listBoxTeamList.SelectedIndex
 					Dim curPlayer As ListOfPlayers = _ListOfPlayers(i)
-					System.Buffer.BlockCopy(filePath, 401202 + i * 148, TheData, 0, 148)
+					System.Buffer.BlockCopy(fileData, 401202 + i * 148, TheData, 0, 148)
 					Dim playfer = New PESLib.Player.Player(TheData)
 					Dim pn As New PESLib.Player.PlayerName
 
 					pn.Name = curPlayer.shirtname
-					System.Buffer.BlockCopy(TheData, 0, filePath, 401202 + i * 148, 8)
-					i = i + 1
+					System.Buffer.BlockCopy(TheData, 0, fileData, 401202 + i * 148, 8)
+					i += 1
 				Next i
 
-				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", filePath)
+				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", fileData)
 			End If
 			'------------------------
 			If checkBoxSelectGerman.Checked = True Then
-				Dim filePath As Byte() = System.IO.File.ReadAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib")
+				Dim fileData As Byte() = System.IO.File.ReadAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib")
 				Dim TheData(148) As Byte
 				'Position = 401132 i hab nur lust auf frei erfundenen dreck
 				'int i, endwert nur damit ich nicht innerhalb befehlsverlauf stehe
 				For i As Integer = listBoxTeamList.SelectedIndex To listBoxTeamList.SelectedIndex
 					Dim curPlayer As ListOfPlayers = _ListOfPlayers(i)
-					System.Buffer.BlockCopy(filePath, 401132 + i * 148, TheData, 0, 148)
+					System.Buffer.BlockCopy(fileData, 401132 + i * 148, TheData, 0, 148)
 					Dim playfer = New PESLib.Player.Player(TheData)
 					Dim pn As New PESLib.Player.PlayerName
 
 					pn.Name = curPlayer.name
-					System.Buffer.BlockCopy(TheData, 0, filePath, 401132 + i * 148, 148)
-					i = i + 1
+					System.Buffer.BlockCopy(TheData, 0, fileData, 401132 + i * 148, 148)
+					i += 1
 				Next i
-				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", filePath)
+				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", fileData)
 			End If
 			'------------------------
 			'------
@@ -844,92 +844,92 @@ Partial Public Class Form1
 			'------
 			'kdata
 			If checkBoxSelectGerman.Checked = True Then
-				Dim filePath As Byte() = System.IO.File.ReadAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib")
+				Dim fileData As Byte() = System.IO.File.ReadAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib")
 				Dim TheData(1140) As Byte
 				For i As Integer = listBoxTeamList.SelectedIndex To listBoxTeamList.SelectedIndex
 					Dim curPlayer As ListOfPlayers = _ListOfPlayers(i)
-					System.Buffer.BlockCopy(filePath, 216 + i * 1140, TheData, 0, 1140)
+					System.Buffer.BlockCopy(fileData, 216 + i * 1140, TheData, 0, 1140)
 					Dim playfer = New PESLib.Player.Player(TheData)
 					Dim pn As New PESLib.Player.PlayerName
 
 					pn.Name = curPlayer.name
-					System.Buffer.BlockCopy(TheData, 0, filePath, 216 + i * 1140, 1140)
-					i = i + 1
+					System.Buffer.BlockCopy(TheData, 0, fileData, 216 + i * 1140, 1140)
+					i += 1
 				Next i
-				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", filePath)
+				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", fileData)
 			End If
 			'kdata sleevename
 			If checkBoxSelectGerman.Checked = True Then
-				Dim filePath As Byte() = System.IO.File.ReadAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib")
+				Dim fileData As Byte() = System.IO.File.ReadAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib")
 				Dim TheData(1140) As Byte
 				For i As Integer = listBoxTeamList.SelectedIndex To listBoxTeamList.SelectedIndex
 					Dim curPlayer As ListOfPlayers = _ListOfPlayers(i)
-					System.Buffer.BlockCopy(filePath, 1196 + i * 1140, TheData, 0, 1140)
+					System.Buffer.BlockCopy(fileData, 1196 + i * 1140, TheData, 0, 1140)
 					Dim playfer = New PESLib.Player.Player(TheData)
 					Dim pn As New PESLib.Player.PlayerName
 
 					pn.Name = curPlayer.shirtname
-					System.Buffer.BlockCopy(TheData, 0, filePath, 1196 + i * 1140, 8)
-					i = i + 1
+					System.Buffer.BlockCopy(TheData, 0, fileData, 1196 + i * 1140, 8)
+					i += 1
 				Next i
-				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", filePath)
+				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", fileData)
 			End If
 			'------
 			If checkBoxSelectItaly.Checked = True Then
-				Dim filePath As Byte() = System.IO.File.ReadAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib")
+				Dim fileData As Byte() = System.IO.File.ReadAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib")
 				Dim TheData(148) As Byte
 				'Position = 401206 i hab nur lust auf frei erfundenen dreck
 				'int i, endwert nur damit ich nicht innerhalb befehlsverlauf stehe
 				For i As Integer = listBoxTeamList.SelectedIndex To listBoxTeamList.SelectedIndex
 					Dim curPlayer As ListOfPlayers = _ListOfPlayers(i)
-					System.Buffer.BlockCopy(filePath, 401206 + i * 148, TheData, 0, 148)
+					System.Buffer.BlockCopy(fileData, 401206 + i * 148, TheData, 0, 148)
 					Dim playfer = New PESLib.Player.Player(TheData)
 					Dim pn As New PESLib.Player.PlayerName
 
 					pn.Name = curPlayer.injury
-					System.Buffer.BlockCopy(TheData, 0, filePath, 401206 + i * 148, 148)
-					i = i + 1
+					System.Buffer.BlockCopy(TheData, 0, fileData, 401206 + i * 148, 148)
+					i += 1
 				Next i
 
-				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", filePath)
+				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", fileData)
 			End If
 			'------------------------
 			If checkBoxSelectItaly.Checked = True Then
-				Dim filePath As Byte() = System.IO.File.ReadAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib")
+				Dim fileData As Byte() = System.IO.File.ReadAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib")
 				Dim TheData(148) As Byte
 				'Position = 401202 i hab nur lust auf frei erfundenen dreck
 				'int i, endwert nur damit ich nicht innerhalb befehlsverlauf stehe
 				For i As Integer = listBoxTeamList.SelectedIndex To listBoxTeamList.SelectedIndex
 					Dim curPlayer As ListOfPlayers = _ListOfPlayers(i)
-					System.Buffer.BlockCopy(filePath, 401202 + i * 148, TheData, 0, 148)
+					System.Buffer.BlockCopy(fileData, 401202 + i * 148, TheData, 0, 148)
 					Dim playfer = New PESLib.Player.Player(TheData)
 					Dim pn As New PESLib.Player.PlayerName
 
 					pn.Name = curPlayer.shirtname
-					System.Buffer.BlockCopy(TheData, 0, filePath, 401202 + i * 148, 8)
-					i = i + 1
+					System.Buffer.BlockCopy(TheData, 0, fileData, 401202 + i * 148, 8)
+					i += 1
 				Next i
 
-				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", filePath)
+				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", fileData)
 			End If
 			'------------------------
 			If checkBoxSelectItaly.Checked = True Then
-				Dim filePath As Byte() = System.IO.File.ReadAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib")
+				Dim fileData As Byte() = System.IO.File.ReadAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib")
 				Dim TheData(148) As Byte
 				'Position = 401132 i hab nur lust auf frei erfundenen dreck
 				'int i, endwert nur damit ich nicht innerhalb befehlsverlauf stehe
 				For i As Integer = listBoxTeamList.SelectedIndex To listBoxTeamList.SelectedIndex
 					Dim curPlayer As ListOfPlayers = _ListOfPlayers(i)
-					System.Buffer.BlockCopy(filePath, 401132 + i * 148, TheData, 0, 148)
+					System.Buffer.BlockCopy(fileData, 401132 + i * 148, TheData, 0, 148)
 					Dim playfer = New PESLib.Player.Player(TheData)
 					Dim pn As New PESLib.Player.PlayerName
 
 					pn.Name = curPlayer.name
-					System.Buffer.BlockCopy(TheData, 0, filePath, 401132 + i * 148, 148)
-					i = i + 1
+					System.Buffer.BlockCopy(TheData, 0, fileData, 401132 + i * 148, 148)
+					i += 1
 				Next i
 
-				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", filePath)
+				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", fileData)
 			End If
 			'------------------------
 			'------------------------
@@ -938,91 +938,91 @@ Partial Public Class Form1
 			'------
 			'kdata
 			If checkBoxSelectItaly.Checked = True Then
-				Dim filePath As Byte() = System.IO.File.ReadAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib")
+				Dim fileData As Byte() = System.IO.File.ReadAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib")
 				Dim TheData(1140) As Byte
 				For i As Integer = listBoxTeamList.SelectedIndex To listBoxTeamList.SelectedIndex
 					Dim curPlayer As ListOfPlayers = _ListOfPlayers(i)
-					System.Buffer.BlockCopy(filePath, 286 + i * 1140, TheData, 0, 1140)
+					System.Buffer.BlockCopy(fileData, 286 + i * 1140, TheData, 0, 1140)
 					Dim playfer = New PESLib.Player.Player(TheData)
 					Dim pn As New PESLib.Player.PlayerName
 
 					pn.Name = curPlayer.name
-					System.Buffer.BlockCopy(TheData, 0, filePath, 286 + i * 1140, 1140)
-					i = i + 1
+					System.Buffer.BlockCopy(TheData, 0, fileData, 286 + i * 1140, 1140)
+					i += 1
 				Next i
-				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", filePath)
+				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", fileData)
 			End If
 			'kdata sleevename
 			If checkBoxSelectItaly.Checked = True Then
-				Dim filePath As Byte() = System.IO.File.ReadAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib")
+				Dim fileData As Byte() = System.IO.File.ReadAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib")
 				Dim TheData(1140) As Byte
 				For i As Integer = listBoxTeamList.SelectedIndex To listBoxTeamList.SelectedIndex
 					Dim curPlayer As ListOfPlayers = _ListOfPlayers(i)
-					System.Buffer.BlockCopy(filePath, 1196 + i * 1140, TheData, 0, 1140)
+					System.Buffer.BlockCopy(fileData, 1196 + i * 1140, TheData, 0, 1140)
 					Dim playfer = New PESLib.Player.Player(TheData)
 					Dim pn As New PESLib.Player.PlayerName
 
 					pn.Name = curPlayer.shirtname
-					System.Buffer.BlockCopy(TheData, 0, filePath, 1196 + i * 1140, 8)
-					i = i + 1
+					System.Buffer.BlockCopy(TheData, 0, fileData, 1196 + i * 1140, 8)
+					i += 1
 				Next i
-				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", filePath)
+				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", fileData)
 			End If
 			'------
 			If checkBoxSelectSpain.Checked = True Then
-				Dim filePath As Byte() = System.IO.File.ReadAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib")
+				Dim fileData As Byte() = System.IO.File.ReadAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib")
 				Dim TheData(148) As Byte
 				'Position = 401206 i hab nur lust auf frei erfundenen dreck
 				'int i, endwert nur damit ich nicht innerhalb befehlsverlauf stehe
 				For i As Integer = listBoxTeamList.SelectedIndex To listBoxTeamList.SelectedIndex
 					Dim curPlayer As ListOfPlayers = _ListOfPlayers(i)
-					System.Buffer.BlockCopy(filePath, 401206 + i * 148, TheData, 0, 148)
+					System.Buffer.BlockCopy(fileData, 401206 + i * 148, TheData, 0, 148)
 					Dim playfer = New PESLib.Player.Player(TheData)
 					Dim pn As New PESLib.Player.PlayerName
 
 					pn.Name = curPlayer.injury
-					System.Buffer.BlockCopy(TheData, 0, filePath, 401206 + i * 148, 148)
-					i = i + 1
+					System.Buffer.BlockCopy(TheData, 0, fileData, 401206 + i * 148, 148)
+					i += 1
 				Next i
 
-				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", filePath)
+				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", fileData)
 			End If
 			'------------------------
 			If checkBoxSelectSpain.Checked = True Then
-				Dim filePath As Byte() = System.IO.File.ReadAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib")
+				Dim fileData As Byte() = System.IO.File.ReadAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib")
 				Dim TheData(148) As Byte
 				'Position = 401202 i hab nur lust auf frei erfundenen dreck
 				'int i, endwert nur damit ich nicht innerhalb befehlsverlauf stehe
 				For i As Integer = listBoxTeamList.SelectedIndex To listBoxTeamList.SelectedIndex
 					Dim curPlayer As ListOfPlayers = _ListOfPlayers(i)
-					System.Buffer.BlockCopy(filePath, 401202 + i * 148, TheData, 0, 148)
+					System.Buffer.BlockCopy(fileData, 401202 + i * 148, TheData, 0, 148)
 					Dim playfer = New PESLib.Player.Player(TheData)
 					Dim pn As New PESLib.Player.PlayerName
 
 					pn.Name = curPlayer.shirtname
-					System.Buffer.BlockCopy(TheData, 0, filePath, 401202 + i * 148, 8)
-					i = i + 1
+					System.Buffer.BlockCopy(TheData, 0, fileData, 401202 + i * 148, 8)
+					i += 1
 				Next i
 
-				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", filePath)
+				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", fileData)
 			End If
 			'------------------------
 			If checkBoxSelectSpain.Checked = True Then
-				Dim filePath As Byte() = System.IO.File.ReadAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib")
+				Dim fileData As Byte() = System.IO.File.ReadAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib")
 				Dim TheData(148) As Byte
 				'Position = 401132 i hab nur lust auf frei erfundenen dreck
 				'int i, endwert nur damit ich nicht innerhalb befehlsverlauf stehe
 				For i As Integer = listBoxTeamList.SelectedIndex To listBoxTeamList.SelectedIndex
 					Dim curPlayer As ListOfPlayers = _ListOfPlayers(i)
-					System.Buffer.BlockCopy(filePath, 401132 + i * 148, TheData, 0, 148)
+					System.Buffer.BlockCopy(fileData, 401132 + i * 148, TheData, 0, 148)
 					Dim playfer = New PESLib.Player.Player(TheData)
 					Dim pn As New PESLib.Player.PlayerName
 
 					pn.Name = curPlayer.name
-					System.Buffer.BlockCopy(TheData, 0, filePath, 401132 + i * 148, 148)
-					i = i + 1
+					System.Buffer.BlockCopy(TheData, 0, fileData, 401132 + i * 148, 148)
+					i += 1
 				Next i
-				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", filePath)
+				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", fileData)
 			End If
 			'------------------------
 			'------
@@ -1030,91 +1030,91 @@ Partial Public Class Form1
 			'------
 			'kdata
 			If checkBoxSelectSpain.Checked = True Then
-				Dim filePath As Byte() = System.IO.File.ReadAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib")
+				Dim fileData As Byte() = System.IO.File.ReadAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib")
 				Dim TheData(1140) As Byte
 				For i As Integer = listBoxTeamList.SelectedIndex To listBoxTeamList.SelectedIndex
 					Dim curPlayer As ListOfPlayers = _ListOfPlayers(i)
-					System.Buffer.BlockCopy(filePath, 356 + i * 1140, TheData, 0, 1140)
+					System.Buffer.BlockCopy(fileData, 356 + i * 1140, TheData, 0, 1140)
 					Dim playfer = New PESLib.Player.Player(TheData)
 					Dim pn As New PESLib.Player.PlayerName
 
 					pn.Name = curPlayer.name
-					System.Buffer.BlockCopy(TheData, 0, filePath, 356 + i * 1140, 1140)
-					i = i + 1
+					System.Buffer.BlockCopy(TheData, 0, fileData, 356 + i * 1140, 1140)
+					i += 1
 				Next i
-				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", filePath)
+				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", fileData)
 			End If
 			'kdata sleevename
 			If checkBoxSelectSpain.Checked = True Then
-				Dim filePath As Byte() = System.IO.File.ReadAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib")
+				Dim fileData As Byte() = System.IO.File.ReadAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib")
 				Dim TheData(1140) As Byte
 				For i As Integer = listBoxTeamList.SelectedIndex To listBoxTeamList.SelectedIndex
 					Dim curPlayer As ListOfPlayers = _ListOfPlayers(i)
-					System.Buffer.BlockCopy(filePath, 1196 + i * 1140, TheData, 0, 1140)
+					System.Buffer.BlockCopy(fileData, 1196 + i * 1140, TheData, 0, 1140)
 					Dim playfer = New PESLib.Player.Player(TheData)
 					Dim pn As New PESLib.Player.PlayerName
 
 					pn.Name = curPlayer.shirtname
-					System.Buffer.BlockCopy(TheData, 0, filePath, 1196 + i * 1140, 8)
-					i = i + 1
+					System.Buffer.BlockCopy(TheData, 0, fileData, 1196 + i * 1140, 8)
+					i += 1
 				Next i
-				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", filePath)
+				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", fileData)
 			End If
 			'------
 			If checkBoxSelectPortugal.Checked = True Then
-				Dim filePath As Byte() = System.IO.File.ReadAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib")
+				Dim fileData As Byte() = System.IO.File.ReadAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib")
 				Dim TheData(148) As Byte
 				'Position = 401206 i hab nur lust auf frei erfundenen dreck
 				'int i, endwert nur damit ich nicht innerhalb befehlsverlauf stehe
 				For i As Integer = listBoxTeamList.SelectedIndex To listBoxTeamList.SelectedIndex
 					Dim curPlayer As ListOfPlayers = _ListOfPlayers(i)
-					System.Buffer.BlockCopy(filePath, 401206 + i * 148, TheData, 0, 148)
+					System.Buffer.BlockCopy(fileData, 401206 + i * 148, TheData, 0, 148)
 					Dim playfer = New PESLib.Player.Player(TheData)
 					Dim pn As New PESLib.Player.PlayerName
 
 					pn.Name = curPlayer.injury
-					System.Buffer.BlockCopy(TheData, 0, filePath, 401206 + i * 148, 148)
-					i = i + 1
+					System.Buffer.BlockCopy(TheData, 0, fileData, 401206 + i * 148, 148)
+					i += 1
 				Next i
 
-				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", filePath)
+				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", fileData)
 			End If
 			'------------------------
 			If checkBoxSelectPortugal.Checked = True Then
-				Dim filePath As Byte() = System.IO.File.ReadAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib")
+				Dim fileData As Byte() = System.IO.File.ReadAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib")
 				Dim TheData(148) As Byte
 				'Position = 401202 i hab nur lust auf frei erfundenen dreck
 				'int i, endwert nur damit ich nicht innerhalb befehlsverlauf stehe
 				For i As Integer = listBoxTeamList.SelectedIndex To listBoxTeamList.SelectedIndex
 					Dim curPlayer As ListOfPlayers = _ListOfPlayers(i)
-					System.Buffer.BlockCopy(filePath, 401202 + i * 148, TheData, 0, 148)
+					System.Buffer.BlockCopy(fileData, 401202 + i * 148, TheData, 0, 148)
 					Dim playfer = New PESLib.Player.Player(TheData)
 					Dim pn As New PESLib.Player.PlayerName
 
 					pn.Name = curPlayer.shirtname
-					System.Buffer.BlockCopy(TheData, 0, filePath, 401202 + i * 148, 8)
-					i = i + 1
+					System.Buffer.BlockCopy(TheData, 0, fileData, 401202 + i * 148, 8)
+					i += 1
 				Next i
 
-				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", filePath)
+				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", fileData)
 			End If
 			'------------------------
 			If checkBoxSelectPortugal.Checked = True Then
-				Dim filePath As Byte() = System.IO.File.ReadAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib")
+				Dim fileData As Byte() = System.IO.File.ReadAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib")
 				Dim TheData(148) As Byte
 				'Position = 401132 i hab nur lust auf frei erfundenen dreck
 				'int i, endwert nur damit ich nicht innerhalb befehlsverlauf stehe
 				For i As Integer = listBoxTeamList.SelectedIndex To listBoxTeamList.SelectedIndex
 					Dim curPlayer As ListOfPlayers = _ListOfPlayers(i)
-					System.Buffer.BlockCopy(filePath, 401132 + i * 148, TheData, 0, 148)
+					System.Buffer.BlockCopy(fileData, 401132 + i * 148, TheData, 0, 148)
 					Dim playfer = New PESLib.Player.Player(TheData)
 					Dim pn As New PESLib.Player.PlayerName
 
 					pn.Name = curPlayer.name
-					System.Buffer.BlockCopy(TheData, 0, filePath, 401132 + i * 148, 148)
-					i = i + 1
+					System.Buffer.BlockCopy(TheData, 0, fileData, 401132 + i * 148, 148)
+					i += 1
 				Next i
-				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", filePath)
+				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", fileData)
 			End If
 			'------------------------
 			'------
@@ -1122,37 +1122,37 @@ Partial Public Class Form1
 			'------
 			'kdata
 			If checkBoxSelectPortugal.Checked = True Then
-				Dim filePath As Byte() = System.IO.File.ReadAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib")
+				Dim fileData As Byte() = System.IO.File.ReadAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib")
 				Dim TheData(1140) As Byte
 				For i As Integer = listBoxTeamList.SelectedIndex To listBoxTeamList.SelectedIndex
 					Dim curPlayer As ListOfPlayers = _ListOfPlayers(i)
 					' Portugal's kit base is 776, which breaks the step of 70 used by the other
 					' leagues. Example: index 1 gives 776 + 1140 = 1916.
-					System.Buffer.BlockCopy(filePath, 776 + i * 1140, TheData, 0, 1140)
+					System.Buffer.BlockCopy(fileData, 776 + i * 1140, TheData, 0, 1140)
 					Dim playfer = New PESLib.Player.Player(TheData)
 					Dim pn As New PESLib.Player.PlayerName
 
 					pn.Name = curPlayer.name
-					System.Buffer.BlockCopy(TheData, 0, filePath, 776 + i * 1140, 1140)
-					i = i + 1
+					System.Buffer.BlockCopy(TheData, 0, fileData, 776 + i * 1140, 1140)
+					i += 1
 				Next i
-				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", filePath)
+				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", fileData)
 			End If
 			'kdata sleevename
 			If checkBoxSelectPortugal.Checked = True Then
-				Dim filePath As Byte() = System.IO.File.ReadAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib")
+				Dim fileData As Byte() = System.IO.File.ReadAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib")
 				Dim TheData(1140) As Byte
 				For i As Integer = listBoxTeamList.SelectedIndex To listBoxTeamList.SelectedIndex
 					Dim curPlayer As ListOfPlayers = _ListOfPlayers(i)
-					System.Buffer.BlockCopy(filePath, 1196 + i * 1140, TheData, 0, 1140)
+					System.Buffer.BlockCopy(fileData, 1196 + i * 1140, TheData, 0, 1140)
 					Dim playfer = New PESLib.Player.Player(TheData)
 					Dim pn As New PESLib.Player.PlayerName
 
 					pn.Name = curPlayer.shirtname
-					System.Buffer.BlockCopy(TheData, 0, filePath, 1196 + i * 1140, 8)
-					i = i + 1
+					System.Buffer.BlockCopy(TheData, 0, fileData, 1196 + i * 1140, 8)
+					i += 1
 				Next i
-				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", filePath)
+				System.IO.File.WriteAllBytes(Application.StartupPath + "\Temp\unnamed_1973.bin.unzlib", fileData)
 			End If
 			'////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////
 			'////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////////
