@@ -1,7 +1,7 @@
 ''' <summary>
 ''' Bit strings for the radar colours: the digits run least-significant bit first.
 ''' </summary>
-Public Class Class1
+Public Class BitString
 
     ''' <summary>
     ''' The binary digits of zahl, lowest bit first, without padding; 0 gives "".

@@ -30,7 +30,7 @@ Partial Public Class Form1
             ' records keep their bytes.
             Buffer.BlockCopy(playerdata, 0, originalData, &H1C + (index * &H4C), &H4C)
 
-            index = index + 1
+            index += 1
 
         Next
 
@@ -70,14 +70,14 @@ Partial Public Class Form1
 
     Private Sub ButtonRelinkKitsdt0f_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ButtonRelinkKitsdt0f.Click
 
-        Dim Kits1975 As New OpenFileDialog()
-        Kits1975.Filter = "Bin-File (unnamed_1975.bin)|unnamed_1975.bin"
-        Kits1975.FileName = "unnamed_1975.bin"
-        Kits1975.Title = "Datei Öffnen"
+        Dim dlgOpenFile As New OpenFileDialog()
+        dlgOpenFile.Filter = "Bin-File (unnamed_1975.bin)|unnamed_1975.bin"
+        dlgOpenFile.FileName = "unnamed_1975.bin"
+        dlgOpenFile.Title = "Datei Öffnen"
 
-        If Kits1975.ShowDialog() = DialogResult.OK Then
+        If dlgOpenFile.ShowDialog() = DialogResult.OK Then
 
-            Dim Dateiname As String = Kits1975.FileName
+            Dim Dateiname As String = dlgOpenFile.FileName
 
             Me.textBoxPfadunnamed_1975.Text = Dateiname
 
@@ -145,14 +145,14 @@ Partial Public Class Form1
     ''' values for the selected team.
     ''' </summary>
     Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonSave1975.Click
-        Dim Colors1975 As New OpenFileDialog()
-        Colors1975.Filter = "Bin-File (unnamed_1975.bin)|unnamed_1975.bin"
-        Colors1975.FileName = "unnamed_1975.bin"
-        Colors1975.Title = "Datei Öffnen"
+        Dim dlgOpenFile As New OpenFileDialog()
+        dlgOpenFile.Filter = "Bin-File (unnamed_1975.bin)|unnamed_1975.bin"
+        dlgOpenFile.FileName = "unnamed_1975.bin"
+        dlgOpenFile.Title = "Datei Öffnen"
 
-        If Colors1975.ShowDialog() = DialogResult.OK Then
+        If dlgOpenFile.ShowDialog() = DialogResult.OK Then
 
-            Dim Dateiname As String = Colors1975.FileName
+            Dim Dateiname As String = dlgOpenFile.FileName
 
             Me.textBoxPfadunnamed_1975.Text = Dateiname
 
@@ -180,8 +180,8 @@ Partial Public Class Form1
             ' Dividing by 8.2258… (255 / 31) scales a 0–255 channel to 0–31, so it fits in 5
             ' bits. For example, 255 becomes 31 and 124 becomes about 15.
             My.Forms.color.NumericUpDown11.Text = My.Forms.color.TextBox12.Text / 8.225806451612904
-            Dim classtry As New Class1
-            My.Forms.color.TextBox12.Text = classtry.binäreZahl(My.Forms.color.NumericUpDown11.Text)
+            Dim bits As New BitString
+            My.Forms.color.TextBox12.Text = bits.binäreZahl(My.Forms.color.NumericUpDown11.Text)
             ' Results shorter than five characters are filled out to five by appending zeros.
             ' Results of five or more are left as they are.
             If My.Forms.color.TextBox12.Text.Length = 0 Then
@@ -201,7 +201,7 @@ Partial Public Class Form1
 
             My.Forms.color.TextBox14.Text = My.Forms.color.NumericUpDown6.Text
             My.Forms.color.NumericUpDown12.Text = My.Forms.color.TextBox14.Text / 8.225806451612904
-            My.Forms.color.TextBox14.Text = classtry.binäreZahl(My.Forms.color.NumericUpDown12.Text)
+            My.Forms.color.TextBox14.Text = bits.binäreZahl(My.Forms.color.NumericUpDown12.Text)
             If My.Forms.color.TextBox14.Text.Length = 0 Then
                 My.Forms.color.TextBox14.Text = My.Forms.color.TextBox14.Text + "00000"
             ElseIf My.Forms.color.TextBox14.Text.Length = 1 Then
@@ -217,7 +217,7 @@ Partial Public Class Form1
 
             My.Forms.color.TextBox15.Text = My.Forms.color.NumericUpDown5.Text
             My.Forms.color.NumericUpDown13.Text = My.Forms.color.TextBox15.Text / 8.225806451612904
-            My.Forms.color.TextBox15.Text = classtry.binäreZahl(My.Forms.color.NumericUpDown13.Text)
+            My.Forms.color.TextBox15.Text = bits.binäreZahl(My.Forms.color.NumericUpDown13.Text)
             If My.Forms.color.TextBox15.Text.Length = 0 Then
                 My.Forms.color.TextBox15.Text = My.Forms.color.TextBox15.Text + "00000"
             ElseIf My.Forms.color.TextBox15.Text.Length = 1 Then
@@ -233,11 +233,11 @@ Partial Public Class Form1
             ' With three 5-character fields, the trailing "1" makes the string 16 characters
             ' long, matching the UShort written below.
             My.Forms.color.TextBox13.Text = My.Forms.color.TextBox13.Text + "1"
-            My.Forms.color.TextBox16.Text = classtry.dezimalZahl(My.Forms.color.TextBox13.Text)
+            My.Forms.color.TextBox16.Text = bits.dezimalZahl(My.Forms.color.TextBox13.Text)
 
             My.Forms.color.TextBox21.Text = My.Forms.color.NumericUpDown8.Text
             My.Forms.color.NumericUpDown16.Text = My.Forms.color.TextBox21.Text / 8.225806451612904
-            My.Forms.color.TextBox21.Text = classtry.binäreZahl(My.Forms.color.NumericUpDown16.Text)
+            My.Forms.color.TextBox21.Text = bits.binäreZahl(My.Forms.color.NumericUpDown16.Text)
             If My.Forms.color.TextBox21.Text.Length = 0 Then
                 My.Forms.color.TextBox21.Text = My.Forms.color.TextBox21.Text + "00000"
             ElseIf My.Forms.color.TextBox21.Text.Length = 1 Then
@@ -254,7 +254,7 @@ Partial Public Class Form1
 
             My.Forms.color.TextBox19.Text = My.Forms.color.NumericUpDown9.Text
             My.Forms.color.NumericUpDown15.Text = My.Forms.color.TextBox19.Text / 8.225806451612904
-            My.Forms.color.TextBox19.Text = classtry.binäreZahl(My.Forms.color.NumericUpDown15.Text)
+            My.Forms.color.TextBox19.Text = bits.binäreZahl(My.Forms.color.NumericUpDown15.Text)
             If My.Forms.color.TextBox19.Text.Length = 0 Then
                 My.Forms.color.TextBox19.Text = My.Forms.color.TextBox19.Text + "00000"
             ElseIf My.Forms.color.TextBox19.Text.Length = 1 Then
@@ -270,7 +270,7 @@ Partial Public Class Form1
 
             My.Forms.color.TextBox18.Text = My.Forms.color.NumericUpDown10.Text
             My.Forms.color.NumericUpDown14.Text = My.Forms.color.TextBox18.Text / 8.225806451612904
-            My.Forms.color.TextBox18.Text = classtry.binäreZahl(My.Forms.color.NumericUpDown14.Text)
+            My.Forms.color.TextBox18.Text = bits.binäreZahl(My.Forms.color.NumericUpDown14.Text)
             If My.Forms.color.TextBox18.Text.Length = 0 Then
                 My.Forms.color.TextBox18.Text = My.Forms.color.TextBox18.Text + "00000"
             ElseIf My.Forms.color.TextBox18.Text.Length = 1 Then
@@ -284,7 +284,7 @@ Partial Public Class Form1
             End If
             My.Forms.color.TextBox20.Text = My.Forms.color.TextBox20.Text + My.Forms.color.TextBox18.Text
             My.Forms.color.TextBox20.Text = My.Forms.color.TextBox20.Text + "1"
-            My.Forms.color.TextBox17.Text = classtry.dezimalZahl(My.Forms.color.TextBox20.Text)
+            My.Forms.color.TextBox17.Text = bits.dezimalZahl(My.Forms.color.TextBox20.Text)
 
             Dim I As Integer
             ' Runs once, for the selected team only.

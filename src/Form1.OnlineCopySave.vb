@@ -13,8 +13,8 @@ Partial Public Class Form1
     ' 8.225806451612904 is 255/31, so a 0 to 255 channel value becomes 0 to 31; for example 255
     ' gives 31 and 128 gives about 15.56.
     color.NumericUpDown11.Text = CDbl(color.TextBox12.Text) / 8.225806451612904
-    Dim rgb3 As New Class1
-    color.TextBox12.Text = rgb3.binäreZahl(color.NumericUpDown11.Text)
+    Dim bits As New BitString
+    color.TextBox12.Text = bits.binäreZahl(color.NumericUpDown11.Text)
     ' Pads the text to five characters by appending zeros on the right, so "101" becomes "10100".
     ' Text that is already five or more characters long is left unchanged.
     If color.TextBox12.Text.Length = 0 Then
@@ -36,7 +36,7 @@ Partial Public Class Form1
     color.TextBox13.Text = color.TextBox13.Text & color.TextBox12.Text
     color.TextBox14.Text = color.NumericUpDown6.Text
     color.NumericUpDown12.Text = CDbl(color.TextBox14.Text) / 8.225806451612904
-    color.TextBox14.Text = rgb3.binäreZahl(color.NumericUpDown12.Text)
+    color.TextBox14.Text = bits.binäreZahl(color.NumericUpDown12.Text)
 
     If color.TextBox14.Text.Length = 0 Then
       color.TextBox14.Text = color.TextBox14.Text & "00000"
@@ -53,7 +53,7 @@ Partial Public Class Form1
 
     color.TextBox15.Text = color.NumericUpDown5.Text
     color.NumericUpDown13.Text = CDbl(color.TextBox15.Text) / 8.225806451612904
-    color.TextBox15.Text = rgb3.binäreZahl(color.NumericUpDown13.Text)
+    color.TextBox15.Text = bits.binäreZahl(color.NumericUpDown13.Text)
     If color.TextBox15.Text.Length = 0 Then
       color.TextBox15.Text = color.TextBox15.Text & "00000"
     ElseIf color.TextBox15.Text.Length = 1 Then
@@ -71,13 +71,13 @@ Partial Public Class Form1
     color.TextBox13.Text = color.TextBox13.Text & "1"
     ' TextBox16 holds the packed first colour that CUShort reads later. Empty or non-numeric text
     ' there, or a value above 65535, makes CUShort throw.
-    color.TextBox16.Text = rgb3.dezimalZahl(color.TextBox13.Text)
+    color.TextBox16.Text = bits.dezimalZahl(color.TextBox13.Text)
 
     ' The second colour uses the same conversion on NumericUpDown8, 9 and 10, built up in
     ' TextBox20.
     color.TextBox21.Text = color.NumericUpDown8.Text
     color.NumericUpDown16.Text = CDbl(color.TextBox21.Text) / 8.225806451612904
-    color.TextBox21.Text = rgb3.binäreZahl(color.NumericUpDown16.Text)
+    color.TextBox21.Text = bits.binäreZahl(color.NumericUpDown16.Text)
     If color.TextBox21.Text.Length = 0 Then
       color.TextBox21.Text = color.TextBox21.Text & "00000"
     ElseIf color.TextBox21.Text.Length = 1 Then
@@ -94,7 +94,7 @@ Partial Public Class Form1
 
     color.TextBox19.Text = color.NumericUpDown9.Text
     color.NumericUpDown15.Text = CDbl(color.TextBox19.Text) / 8.225806451612904
-    color.TextBox19.Text = rgb3.binäreZahl(color.NumericUpDown15.Text)
+    color.TextBox19.Text = bits.binäreZahl(color.NumericUpDown15.Text)
     If color.TextBox19.Text.Length = 0 Then
       color.TextBox19.Text = color.TextBox19.Text & "00000"
     ElseIf color.TextBox19.Text.Length = 1 Then
@@ -109,7 +109,7 @@ Partial Public Class Form1
     color.TextBox20.Text = color.TextBox20.Text & color.TextBox19.Text
     color.TextBox18.Text = color.NumericUpDown10.Text
     color.NumericUpDown14.Text = CDbl(color.TextBox18.Text) / 8.225806451612904
-    color.TextBox18.Text = rgb3.binäreZahl(color.NumericUpDown14.Text)
+    color.TextBox18.Text = bits.binäreZahl(color.NumericUpDown14.Text)
     If color.TextBox18.Text.Length = 0 Then
       color.TextBox18.Text = color.TextBox18.Text & "00000"
     ElseIf color.TextBox18.Text.Length = 1 Then
@@ -126,7 +126,7 @@ Partial Public Class Form1
     ' This is the same trailing "1" as the first colour, again making 16 characters.
     color.TextBox20.Text = color.TextBox20.Text & "1"
 
-    color.TextBox17.Text = rgb3.dezimalZahl(color.TextBox20.Text)
+    color.TextBox17.Text = bits.dezimalZahl(color.TextBox20.Text)
 
     ' The loop runs exactly once, for the selected team.
     For i As Integer = listBoxTeamList.SelectedIndex To listBoxTeamList.SelectedIndex
@@ -179,133 +179,133 @@ Partial Public Class Form1
     ' This covers players 0 through the selected index. Record i starts at &H12A + i * 220, so
     ' player 3 starts at 298 + 660 = 958.
     For i As Integer = 0 To listBoxPlayerList.SelectedIndex
-      Dim temp4 As ListOfPlayers = _ListOfPlayers(i)
+      Dim listOfPlayer As ListOfPlayers = _ListOfPlayers(i)
       ' Each record is copied out, wrapped in a Player, and then copied back to the same offset.
       ' Bytes outside that 220-byte window are untouched.
       System.Buffer.BlockCopy(playerFile, &H12A + (i * &HDC), buffer, 0, &HDC)
       Dim player As New PESLib.Player.Player(buffer)
 
       Dim playerName As New PESLib.Player.PlayerName
-      playerName.Name = temp4.name
-      playerName.Shirts = temp4.shirtname
-      playerName.Spacing = temp4.spacing
+      playerName.Name = listOfPlayer.name
+      playerName.Shirts = listOfPlayer.shirtname
+      playerName.Spacing = listOfPlayer.spacing
       Dim basic_settings1 As New PESLib.Player.BasicSettings
 
-      basic_settings1.Injury = temp4.injury
-      basic_settings1.Nationality = temp4.nationality ' Natiolität bei Spielservariablen
+      basic_settings1.Injury = listOfPlayer.injury
+      basic_settings1.Nationality = listOfPlayer.nationality ' Natiolität bei Spielservariablen
       System.Buffer.BlockCopy(buffer, 0, playerFile, &H12A + (i * &HDC), &HDC)
       i += 1
     Next
     ' This pass uses a base 6 bytes later (&H130) over the same 220-byte stride.
     For i As Integer = 0 To listBoxPlayerList.SelectedIndex
-      Dim temp8 As ListOfPlayers = _ListOfPlayers(i)
+      Dim listOfPlayer As ListOfPlayers = _ListOfPlayers(i)
       System.Buffer.BlockCopy(playerFile, &H130 + (i * &HDC), buffer, 0, &HDC)
       Dim player As New PESLib.Player.Player(buffer)
 
       Dim basic_settings As New PESLib.Player.BasicSettings
-      basic_settings.Nationality = temp8.nationality
+      basic_settings.Nationality = listOfPlayer.nationality
       Dim physique1 As New PESLib.Player.Physique
-      physique1.Height = temp8.height
-      physique1.Weigth = temp8.weight
+      physique1.Height = listOfPlayer.height
+      physique1.Weigth = listOfPlayer.weight
       System.Buffer.BlockCopy(buffer, 0, playerFile, &H130 + (i * &HDC), &HDC)
       i += 1
     Next
     ' This pass uses base &H132.
     For i As Integer = 0 To listBoxPlayerList.SelectedIndex
-      Dim temp4 As ListOfPlayers = _ListOfPlayers(i)
+      Dim listOfPlayer As ListOfPlayers = _ListOfPlayers(i)
       System.Buffer.BlockCopy(playerFile, &H132 + (i * &HDC), buffer, 0, &HDC)
       Dim player As New PESLib.Player.Player(buffer)
       Dim basic_settings1 As New PESLib.Player.BasicSettings
-      basic_settings1.Nationality = temp4.nationality
+      basic_settings1.Nationality = listOfPlayer.nationality
       System.Buffer.BlockCopy(buffer, 0, playerFile, &H132 + (i * &HDC), &HDC)
       i += 1
     Next
     ' This pass uses base &H128, 2 bytes before the name pass.
     For i As Integer = 0 To listBoxPlayerList.SelectedIndex
-      Dim temp8 As ListOfPlayers = _ListOfPlayers(i)
+      Dim listOfPlayer As ListOfPlayers = _ListOfPlayers(i)
       System.Buffer.BlockCopy(playerFile, &H128 + (i * &HDC), buffer, 0, &HDC)
       Dim player As New PESLib.Player.Player(buffer)
       Dim abilities As New PESLib.Player.Abilities
 
-      abilities.Attack = temp8.attack
-      abilities.Acceleration = temp8.acceleration
-      abilities.Aggression = temp8.aggression
-      abilities.Agility = temp8.agility
-      abilities.Body = temp8.body
-      abilities.Condition = temp8.condition
-      abilities.Defense = temp8.defence
-      abilities.DribbleAcc = temp8.dribleacc
-      abilities.DribbleSpeed = temp8.driblespeed
-      abilities.FKAcc = temp8.fkacc
-      abilities.GKSkill = temp8.gkskill
-      abilities.Header = temp8.header
-      abilities.Jump = temp8.jump
-      abilities.LongPassAcc = temp8.longpassacc
-      abilities.LongPassSpd = temp8.longpassspeed
-      abilities.Mentality = temp8.mentality
-      abilities.Response = temp8.response
-      abilities.ShootAcc = temp8.shotacc
-      abilities.ShootPower = temp8.shotpower
-      abilities.ShootTech = temp8.shottech
-      abilities.ShortPassAcc = temp8.shortpassacc
-      abilities.ShortPassSpd = temp8.shortpassspd
-      abilities.Stamina = temp8.stamina
-      abilities.Swerve = temp8.swerve
-      abilities.Teamwork = temp8.teamwork
-      abilities.Technique = temp8.technique
-      abilities.TopSpeed = temp8.topspeed
-      abilities.WeakFootAccurancy = temp8.weakfootacc
-      abilities.WeakFootFreq = temp8.weakfootfreq
+      abilities.Attack = listOfPlayer.attack
+      abilities.Acceleration = listOfPlayer.acceleration
+      abilities.Aggression = listOfPlayer.aggression
+      abilities.Agility = listOfPlayer.agility
+      abilities.Body = listOfPlayer.body
+      abilities.Condition = listOfPlayer.condition
+      abilities.Defense = listOfPlayer.defence
+      abilities.DribbleAcc = listOfPlayer.dribleacc
+      abilities.DribbleSpeed = listOfPlayer.driblespeed
+      abilities.FKAcc = listOfPlayer.fkacc
+      abilities.GKSkill = listOfPlayer.gkskill
+      abilities.Header = listOfPlayer.header
+      abilities.Jump = listOfPlayer.jump
+      abilities.LongPassAcc = listOfPlayer.longpassacc
+      abilities.LongPassSpd = listOfPlayer.longpassspeed
+      abilities.Mentality = listOfPlayer.mentality
+      abilities.Response = listOfPlayer.response
+      abilities.ShootAcc = listOfPlayer.shotacc
+      abilities.ShootPower = listOfPlayer.shotpower
+      abilities.ShootTech = listOfPlayer.shottech
+      abilities.ShortPassAcc = listOfPlayer.shortpassacc
+      abilities.ShortPassSpd = listOfPlayer.shortpassspd
+      abilities.Stamina = listOfPlayer.stamina
+      abilities.Swerve = listOfPlayer.swerve
+      abilities.Teamwork = listOfPlayer.teamwork
+      abilities.Technique = listOfPlayer.technique
+      abilities.TopSpeed = listOfPlayer.topspeed
+      abilities.WeakFootAccurancy = listOfPlayer.weakfootacc
+      abilities.WeakFootFreq = listOfPlayer.weakfootfreq
       Dim basic_settings2 As New PESLib.Player.BasicSettings
 
-      basic_settings2.StrongerFoot = temp8.strongerfoot
+      basic_settings2.StrongerFoot = listOfPlayer.strongerfoot
       Dim position1 As New PESLib.Player.Position
 
-      position1.FavoriteSide = temp8.favoriteside
-      position1.Registered = temp8.registered
-      position1.AM = temp8.AM
-      position1.CB = temp8.CB
-      position1.CF = temp8.CF
-      position1.CM = temp8.CM
-      position1.DM = temp8.DM
-      position1.GK = temp8.GK
-      position1.SB = temp8.SB
-      position1.SM = temp8.SM
-      position1.SS = temp8.SS
-      position1.SW = temp8.SW
-      position1.WB = temp8.WB
-      position1.WF = temp8.WF
+      position1.FavoriteSide = listOfPlayer.favoriteside
+      position1.Registered = listOfPlayer.registered
+      position1.AM = listOfPlayer.AM
+      position1.CB = listOfPlayer.CB
+      position1.CF = listOfPlayer.CF
+      position1.CM = listOfPlayer.CM
+      position1.DM = listOfPlayer.DM
+      position1.GK = listOfPlayer.GK
+      position1.SB = listOfPlayer.SB
+      position1.SM = listOfPlayer.SM
+      position1.SS = listOfPlayer.SS
+      position1.SW = listOfPlayer.SW
+      position1.WB = listOfPlayer.WB
+      position1.WF = listOfPlayer.WF
       Dim motion As New PESLib.Player.Motion
 
-      motion.DK = temp8.dkstyle
-      motion.Dribble = temp8.dribblestyle
-      motion.FK = temp8.fkstyle
-      motion.PK = temp8.pkstyle
+      motion.DK = listOfPlayer.dkstyle
+      motion.Dribble = listOfPlayer.dribblestyle
+      motion.FK = listOfPlayer.fkstyle
+      motion.PK = listOfPlayer.pkstyle
       Dim special_abilities As New PESLib.Player.SpecialAbilities
 
-      special_abilities.Centre = temp8.centre
-      special_abilities.Covering = temp8.covering
-      special_abilities.DFControl = temp8.dlinecontrol
-      special_abilities.DFPositioning = temp8.lines
-      special_abilities.Dribbling = temp8.dribling
-      special_abilities.LongShooting = temp8.midleshoot
-      special_abilities.LongThrow = temp8.longthrow
-      special_abilities.Marking = temp8.marking
-      special_abilities.OneTouchPass = temp8.onetouchpass
-      special_abilities.Outside = temp8.outside
-      special_abilities.Passing = temp8.passing
-      special_abilities.Penalties = temp8.penalties
-      special_abilities.PenaltyStopper = temp8.penaltystop
-      special_abilities.Playmaking = temp8.playmaking
-      special_abilities.Position = temp8.positioning
-      special_abilities.PostPlayer = temp8.postplayer
-      special_abilities.Reaction = temp8.reaction
-      special_abilities.Scoring = temp8.scoring
-      special_abilities.Scoring1on1 = temp8.oneononescoring
-      special_abilities.Side = temp8.side
-      special_abilities.SlideTackle = temp8.sliding
-      special_abilities.Stopper1on1 = temp8.oneononestop
-      special_abilities.TacticalDribbling = temp8.tacticdrible
+      special_abilities.Centre = listOfPlayer.centre
+      special_abilities.Covering = listOfPlayer.covering
+      special_abilities.DFControl = listOfPlayer.dlinecontrol
+      special_abilities.DFPositioning = listOfPlayer.lines
+      special_abilities.Dribbling = listOfPlayer.dribling
+      special_abilities.LongShooting = listOfPlayer.midleshoot
+      special_abilities.LongThrow = listOfPlayer.longthrow
+      special_abilities.Marking = listOfPlayer.marking
+      special_abilities.OneTouchPass = listOfPlayer.onetouchpass
+      special_abilities.Outside = listOfPlayer.outside
+      special_abilities.Passing = listOfPlayer.passing
+      special_abilities.Penalties = listOfPlayer.penalties
+      special_abilities.PenaltyStopper = listOfPlayer.penaltystop
+      special_abilities.Playmaking = listOfPlayer.playmaking
+      special_abilities.Position = listOfPlayer.positioning
+      special_abilities.PostPlayer = listOfPlayer.postplayer
+      special_abilities.Reaction = listOfPlayer.reaction
+      special_abilities.Scoring = listOfPlayer.scoring
+      special_abilities.Scoring1on1 = listOfPlayer.oneononescoring
+      special_abilities.Side = listOfPlayer.side
+      special_abilities.SlideTackle = listOfPlayer.sliding
+      special_abilities.Stopper1on1 = listOfPlayer.oneononestop
+      special_abilities.TacticalDribbling = listOfPlayer.tacticdrible
 
       System.Buffer.BlockCopy(buffer, 0, playerFile, &H128 + (i * &HDC), &HDC)
       i += 1
@@ -317,121 +317,121 @@ Partial Public Class Form1
 
     ' These passes start at 1, so player 0 is covered only by the passes above.
     For i As Integer = 1 To listBoxPlayerList.SelectedIndex
-      Dim temp5 As ListOfPlayers = _ListOfPlayers(i)
+      Dim listOfPlayer As ListOfPlayers = _ListOfPlayers(i)
       System.Buffer.BlockCopy(playerFile, &H12A + (i * &HDC), buffer, 0, &HDC)
       Dim player As New PESLib.Player.Player(buffer)
 
       Dim playerName As New PESLib.Player.PlayerName
-      playerName.Name = temp5.name
-      playerName.Shirts = temp5.shirtname
-      playerName.Spacing = temp5.spacing
+      playerName.Name = listOfPlayer.name
+      playerName.Shirts = listOfPlayer.shirtname
+      playerName.Spacing = listOfPlayer.spacing
       Dim basic_settings1 As New PESLib.Player.BasicSettings
 
-      basic_settings1.Injury = temp5.injury
-      basic_settings1.Nationality = temp5.nationality ' Natiolität bei Spielservariablen
+      basic_settings1.Injury = listOfPlayer.injury
+      basic_settings1.Nationality = listOfPlayer.nationality ' Natiolität bei Spielservariablen
       System.Buffer.BlockCopy(buffer, 0, playerFile, &H12A + (i * &HDC), &HDC)
       i += 1
     Next
     For i As Integer = 1 To listBoxPlayerList.SelectedIndex
-      Dim temp5 As ListOfPlayers = _ListOfPlayers(i)
+      Dim listOfPlayer As ListOfPlayers = _ListOfPlayers(i)
       System.Buffer.BlockCopy(playerFile, &H130 + (i * &HDC), buffer, 0, &HDC)
       Dim player As New PESLib.Player.Player(buffer)
 
       Dim basic_settings As New PESLib.Player.BasicSettings
-      basic_settings.Nationality = temp5.nationality
+      basic_settings.Nationality = listOfPlayer.nationality
       Dim physique1 As New PESLib.Player.Physique
-      physique1.Height = temp5.height
-      physique1.Weigth = temp5.weight
+      physique1.Height = listOfPlayer.height
+      physique1.Weigth = listOfPlayer.weight
       System.Buffer.BlockCopy(buffer, 0, playerFile, &H130 + (i * &HDC), &HDC)
       i += 1
     Next
 
 
     For i As Integer = 1 To listBoxPlayerList.SelectedIndex
-      Dim temp10 As ListOfPlayers = _ListOfPlayers(i)
+      Dim listOfPlayer As ListOfPlayers = _ListOfPlayers(i)
       System.Buffer.BlockCopy(playerFile, &H128 + (i * &HDC), buffer, 0, &HDC)
       Dim player As New PESLib.Player.Player(buffer)
       Dim abilities As New PESLib.Player.Abilities
 
-      abilities.Attack = temp10.attack
-      abilities.Acceleration = temp10.acceleration
-      abilities.Aggression = temp10.aggression
-      abilities.Agility = temp10.agility
-      abilities.Body = temp10.body
-      abilities.Condition = temp10.condition
-      abilities.Defense = temp10.defence
-      abilities.DribbleAcc = temp10.dribleacc
-      abilities.DribbleSpeed = temp10.driblespeed
-      abilities.FKAcc = temp10.fkacc
-      abilities.GKSkill = temp10.gkskill
-      abilities.Header = temp10.header
-      abilities.Jump = temp10.jump
-      abilities.LongPassAcc = temp10.longpassacc
-      abilities.LongPassSpd = temp10.longpassspeed
-      abilities.Mentality = temp10.mentality
-      abilities.Response = temp10.response
-      abilities.ShootAcc = temp10.shotacc
-      abilities.ShootPower = temp10.shotpower
-      abilities.ShootTech = temp10.shottech
-      abilities.ShortPassAcc = temp10.shortpassacc
-      abilities.ShortPassSpd = temp10.shortpassspd
-      abilities.Stamina = temp10.stamina
-      abilities.Swerve = temp10.swerve
-      abilities.Teamwork = temp10.teamwork
-      abilities.Technique = temp10.technique
-      abilities.TopSpeed = temp10.topspeed
-      abilities.WeakFootAccurancy = temp10.weakfootacc
-      abilities.WeakFootFreq = temp10.weakfootfreq
+      abilities.Attack = listOfPlayer.attack
+      abilities.Acceleration = listOfPlayer.acceleration
+      abilities.Aggression = listOfPlayer.aggression
+      abilities.Agility = listOfPlayer.agility
+      abilities.Body = listOfPlayer.body
+      abilities.Condition = listOfPlayer.condition
+      abilities.Defense = listOfPlayer.defence
+      abilities.DribbleAcc = listOfPlayer.dribleacc
+      abilities.DribbleSpeed = listOfPlayer.driblespeed
+      abilities.FKAcc = listOfPlayer.fkacc
+      abilities.GKSkill = listOfPlayer.gkskill
+      abilities.Header = listOfPlayer.header
+      abilities.Jump = listOfPlayer.jump
+      abilities.LongPassAcc = listOfPlayer.longpassacc
+      abilities.LongPassSpd = listOfPlayer.longpassspeed
+      abilities.Mentality = listOfPlayer.mentality
+      abilities.Response = listOfPlayer.response
+      abilities.ShootAcc = listOfPlayer.shotacc
+      abilities.ShootPower = listOfPlayer.shotpower
+      abilities.ShootTech = listOfPlayer.shottech
+      abilities.ShortPassAcc = listOfPlayer.shortpassacc
+      abilities.ShortPassSpd = listOfPlayer.shortpassspd
+      abilities.Stamina = listOfPlayer.stamina
+      abilities.Swerve = listOfPlayer.swerve
+      abilities.Teamwork = listOfPlayer.teamwork
+      abilities.Technique = listOfPlayer.technique
+      abilities.TopSpeed = listOfPlayer.topspeed
+      abilities.WeakFootAccurancy = listOfPlayer.weakfootacc
+      abilities.WeakFootFreq = listOfPlayer.weakfootfreq
       Dim basic_settings2 As New PESLib.Player.BasicSettings
 
-      basic_settings2.StrongerFoot = temp10.strongerfoot
+      basic_settings2.StrongerFoot = listOfPlayer.strongerfoot
       Dim position2 As New PESLib.Player.Position
 
-      position2.FavoriteSide = temp10.favoriteside
-      position2.Registered = temp10.registered
-      position2.AM = temp10.AM
-      position2.CB = temp10.CB
-      position2.CF = temp10.CF
-      position2.CM = temp10.CM
-      position2.DM = temp10.DM
-      position2.GK = temp10.GK
-      position2.SB = temp10.SB
-      position2.SM = temp10.SM
-      position2.SS = temp10.SS
-      position2.SW = temp10.SW
-      position2.WB = temp10.WB
-      position2.WF = temp10.WF
+      position2.FavoriteSide = listOfPlayer.favoriteside
+      position2.Registered = listOfPlayer.registered
+      position2.AM = listOfPlayer.AM
+      position2.CB = listOfPlayer.CB
+      position2.CF = listOfPlayer.CF
+      position2.CM = listOfPlayer.CM
+      position2.DM = listOfPlayer.DM
+      position2.GK = listOfPlayer.GK
+      position2.SB = listOfPlayer.SB
+      position2.SM = listOfPlayer.SM
+      position2.SS = listOfPlayer.SS
+      position2.SW = listOfPlayer.SW
+      position2.WB = listOfPlayer.WB
+      position2.WF = listOfPlayer.WF
       Dim motion As New PESLib.Player.Motion
 
-      motion.DK = temp10.dkstyle
-      motion.Dribble = temp10.dribblestyle
-      motion.FK = temp10.fkstyle
-      motion.PK = temp10.pkstyle
+      motion.DK = listOfPlayer.dkstyle
+      motion.Dribble = listOfPlayer.dribblestyle
+      motion.FK = listOfPlayer.fkstyle
+      motion.PK = listOfPlayer.pkstyle
       Dim special_abilities As New PESLib.Player.SpecialAbilities
 
-      special_abilities.Centre = temp10.centre
-      special_abilities.Covering = temp10.covering
-      special_abilities.DFControl = temp10.dlinecontrol
-      special_abilities.DFPositioning = temp10.lines
-      special_abilities.Dribbling = temp10.dribling
-      special_abilities.LongShooting = temp10.midleshoot
-      special_abilities.LongThrow = temp10.longthrow
-      special_abilities.Marking = temp10.marking
-      special_abilities.OneTouchPass = temp10.onetouchpass
-      special_abilities.Outside = temp10.outside
-      special_abilities.Passing = temp10.passing
-      special_abilities.Penalties = temp10.penalties
-      special_abilities.PenaltyStopper = temp10.penaltystop
-      special_abilities.Playmaking = temp10.playmaking
-      special_abilities.Position = temp10.positioning
-      special_abilities.PostPlayer = temp10.postplayer
-      special_abilities.Reaction = temp10.reaction
-      special_abilities.Scoring = temp10.scoring
-      special_abilities.Scoring1on1 = temp10.oneononescoring
-      special_abilities.Side = temp10.side
-      special_abilities.SlideTackle = temp10.sliding
-      special_abilities.Stopper1on1 = temp10.oneononestop
-      special_abilities.TacticalDribbling = temp10.tacticdrible
+      special_abilities.Centre = listOfPlayer.centre
+      special_abilities.Covering = listOfPlayer.covering
+      special_abilities.DFControl = listOfPlayer.dlinecontrol
+      special_abilities.DFPositioning = listOfPlayer.lines
+      special_abilities.Dribbling = listOfPlayer.dribling
+      special_abilities.LongShooting = listOfPlayer.midleshoot
+      special_abilities.LongThrow = listOfPlayer.longthrow
+      special_abilities.Marking = listOfPlayer.marking
+      special_abilities.OneTouchPass = listOfPlayer.onetouchpass
+      special_abilities.Outside = listOfPlayer.outside
+      special_abilities.Passing = listOfPlayer.passing
+      special_abilities.Penalties = listOfPlayer.penalties
+      special_abilities.PenaltyStopper = listOfPlayer.penaltystop
+      special_abilities.Playmaking = listOfPlayer.playmaking
+      special_abilities.Position = listOfPlayer.positioning
+      special_abilities.PostPlayer = listOfPlayer.postplayer
+      special_abilities.Reaction = listOfPlayer.reaction
+      special_abilities.Scoring = listOfPlayer.scoring
+      special_abilities.Scoring1on1 = listOfPlayer.oneononescoring
+      special_abilities.Side = listOfPlayer.side
+      special_abilities.SlideTackle = listOfPlayer.sliding
+      special_abilities.Stopper1on1 = listOfPlayer.oneononestop
+      special_abilities.TacticalDribbling = listOfPlayer.tacticdrible
 
       System.Buffer.BlockCopy(buffer, 0, playerFile, &H128 + (i * &HDC), &HDC)
       i += 1

@@ -168,10 +168,10 @@ Public Class ProgramTests
     End Sub
 
     <Fact>
-    Public Sub CardColoursGoIntoThePackedFile()
+    Public Sub RadarColoursGoIntoThePackedFile()
         Dim file = MakeEditBin()
-        Dim cards = Path.Combine(Path.GetDirectoryName(file), "unnamed_1975.bin")
-        IO.File.WriteAllBytes(cards, Zlib(New Byte(1899999) {}))
+        Dim radar = Path.Combine(Path.GetDirectoryName(file), "unnamed_1975.bin")
+        IO.File.WriteAllBytes(radar, Zlib(New Byte(1899999) {}))
         InTemp(Sub()
                    Dim main = NewForm1()
                    main.CheckBoxEng.Checked = True
@@ -180,11 +180,11 @@ Public Class ProgramTests
                    Dim colours = WindowsApplication18.My.MyProject.Forms.color
                    colours.NumericUpDown5.Value = 255
                    colours.NumericUpDown9.Value = 255
-                   Answers.Enqueue(cards)
+                   Answers.Enqueue(radar)
                    Raise(main, "Button9_Click")
                    Assert.Contains("Done...: Radar Color´s relinked !!", Messages)
                End Sub)
-        Dim data = Unzlib(IO.File.ReadAllBytes(cards))
+        Dim data = Unzlib(IO.File.ReadAllBytes(radar))
         Assert.Equal((31 << 10) + (1 << 15), BitConverter.ToUInt16(data, &H1C678A + &H184))
         Assert.Equal((31 << 5) + (1 << 15), BitConverter.ToUInt16(data, &H1C66CA + &H184))
     End Sub
