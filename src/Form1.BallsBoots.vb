@@ -8,7 +8,7 @@ Partial Public Class Form1
     ''' Copies the picked unnamed_1964.bin into Temp, unpacks it there with zlibtool, and walks the
     ''' entries in the unpacked data. The picked file itself is never written here.
     ''' </summary>
-    Private Sub ButtonLoadBoots1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonLoadBalls.Click
+    Private Sub ButtonLoadBalls_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonLoadBalls.Click
         Dim _OpenFileBalls1 As New OpenFileDialog()
         _OpenFileBalls1.Filter = "Bin-File (unnamed_1.bin)|unnamed_1964.bin"
 

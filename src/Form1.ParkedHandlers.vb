@@ -123,7 +123,7 @@ Partial Public Class Form1
 
     Private Sub ExportTeamsToCSVToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExportTeamsToCSVToolStripMenuItem.Click
         Dim FilePath As String = Application.StartupPath & "\output\Teams.csv"
-        listBoxTeamList_Save(listBoxTeamList, FilePath)
+        SaveListToCsv(listBoxTeamList, FilePath)
 
         MessageBox.Show("Teams exportet, you find the File in the output Folder !")
     End Sub

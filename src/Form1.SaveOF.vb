@@ -549,7 +549,7 @@ Partial Public Class Form1
         ' The path is built from the program's startup folder, not the working directory, so the
         ' export lands in the same place however the program is started.
         Dim FilePath As String = Application.StartupPath & "\output\Stadium.csv"
-        listBoxTeamList_Save(listBoxStadium, FilePath)
+        SaveListToCsv(listBoxStadium, FilePath)
 
         MessageBox.Show("Stadiums exportet, you find the File in the output Folder !")
 
@@ -559,7 +559,7 @@ Partial Public Class Form1
     ''' Writes each item of list as one line of the CSV file at path. The folder part is found at
     ''' the last "\" or "/", so a backslash path works on Windows and under Mono alike.
     ''' </summary>
-    Private Sub listBoxTeamList_Save(ByVal list As ListBox, ByVal path As String)
+    Private Sub SaveListToCsv(ByVal list As ListBox, ByVal path As String)
         Dim cut As Integer = Math.Max(path.LastIndexOf("\"), path.LastIndexOf("/"))
         If cut > 0 Then
             Directory.CreateDirectory(path.Substring(0, cut))
