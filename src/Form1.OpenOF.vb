@@ -84,7 +84,7 @@ Partial Public Class Form1
             ' 2, ..., 14568. That is 7285 players, each at 690 + p1 * 114, which is a 228-byte
             ' step. For example, p1 = 2 reads from offset 918.
             For p1 As Integer = 0 To 14568
-                ' Byte(115 - 1) is a 114-byte buffer, exactly the length copied into it.
+                ' Byte(115 - 1) holds 115 bytes, one more than the 114 copied into it.
                 SinglePlayer = New Byte(115 - 1) {}
                 ' The last copy ends at 690 + 14568 * 114 + 114 = 1,661,556. A shorter file makes
                 ' BlockCopy throw and aborts the load part way through.

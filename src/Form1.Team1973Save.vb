@@ -51,19 +51,19 @@ Partial Public Class Form1
 
 			'-----------------------------------------------------------------------------------------------------------
 
-			Dim otztoolunnamed_1173unzlib As New System.Diagnostics.Process
-			otztoolunnamed_1173unzlib.StartInfo.WorkingDirectory = Application.StartupPath + ".\Temp\"
-			otztoolunnamed_1173unzlib.StartInfo.FileName = "zlibtool.exe"
+			Dim otztoolunnamed_1973unzlib As New System.Diagnostics.Process
+			otztoolunnamed_1973unzlib.StartInfo.WorkingDirectory = Application.StartupPath + ".\Temp\"
+			otztoolunnamed_1973unzlib.StartInfo.FileName = "zlibtool.exe"
 			' With -d the tool is expected to write unnamed_1973.bin.unzlib next to its input.
 			' Every block below reads and writes that exact name.
-			otztoolunnamed_1173unzlib.StartInfo.Arguments = "unnamed_1973.bin -d"
-			otztoolunnamed_1173unzlib.StartInfo.WindowStyle = ProcessWindowStyle.Normal
-			otztoolunnamed_1173unzlib.Start()
+			otztoolunnamed_1973unzlib.StartInfo.Arguments = "unnamed_1973.bin -d"
+			otztoolunnamed_1973unzlib.StartInfo.WindowStyle = ProcessWindowStyle.Normal
+			otztoolunnamed_1973unzlib.Start()
 			' Blocking here is required because the first ReadAllBytes below needs the finished
 			' .unzlib file. The exit code is not checked, so a failed decompress surfaces as
 			' FileNotFoundException on that read.
-			otztoolunnamed_1173unzlib.WaitForExit()
-			otztoolunnamed_1173unzlib.Close()
+			otztoolunnamed_1973unzlib.WaitForExit()
+			otztoolunnamed_1973unzlib.Close()
 
 			'-----------------------------------------------------------------------------------------------------------
 			If CheckBoxSaveAll.Checked = True Then
@@ -1176,18 +1176,18 @@ Partial Public Class Form1
 				bwoDataBase.Close()
 			End Try
 			'------
-			Dim oztoolunnamed_1173zlib As New System.Diagnostics.Process
-			oztoolunnamed_1173zlib.StartInfo.WorkingDirectory = Application.StartupPath + ".\Temp\"
-			oztoolunnamed_1173zlib.StartInfo.FileName = "zlibtool.exe"
+			Dim oztoolunnamed_1973zlib As New System.Diagnostics.Process
+			oztoolunnamed_1973zlib.StartInfo.WorkingDirectory = Application.StartupPath + ".\Temp\"
+			oztoolunnamed_1973zlib.StartInfo.FileName = "zlibtool.exe"
 			' Without -d the tool compresses. The code expects it to write
 			' unnamed_1973.bin.unzlib.zlib next to its input, which is the name renamed below.
-			oztoolunnamed_1173zlib.StartInfo.Arguments = "unnamed_1973.bin.unzlib"
-			oztoolunnamed_1173zlib.StartInfo.WindowStyle = ProcessWindowStyle.Normal
-			oztoolunnamed_1173zlib.Start()
+			oztoolunnamed_1973zlib.StartInfo.Arguments = "unnamed_1973.bin.unzlib"
+			oztoolunnamed_1973zlib.StartInfo.WindowStyle = ProcessWindowStyle.Normal
+			oztoolunnamed_1973zlib.Start()
 			' This waits so the .zlib output exists before the rename. The exit code is not read,
 			' so a failed compress shows up as a missing-file exception in the rename.
-			oztoolunnamed_1173zlib.WaitForExit()
-			oztoolunnamed_1173zlib.Close()
+			oztoolunnamed_1973zlib.WaitForExit()
+			oztoolunnamed_1973zlib.Close()
 			' The compressed result is renamed to unnamed_1973.bin in the next step. The old Temp
 			' copy must be gone first, because RenameFile throws if the new name already exists.
 			My.Computer.FileSystem.DeleteFile(Application.StartupPath + "./Temp/unnamed_1973.bin")

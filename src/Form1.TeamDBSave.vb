@@ -18,18 +18,18 @@ Partial Public Class Form1
         '''''''''''
         'OPEN FILE
         '''''''''''
-        Dim win32 As New OpenFileDialog()
+        Dim dlgOpenFile As New OpenFileDialog()
         ' The filter and default name only offer files named exactly unnamed_11.bin. Every temp
         ' path below is built from that same name.
-        win32.Filter = "Bin-File (unnamed_11.bin)|unnamed_11.bin"
-        win32.FileName = "unnamed_11.bin"
-        win32.Title = "Datei Öffnen"
+        dlgOpenFile.Filter = "Bin-File (unnamed_11.bin)|unnamed_11.bin"
+        dlgOpenFile.FileName = "unnamed_11.bin"
+        dlgOpenFile.Title = "Datei Öffnen"
 
-        If win32.ShowDialog() = Windows.Forms.DialogResult.OK Then
+        If dlgOpenFile.ShowDialog() = Windows.Forms.DialogResult.OK Then
 
             ' The later delete, move and stadium write read the path back from this text box
             ' rather than from the dialog.
-            textBoxPfadunnamed_11.Text = win32.FileName
+            textBoxPfadunnamed_11.Text = dlgOpenFile.FileName
 
             ''''''''''''''''''
             'Delete Temp File
