@@ -33,9 +33,9 @@ Public Class Form2
                     Return siz
                 Case 1024 To 1048575
                     Return Format(siz, "0")
-                Case 1048576 To 1043741823
+                Case 1048576 To 1073741823
                     Return Format(siz, "0")
-                Case Is > 1043741823
+                Case Is > 1073741823
                     Return Format(siz, "0")
                 Case Else
                     Return "0 bytes"
